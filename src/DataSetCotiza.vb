@@ -1,0 +1,6 @@
+Partial Class DataSetCotiza
+    Partial Class V_DTCotizacionDataTable
+
+    End Class
+
+End Class
