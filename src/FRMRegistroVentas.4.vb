@@ -2,7 +2,6 @@ Imports System.Text
 Imports System.Globalization
 Imports System.Data.SqlClient
 Imports System.IO
-Imports System.IO.File
 Imports System.Net
 Imports Microsoft.Reporting.WinForms
 Imports System.Text.Json

@@ -7,7 +7,6 @@ Partial Public Class FrmCotizacionNew
 
     Private cls As New clsBd
 
-    Public Property CotiId As Long = 0
     Private Editando As Boolean = False
     Public EstadoActual As EstadoFormulario = EstadoFormulario.Nuevo
 

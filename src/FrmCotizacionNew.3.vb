@@ -2,8 +2,6 @@ Imports System.Data.SqlClient
 Partial Public Class FrmCotizacionNew
     Inherits System.Windows.Forms.Form
 
-    Public Property CotiId As Long
-
     Private Sub FrmCotizacionNew_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CargarCombos()
         ' A positive CotiId loads an existing quotation. Otherwise the defaults for a new one are

@@ -30,11 +30,6 @@ Partial Public Class FrmCotizacionNew
         Nuevo = 0
         Edicion = 1
     End Enum
-    ''' <summary>
-    ''' Zero means no quotation is loaded. Every state action, printing and sale generation return
-    ''' early when it is zero.
-    ''' </summary>
-    Public Property CotiId As Long
 #End Region
 #Region "Cargar Cabeceras"
     ''' <summary>
