@@ -36,7 +36,7 @@ Public Class FrmLogin
 
     Private Sub optlocal_CheckedChanged(sender As Object, e As EventArgs) Handles optlocal.CheckedChanged
         Try
-            cadenasql = "Data Source=203.0.113.10,1433;Initial Catalog=BDASYSAC; User Id=sa; Password=<password>"
+            cadenasql = My.Settings.BDASYSACConnectionString
             Dim cadena As String
             cadena = "Select loc_id,loc_TipoArea,Loc_Nombre from Locales Where  loc_estado='Activo'"
             cbolocal.Items.Clear()
@@ -76,7 +76,7 @@ Public Class FrmLogin
     Private Sub CmdCancelar_Click(sender As Object, e As EventArgs) Handles CmdCancelar.Click
         If Splash1.Visible Then
             Splash1.Close()
-            MDIPrincipal.Close()
+            MDIParent.Close()
             Me.Close()
         Else
 

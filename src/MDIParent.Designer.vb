@@ -37,7 +37,13 @@ Partial Class MDIParent
         Me.BtnCotizacion = New FontAwesome.Sharp.IconButton()
         Me.Fbtncotizar = New FontAwesome.Sharp.IconButton()
         Me.FbtnVentarapida = New FontAwesome.Sharp.IconButton()
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
+        Me.VentasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AlmacenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CajaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.UsuariosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PanelMenu.SuspendLayout()
+        Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         'PanelTop
         Me.PanelTop.Dock = System.Windows.Forms.DockStyle.Top
@@ -222,6 +228,24 @@ Partial Class MDIParent
         Me.FbtnVentarapida.Text = "Venta rápida"
         Me.FbtnVentarapida.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.FbtnVentarapida.UseVisualStyleBackColor = True
+        'MenuStrip1
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VentasToolStripMenuItem, Me.AlmacenToolStripMenuItem, Me.CajaToolStripMenuItem, Me.UsuariosToolStripMenuItem})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(1013, 24)
+        Me.MenuStrip1.TabIndex = 12
+        'VentasToolStripMenuItem
+        Me.VentasToolStripMenuItem.Name = "VentasToolStripMenuItem"
+        Me.VentasToolStripMenuItem.Text = "&Ventas"
+        'AlmacenToolStripMenuItem
+        Me.AlmacenToolStripMenuItem.Name = "AlmacenToolStripMenuItem"
+        Me.AlmacenToolStripMenuItem.Text = "&Almacén"
+        'CajaToolStripMenuItem
+        Me.CajaToolStripMenuItem.Name = "CajaToolStripMenuItem"
+        Me.CajaToolStripMenuItem.Text = "&Caja y Proveedores"
+        'UsuariosToolStripMenuItem
+        Me.UsuariosToolStripMenuItem.Name = "UsuariosToolStripMenuItem"
+        Me.UsuariosToolStripMenuItem.Text = "&Usuarios"
         'MDIParent
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -229,12 +253,17 @@ Partial Class MDIParent
         Me.Controls.Add(Me.PanelContenedor)
         Me.Controls.Add(Me.PanelTop)
         Me.Controls.Add(Me.PanelMenu)
+        Me.Controls.Add(Me.MenuStrip1)
         Me.IsMdiContainer = True
+        Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "MDIParent"
         Me.Text = "MDIParent"
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.PanelMenu.ResumeLayout(False)
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
         Me.ResumeLayout(False)
+        Me.PerformLayout()
 
     End Sub
     Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
@@ -251,4 +280,9 @@ Partial Class MDIParent
     Friend WithEvents Fbtncotizar As FontAwesome.Sharp.IconButton
     Friend WithEvents BtnCotizacion As FontAwesome.Sharp.IconButton
     Friend WithEvents Fbtnventacoorp As FontAwesome.Sharp.IconButton
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents VentasToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AlmacenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CajaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents UsuariosToolStripMenuItem As ToolStripMenuItem
 End Class

@@ -40,6 +40,48 @@ Public Class MDIParent
     End Sub
 
     Private Sub MDIParent_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        CargarMenu()
+        Splash1.Show()
+        FrmLogin.ShowDialog()
+    End Sub
 
+    ''' <summary>
+    ''' Each screen that no other screen opens, by area. Each opens as its own window, but
+    ''' FrmControlNC, which is built to sit inside PanelContenedor.
+    ''' </summary>
+    Private Sub CargarMenu()
+        AgregarPantalla(VentasToolStripMenuItem, "Control de Notas de Crédito", Sub() AbrirFormulario(FrmControlNC))
+        AgregarPantalla(VentasToolStripMenuItem, "Anulación de Documentos", Sub() Abrir(FrmFacturacionSUNAT))
+        AgregarPantalla(VentasToolStripMenuItem, "Consulta de Ventas por Cliente", Sub() Abrir(frmConsultaVentasCliente))
+        AgregarPantalla(VentasToolStripMenuItem, "Sucursales por Cliente", Sub() Abrir(frmClisede))
+        AgregarPantalla(VentasToolStripMenuItem, "Separar Cotización", Sub() Abrir(FrmCotizacionSepararcotizacion))
+        AgregarPantalla(VentasToolStripMenuItem, "Parámetros de Inicio", Sub() Abrir(FRMInicio))
+        AgregarPantalla(AlmacenToolStripMenuItem, "Inventario Físico", Sub() Abrir(FrmInventario))
+        AgregarPantalla(AlmacenToolStripMenuItem, "Stock por Tienda y Almacén", Sub() Abrir(Inventario2020))
+        AgregarPantalla(AlmacenToolStripMenuItem, "Kardex", Sub() Abrir(FrmKardex))
+        AgregarPantalla(AlmacenToolStripMenuItem, "Auditoría de Kardex", Sub() Abrir(frmKardexAuditoria))
+        AgregarPantalla(AlmacenToolStripMenuItem, "Control de Stock", Sub() Abrir(FrmStockArticulos))
+        AgregarPantalla(AlmacenToolStripMenuItem, "Precios de Artículos", Sub() Abrir(FRMPrecioArticulos))
+        AgregarPantalla(AlmacenToolStripMenuItem, "Clases de Artículos", Sub() Abrir(FrmClaseArticulos))
+        AgregarPantalla(CajaToolStripMenuItem, "Proveedores", Sub() Abrir(FrmProveedor))
+        AgregarPantalla(CajaToolStripMenuItem, "Registro de Pagos", Sub() Abrir(FrmRegPagos))
+        AgregarPantalla(CajaToolStripMenuItem, "Ingresos de Caja", Sub() Abrir(frmCajaingreso))
+        AgregarPantalla(CajaToolStripMenuItem, "Traslados de Efectivo", Sub() Abrir(frmCajatraslado))
+        AgregarPantalla(CajaToolStripMenuItem, "Cajas", Sub() Abrir(frmcajas))
+        AgregarPantalla(CajaToolStripMenuItem, "Tablas de Ingresos y Egresos", Sub() Abrir(FrmTablas))
+        AgregarPantalla(CajaToolStripMenuItem, "Cierre Diario", Sub() Abrir(FrmCierreCaja))
+        AgregarPantalla(CajaToolStripMenuItem, "Consulta General de Caja", Sub() Abrir(FrmConsultaCaja))
+        AgregarPantalla(CajaToolStripMenuItem, "Gastos por Rendir", Sub() Abrir(FrmConsultaGastoxRendir))
+        AgregarPantalla(CajaToolStripMenuItem, "MultiConsultas", Sub() Abrir(frmmulticonsultas))
+        AgregarPantalla(UsuariosToolStripMenuItem, "Mantenimiento de Usuarios", Sub() Abrir(FrmMantUsuario))
+    End Sub
+
+    Private Sub AgregarPantalla(menu As ToolStripMenuItem, texto As String, abrirPantalla As Action)
+        menu.DropDownItems.Add(texto, Nothing, Sub(s, ev) abrirPantalla())
+    End Sub
+
+    Private Sub Abrir(frm As Form)
+        frm.Show()
+        frm.BringToFront()
     End Sub
 End Class

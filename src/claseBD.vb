@@ -606,7 +606,7 @@ Public Class claseBD
                     Dim ultima_actualizacion As String = ObjResponse("ultima_actualizacion").ToString
 
 
-                    Dim cadcnx As String = "Data Source=192.168.10.21;Initial Catalog=BDQUANELIA; User Id=sa; Password=YOUR_PASSWORD"
+                    Dim cadcnx As String = My.Settings.BDQUANELIAConnectionString
                     Dim sql As String
                     Dim valores As Object() = {CStr(ruc), nombre_o_razon_social, estado_del_contribuyente, condicion_de_domicilio, ubigeo, tipo_de_via, nombre_de_via, codigo_de_zona, tipo_de_zona, numero, interior, lote, dpto, manzana, kilometro, departamento, provincia, distrito, direccion, direccion_completa, ultima_actualizacion}
                     sql = "EXEC sp_tsunat_insert @p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,@p12,@p13,@p14,@p15,@p16,@p17,@p18,@p19,@p20"

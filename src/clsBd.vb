@@ -103,7 +103,7 @@ Public Class clsBd
             End If
 
             If UCase(xarea) <> "TODOS" Then
-                MDIPrincipal.VentasToolStripMenuItem.Enabled = False
+                MDIParent.VentasToolStripMenuItem.Enabled = False
             End If
 
 

@@ -52,6 +52,16 @@ Namespace My
                 Return CType(Me("BDASYSACConnectionString"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,1433;Initial Catalog=BDQUANELIA;User ID=sa")>  _
+        Public ReadOnly Property BDQUANELIAConnectionString() As String
+            Get
+                Return CType(Me("BDQUANELIAConnectionString"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -1,0 +1,3 @@
+Public Class Splash1
+
+End Class
