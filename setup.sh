@@ -1,8 +1,10 @@
 # Sourced by test.sh and start.sh: installs the Debian packages that are missing and restores NuGet packages.
-export LANG=es_PE.UTF-8 MONO_IOMAP=all
+export LANG=es_PE.UTF-8
 need=""
 for p in mono-complete xvfb xauth libgdiplus; do dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"; done
 if [ -n "$need" ]; then
   apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null
 fi
 dotnet restore PrineRa.slnx -v q >/dev/null
+# MariaDB with database/ loaded, then the SQL Server stand-in on 127.0.0.1:1433.
+bash database/start.sh >/dev/null && bash stubs/SqlServer/start.sh >/dev/null || { echo "the database or its stand-in did not start"; exit 1; }

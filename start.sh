@@ -3,6 +3,7 @@
 # (under $DISPLAY, or under Xvfb when there is no display).
 set -uo pipefail
 cd "$(dirname "$0")"
+export PRINERA_DB_KEEP=1
 . ./setup.sh
 [ -f src/bin/Debug/net48/PrineRa.exe ] || dotnet build src/PrineRa.vbproj -nologo -v q
 mkdir -p run && cp Config.txt 'run/D:\Sistema\MELDETRO\Config.txt' && cd run

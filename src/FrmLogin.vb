@@ -76,7 +76,7 @@ Public Class FrmLogin
     Private Sub CmdCancelar_Click(sender As Object, e As EventArgs) Handles CmdCancelar.Click
         If Splash1.Visible Then
             Splash1.Close()
-            MDIParent.Close()
+            MDIPrincipal.Close()
             Me.Close()
         Else
 

@@ -103,7 +103,7 @@ Public Class clsBd
             End If
 
             If UCase(xarea) <> "TODOS" Then
-                MDIParent.VentasToolStripMenuItem.Enabled = False
+                MDIPrincipal.VentasToolStripMenuItem.Enabled = False
             End If
 
 

@@ -16,7 +16,7 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.PrineRa.MDIParent
+            Me.MainForm = Global.PrineRa.MDIPrincipal
         End Sub
     End Class
 End Namespace

@@ -1,4 +1,4 @@
-Public Class MDIParent
+Public Class MDIPrincipal
     Private Sub AbrirFormulario(frm As Form)
         ' Only one child screen at a time; cleared forms are removed but not disposed.
         PanelContenedor.Controls.Clear()
@@ -41,8 +41,18 @@ Public Class MDIParent
 
     Private Sub MDIParent_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CargarMenu()
+    End Sub
+
+    ''' <summary>
+    ''' The login runs once the main window is up. Mono ignores a Close while another form is modal,
+    ''' so the login's Close of the splash, and its Cancel's Close of this window (no user), are
+    ''' repeated here once the login is no longer modal.
+    ''' </summary>
+    Private Sub MDIPrincipal_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         Splash1.Show()
         FrmLogin.ShowDialog()
+        Splash1.Close()
+        If xus_id = 0 Then Close()
     End Sub
 
     ''' <summary>

@@ -1,0 +1,68 @@
+' The program's start: main window, splash and login (FrmLogin, clsBd.ValidaUser), tax parameters.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class InicioTests
+
+    <Fact>
+    Public Sub CancelarTerminaElPrograma()
+        Dim principal = Arrancar(Sub(login) login.CmdCancelar.PerformClick())
+        Assert.True(principal.IsDisposed)
+        Assert.False(Application.OpenForms.OfType(Of PrineRa.Splash1)().Any(Function(f) f.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub UsuarioValidoEntraConLosParametrosTributarios()
+        Dim textos As List(Of String) = Nothing
+        Dim principal As PrineRa.MDIPrincipal = Nothing
+        textos = Mensajes(Sub() principal = Arrancar(Sub(login)
+                                                        LlenarLogin(login, "admin", "admin")
+                                                        login.btnAceptar.PerformClick()
+                                                    End Sub))
+        Try
+            Assert.Empty(textos)
+            Assert.True(principal.Visible)
+            Assert.False(Application.OpenForms.OfType(Of PrineRa.Splash1)().Any(Function(f) f.Visible))
+            Assert.Equal(1, PrineRa.modgen.xus_id)
+            Assert.Equal("TODOS", PrineRa.modgen.xarea)
+            Assert.Equal("0000", PrineRa.modgen.codEstab)
+            Assert.True(principal.VentasToolStripMenuItem.Enabled)
+            Assert.Equal(18D, PrineRa.ClsParametrosTrib.IGV)
+            Assert.Equal(3D, PrineRa.ClsParametrosTrib.Retencion)
+            Assert.Equal(15D, PrineRa.ClsParametrosTrib.Detraccion)
+        Finally
+            principal.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ClaveErradaNoEntra()
+        Dim principal As PrineRa.MDIPrincipal = Nothing
+        Dim textos = Mensajes(Sub() principal = Arrancar(Sub(login)
+                                                            LlenarLogin(login, "admin", "otra")
+                                                            login.btnAceptar.PerformClick()
+                                                            login.CmdCancelar.PerformClick()
+                                                        End Sub))
+        Assert.Equal({"Error en Datos de session"}, textos)
+        Assert.Equal(0, PrineRa.modgen.xus_id)
+        Assert.True(principal.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub TerminalQueNoEstaEnSeries()
+        Preparar()
+        Dim textos As List(Of String)
+        Try
+            EscribirConfig("CAJA99|F001|B001|999|FP01|BP01|x")
+            textos = Mensajes(Sub() Arrancar(Sub(login)
+                                                 LlenarLogin(login, "admin", "admin")
+                                                 login.btnAceptar.PerformClick()
+                                                 login.CmdCancelar.PerformClick()
+                                             End Sub))
+        Finally
+            Programa.EscribirConfig(IO.File.ReadAllText("../../../../../Config.txt"))
+        End Try
+        Assert.Equal({"Hay problemas de configuracion de correlativo"}, textos)
+        Assert.Equal(0, PrineRa.modgen.xus_id)
+    End Sub
+
+End Class
