@@ -8,3 +8,6 @@ fi
 dotnet restore PrineRa.slnx -v q >/dev/null
 # MariaDB with database/ loaded, then the SQL Server stand-in on 127.0.0.1:1433.
 bash database/start.sh >/dev/null && bash stubs/SqlServer/start.sh >/dev/null || { echo "the database or its stand-in did not start"; exit 1; }
+# The electronic-invoicing and RUC-lookup stand-in on 127.0.0.1:8095 (http) and :8096 (https).
+export EFACT_LOG=${EFACT_LOG:-/tmp/efacturacion.log}
+bash stubs/EFacturacion/start.sh >/dev/null || { echo "the e-invoicing stand-in did not start"; exit 1; }

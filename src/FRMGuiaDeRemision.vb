@@ -16,8 +16,8 @@ Public Class FRMGuiaDeRemision
     Dim cls As New clsBd
     Dim xnew As Boolean
     Dim SerieGuia As String
-    Dim ruta = "https://api.pse.pe/api/v1/YOUR_ROUTE_ID"
-    Dim token = "YOUR_API_TOKEN"
+    Dim ruta = My.Settings.PseRuta
+    Dim token = My.Settings.PseToken
     Private Sub FRMGuiaDeRemision_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         xnew = False

@@ -80,10 +80,10 @@ Partial Public Class FRMRegistroVentas
     ''' This has no As clause, so it is Object and every use of it is late bound. It compiles only
     ''' with Option Strict Off.
     ''' </summary>
-    Dim ruta
+    Dim ruta = My.Settings.PseRuta
 
     ''' <summary>
     ''' Like ruta, this is an untyped Object. Members called on it are resolved only at run time.
     ''' </summary>
-    Dim token
+    Dim token = My.Settings.PseToken
 End Class

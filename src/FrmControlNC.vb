@@ -11,8 +11,8 @@ Imports Newtonsoft.Json.Linq
 ''' </summary>
 Public Class FrmControlNC
     Private cls As clsBd = New clsBd()
-    Private rutaApi As String = "https://api.pse.pe/api/v1/YOUR_ROUTE_ID"
-    Private token As String = "YOUR_API_TOKEN"
+    Private rutaApi As String = My.Settings.PseRuta
+    Private token As String = My.Settings.PseToken
 
     Private ReadOnly AzulOscuro As Color = Color.FromArgb(25, 65, 115)
     Private ReadOnly Azul As Color = Color.FromArgb(35, 85, 145)

@@ -11,8 +11,8 @@ Imports Microsoft.Reporting.WinForms
 
 Public Class FrmFacturacionSUNAT
     Dim cls As New claseBD
-    Dim rutaApi As String = "https://api.pse.pe/api/v1/YOUR_ACCOUNT_ID"
-    Dim token As String = "YOUR_API_TOKEN"
+    Dim rutaApi As String = My.Settings.PseRuta
+    Dim token As String = My.Settings.PseToken
 
     Private Sub btnconsultar_Click(sender As Object, e As EventArgs) Handles btnconsultar.Click
         Dim codigo, FechaIni, FechaFin As String

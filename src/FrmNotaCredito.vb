@@ -9,8 +9,8 @@ Imports System.Text
 
 Public Class FrmNotaCredito
     Dim Ctrl As New claseBD
-    Dim rutaApi As String = "https://api.pse.pe/api/v1/YOUR_API_ID"
-    Dim token As String = "YOUR_API_TOKEN"
+    Dim rutaApi As String = My.Settings.PseRuta
+    Dim token As String = My.Settings.PseToken
 
     Private Sub btnconsultar_Click(sender As Object, e As EventArgs) Handles btnconsultar.Click
 
@@ -226,7 +226,7 @@ Public Class FrmNotaCredito
         )
 
         Try
-            Dim myUri As New Uri("https://www.escondatagate.net/wsParser_2_1/rest/parserWS")
+            Dim myUri As New Uri(My.Settings.OseParserRuta)
             Dim request As String = o.ToString()
             ' Anything other than https sends nothing and returns an empty string.
             If myUri.Scheme = Uri.UriSchemeHttps Then

@@ -23,8 +23,8 @@ Partial Public Class FrmRegistroVentaNew
     Dim ListaClientes As New List(Of ClsCliente)
     Dim FormularioCargado As Boolean = False
 
-    Dim ruta = "https://api.pse.pe/api/v1/YOUR_API_KEY"
-    Dim token = "YOUR_API_TOKEN"
+    Dim ruta = My.Settings.PseRuta
+    Dim token = My.Settings.PseToken
 
     Public Sub New()
         ' Esta llamada es exigida por el diseñador.

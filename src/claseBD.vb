@@ -540,8 +540,8 @@ Public Class claseBD
     Function consultaRUCNubefact(ByVal ruc) As DataTable
 
         Dim rpta As String = ""
-        Dim rutaApi = "https://ruc.com.pe/api/v1/ruc"
-        Dim Token = "YOUR_API_TOKEN"
+        Dim rutaApi = My.Settings.RucRuta
+        Dim Token = My.Settings.RucToken
 
         ' Creamos la tabla para almacenar las respuestas
         Dim dtSunat As New DataTable

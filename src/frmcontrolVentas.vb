@@ -6,8 +6,8 @@ Partial Public Class frmcontrolVentas
 
     Dim ven_id As Int64
     Dim estadoVenta As String
-    Dim rutaApi As String = "https://api.pse.pe/api/v1/YOUR_API_ID"
-    Dim token As String = "YOUR_API_TOKEN"
+    Dim rutaApi As String = My.Settings.PseRuta
+    Dim token As String = My.Settings.PseToken
 
     Private Sub btnverventas_Click(sender As Object, e As EventArgs) Handles btnverventas.Click
         Dim fecinicio, xsqlcad As String

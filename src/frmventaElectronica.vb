@@ -9,8 +9,8 @@ Imports System.Collections.Generic
 Imports System.Data.SqlClient
 Imports System.Web.Script.Serialization
 Public Class FrmventaElectronica
-    Dim ruta = "https://api.pse.pe/api/v1/<RUTA_ID>"
-    Dim token = "<TOKEN_API>"
+    Dim ruta = My.Settings.PseRuta
+    Dim token = My.Settings.PseToken
     Dim ctrl As New claseBD
     Dim clasegen As New clsBd
     Dim TR As Integer
@@ -891,7 +891,7 @@ Public Class FrmventaElectronica
                         'generamos el QR de barras
                         Dim Usuario As String = "<USUARIO_OSE>"
                         Dim Contraseña As String = "<CLAVE_OSE>"
-                        Dim UrlQr As String = "https://www.escondatagate.net/wsBackend/clients/getPdfQRCode"
+                        Dim UrlQr As String = My.Settings.OseBackendRuta & "getPdfQRCode"
                         Dim tipo_comprobante As String = "01"
 
                         tipo_comprobante = serie.Substring(0, 1)
@@ -904,7 +904,7 @@ Public Class FrmventaElectronica
                         ctrl.CodigoQR(Usuario, Contraseña, UrlQr, tipo_comprobante, serie, numdoc, PicQR)
 
                         'TRAER EL HASH
-                        Dim Url As String = "https://www.escondatagate.net/wsBackend/clients/getHashCode"
+                        Dim Url As String = My.Settings.OseBackendRuta & "getHashCode"
                         lblhash.Text = ctrl.CodigoHash(Usuario, Contraseña, Url, tipo_comprobante, serie, numdoc)
                         If lblhash.Text.Substring(0, 5) = "ERROR" Then
                             MsgBox("Problemas en la generacion de Codigo Hash :" & lblhash.Text)
@@ -912,7 +912,7 @@ Public Class FrmventaElectronica
                         End If
 
                         'traer el enlace del PDF
-                        Url = "https://www.escondatagate.net/wsBackend/clients/getPdfURL"
+                        Url = My.Settings.OseBackendRuta & "getPdfURL"
                         lblPDF.Text = ctrl.urlPDF(Usuario, Contraseña, Url, tipo_comprobante, serie, numdoc)
                         'pagado en efectivo creando ya el voucher.
                         consulta = "'" & fecha & "'," & ven_id & "," & Monto & "," & epag_id & ",'" & TipoPago & "','1','" & xus_id & "'"
@@ -1188,7 +1188,7 @@ Public Class FrmventaElectronica
 
         Try
 
-            Dim requestUri As Uri = New Uri("https://www.escondatagate.net/wsParser_2_1/rest/parserWS")
+            Dim requestUri As Uri = New Uri(My.Settings.OseParserRuta)
             Dim postData As String = jsonEnvioZipFile.ToString()
             If requestUri.Scheme = Uri.UriSchemeHttps Then
                 Dim httpRequest = DirectCast(HttpWebRequest.Create(requestUri), HttpWebRequest)

@@ -1,7 +1,7 @@
 Namespace IntegracionVisualBasic3
 Public Module NubeFact
-    Dim ruta = "https://demo.nubefact.com/api/v1/YOUR-ROUTE-ID"
-    Dim token = "YOUR_API_TOKEN"
+    Dim ruta = System.Configuration.ConfigurationManager.AppSettings("PseRuta")
+    Dim token = System.Configuration.ConfigurationManager.AppSettings("PseToken")
 
     Sub Main()
         Dim stRead As New System.IO.StreamReader("TXT_ENVIO.txt")

@@ -62,6 +62,60 @@ Namespace My
                 Return CType(Me("BDQUANELIAConnectionString"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8095/api/v1/prinera")>  _
+        Public ReadOnly Property PseRuta() As String
+            Get
+                Return CType(Me("PseRuta"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("prinera")>  _
+        Public ReadOnly Property PseToken() As String
+            Get
+                Return CType(Me("PseToken"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://127.0.0.1:8096/wsParser_2_1/rest/parserWS")>  _
+        Public ReadOnly Property OseParserRuta() As String
+            Get
+                Return CType(Me("OseParserRuta"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://127.0.0.1:8096/wsBackend/clients/")>  _
+        Public ReadOnly Property OseBackendRuta() As String
+            Get
+                Return CType(Me("OseBackendRuta"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://127.0.0.1:8096/api/v1/ruc")>  _
+        Public ReadOnly Property RucRuta() As String
+            Get
+                Return CType(Me("RucRuta"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("prinera")>  _
+        Public ReadOnly Property RucToken() As String
+            Get
+                Return CType(Me("RucToken"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
