@@ -117,7 +117,7 @@ CREATE TABLE TipoInventario (
 
 -- Customers: cli_id 1 is the walk-in customer.
 CREATE TABLE Clientes (
-  cli_id INT NOT NULL PRIMARY KEY,
+  cli_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   cli_nombre VARCHAR(150) NOT NULL,
   cli_doc VARCHAR(15) NOT NULL DEFAULT '',
   cli_direccion VARCHAR(200) NULL,
