@@ -23,6 +23,8 @@ Public Class frmcajas
     End Sub
 
     Private Sub DataGridCajas_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridCajas.SelectionChanged
+        ' Mono raises SelectionChanged while a grid is bound again, before it has a current cell.
+        If DataGridCajas.CurrentCell Is Nothing Then Exit Sub
         ' The "0" prefix makes an empty cell read as 0, and "12" becomes "012", which Val reads as
         ' 12.
         txtid.Text = Val("" & 0 & DataGridCajas.Item(0, DataGridCajas.CurrentCell.RowIndex).Value.ToString())
@@ -228,6 +230,7 @@ Public Class frmcajas
     End Sub
 
     Private Sub DgvClases_SelectionChanged(sender As Object, e As EventArgs) Handles DgvClases.SelectionChanged
+        If DgvClases.CurrentCell Is Nothing Then Exit Sub
         ' Same "0" prefix as in the cash grid, so an empty id cell reads as 0.
         TxtIdClas.Text = Val("" & 0 & DgvClases.Item(0, DgvClases.CurrentCell.RowIndex).Value.ToString())
         TxtDesClas.Text = DgvClases.Item(1, DgvClases.CurrentCell.RowIndex).Value.ToString & ""

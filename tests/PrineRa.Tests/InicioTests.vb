@@ -65,4 +65,28 @@ Public Class InicioTests
         Assert.Equal(0, PrineRa.modgen.xus_id)
     End Sub
 
+    <Fact>
+    Public Sub ElMenuAbreCadaPantalla()
+        Dim principal = Arrancar(Sub(login)
+                                     LlenarLogin(login, "admin", "admin")
+                                     login.btnAceptar.PerformClick()
+                                 End Sub)
+        Try
+            Dim menus = {principal.VentasToolStripMenuItem, principal.AlmacenToolStripMenuItem, principal.CajaToolStripMenuItem, principal.UsuariosToolStripMenuItem}
+            Dim opciones = menus.SelectMany(Function(m) m.DropDownItems.Cast(Of ToolStripItem)()).ToList()
+            Assert.Equal(24, opciones.Count)
+            For Each opcion In opciones
+                Dim antes = Application.OpenForms.Cast(Of Form)().ToList()
+                Dim textos = Mensajes(Sub() opcion.PerformClick())
+                Assert.True(textos.Count = 0, opcion.Text & ": " & String.Join(" / ", textos))
+                Dim abierta = Application.OpenForms.Cast(Of Form)().Except(antes).FirstOrDefault()
+                If abierta Is Nothing Then abierta = principal.PanelContenedor.Controls.OfType(Of Form)().FirstOrDefault()
+                Assert.True(abierta IsNot Nothing AndAlso abierta.Visible, opcion.Text)
+                abierta.Dispose()
+            Next
+        Finally
+            principal.Dispose()
+        End Try
+    End Sub
+
 End Class
