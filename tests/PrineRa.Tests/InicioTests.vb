@@ -59,7 +59,7 @@ Public Class InicioTests
                                                  login.CmdCancelar.PerformClick()
                                              End Sub))
         Finally
-            Programa.EscribirConfig(IO.File.ReadAllText("../../../../../Config.txt"))
+            RestaurarConfig()
         End Try
         Assert.Equal({"Hay problemas de configuracion de correlativo"}, textos)
         Assert.Equal(0, PrineRa.modgen.xus_id)

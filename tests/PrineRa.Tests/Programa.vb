@@ -18,6 +18,11 @@ Friend Module Programa
         For Each nombre As String In {"BDASYSACConnectionString", "BDQUANELIAConnectionString"}
             PrineRa.My.MySettings.Default(nombre) = ConfigurationManager.ConnectionStrings("PrineRa.My.MySettings." & nombre).ConnectionString
         Next
+        RestaurarConfig()
+    End Sub
+
+    ''' <summary>Writes the repository's Config.txt where the login reads it.</summary>
+    Sub RestaurarConfig()
         EscribirConfig(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../Config.txt")))
     End Sub
 
