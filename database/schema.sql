@@ -319,7 +319,11 @@ CREATE TABLE COMPRAS (
   Oc_Ped_id INT NULL,
   Oc_estadopago VARCHAR(20) NULL,
   oc_formapago VARCHAR(20) NULL,
-  oc_motivo VARCHAR(200) NULL
+  oc_motivo VARCHAR(200) NULL,
+  oc_fecha DATETIME NULL,
+  oc_prov_id INT NULL,
+  oc_moneda VARCHAR(10) NULL,
+  oc_usuario VARCHAR(50) NULL
 );
 
 -- Cash module: boxes, cost centres, document types, income/expense types and classes.
@@ -543,6 +547,1332 @@ BEGIN
     AND v.ven_fecha >= p_FechaIni AND v.ven_fecha < p_FechaFin + INTERVAL 1 DAY
     AND (p_EstadoSunat IS NULL OR IFNULL(v.ven_estadoSUNAT, '') = p_EstadoSunat)
   ORDER BY v.ven_fecha, v.ven_id;
+END//
+
+DELIMITER ;
+
+-- Customers and their branches: the procedures of the client screens (frmClientes, FrmBucarcliente,
+-- FRMRegistroCliente, frmClisede) and of the quotation and corporate-sale screens that list clients.
+DELIMITER //
+
+-- FrmRegistroVentaNew: active clients for the name autocomplete.
+DROP PROCEDURE IF EXISTS spClientes_ListarAuto//
+CREATE PROCEDURE spClientes_ListarAuto()
+BEGIN
+  SELECT cli_id AS ClienteID, cli_nombre AS Cliente, cli_doc AS Ruc_Dni, IFNULL(cli_direccion, '') AS Direccion,
+         IFNULL(cli_telefono, '') AS Telefono
+  FROM Clientes WHERE cli_estado = 'Activo' ORDER BY cli_nombre;
+END//
+
+-- frmClientes and FrmBucarcliente: clients whose name or RUC/DNI contains the text.
+DROP PROCEDURE IF EXISTS sp_Clientes_Buscar//
+CREATE PROCEDURE sp_Clientes_Buscar(p_Texto VARCHAR(150))
+BEGIN
+  SELECT cli_id AS Cli_id, cli_nombre AS Cliente, cli_doc AS Ruc_Dni, IFNULL(cli_direccion, '') AS Direccion,
+         IFNULL(Cli_contacto, '') AS Contacto, IFNULL(cli_telefono, '') AS Telefono,
+         IFNULL(cli_correo, '') AS Correo, cli_estado AS Estado
+  FROM Clientes
+  WHERE cli_nombre LIKE CONCAT('%', IFNULL(p_Texto, ''), '%') OR cli_doc LIKE CONCAT('%', IFNULL(p_Texto, ''), '%')
+  ORDER BY cli_nombre;
+END//
+
+-- frmClientes (new client) and FRMRegistroCliente.
+DROP PROCEDURE IF EXISTS sp_Clientes_Insert//
+CREATE PROCEDURE sp_Clientes_Insert(p_Nombre VARCHAR(150), p_Doc VARCHAR(15), p_Direccion VARCHAR(200),
+  p_Contacto VARCHAR(100), p_Telefono VARCHAR(30), p_Correo VARCHAR(100), p_Estado VARCHAR(20))
+  INSERT INTO Clientes (cli_nombre, cli_doc, cli_direccion, Cli_contacto, cli_telefono, cli_correo, cli_estado)
+  VALUES (p_Nombre, p_Doc, p_Direccion, p_Contacto, p_Telefono, p_Correo, p_Estado)//
+
+DROP PROCEDURE IF EXISTS sp_Clientes_Update//
+CREATE PROCEDURE sp_Clientes_Update(p_Cli_id INT, p_Nombre VARCHAR(150), p_Doc VARCHAR(15), p_Direccion VARCHAR(200),
+  p_Contacto VARCHAR(100), p_Telefono VARCHAR(30), p_Correo VARCHAR(100), p_Estado VARCHAR(20))
+  UPDATE Clientes SET cli_nombre = p_Nombre, cli_doc = p_Doc, cli_direccion = p_Direccion, Cli_contacto = p_Contacto,
+         cli_telefono = p_Telefono, cli_correo = p_Correo, cli_estado = p_Estado
+  WHERE cli_id = p_Cli_id//
+
+-- FrmCotizacionNew: a client's active branches (col 0 = value, col 1 = display).
+DROP PROCEDURE IF EXISTS sp_ClienteSede_Listar//
+CREATE PROCEDURE sp_ClienteSede_Listar(p_Cli_id INT)
+BEGIN
+  SELECT clised_id AS SedeID, clised_nombre AS Sede, IFNULL(Clised_direccion, 'Sin Direccion') AS DireccionSede
+  FROM ClienteSede WHERE clised_cli_id = p_Cli_id AND clised_estado = 'Activo' ORDER BY clised_nombre;
+END//
+
+-- frmClisede: sp_ClienteSede_Insert cli_id,'sede','dir','contacto','telf','correo','estado'; Update takes clised_id first.
+DROP PROCEDURE IF EXISTS sp_ClienteSede_Insert//
+CREATE PROCEDURE sp_ClienteSede_Insert(p_cli_id INT, p_sede VARCHAR(100), p_direccion VARCHAR(200),
+  p_contacto VARCHAR(100), p_telefono VARCHAR(30), p_correo VARCHAR(100), p_estado VARCHAR(20))
+  INSERT INTO ClienteSede (clised_cli_id, clised_nombre, Clised_direccion, clised_contacto, clised_telefono,
+                           clised_correo, clised_estado)
+  VALUES (p_cli_id, p_sede, p_direccion, p_contacto, p_telefono, p_correo, p_estado)//
+
+DROP PROCEDURE IF EXISTS sp_ClienteSede_Update//
+CREATE PROCEDURE sp_ClienteSede_Update(p_clised_id INT, p_cli_id INT, p_sede VARCHAR(100), p_direccion VARCHAR(200),
+  p_contacto VARCHAR(100), p_telefono VARCHAR(30), p_correo VARCHAR(100), p_estado VARCHAR(20))
+  UPDATE ClienteSede SET clised_cli_id = p_cli_id, clised_nombre = p_sede, Clised_direccion = p_direccion,
+         clised_contacto = p_contacto, clised_telefono = p_telefono, clised_correo = p_correo, clised_estado = p_estado
+  WHERE clised_id = p_clised_id//
+
+DELIMITER ;
+
+-- Article objects for FRMBuscarArticulo, FrmBuscarArticuloNew, FrmCotizacionNew / FrmRegistroVentaNew (stock),
+-- FRMModeloBuses and the Load of FRMRegistroUnidades. Articulos, V_Articulos, Marcas, UnidadMedida are in schema.sql.
+
+-- Active articles with their prices and stock, in the lower-case names the search grids bind.
+CREATE OR REPLACE VIEW V_ArticuloSaldos AS
+SELECT art_id, Codigo AS codigo, Articulo AS articulo, PrecioCompra AS preciocompra, PrecioVenta AS precioventa,
+       PrecioVentaMayor AS precioventamayor, StockReal AS stockreal, Presentacion AS presentacion, Estado AS estado,
+       PrecioDist, Marca
+FROM V_Articulos;
+
+-- Stock of one article (all warehouses: the callers always pass a NULL warehouse).
+DROP PROCEDURE IF EXISTS spArticulo_Stock;
+DELIMITER //
+CREATE PROCEDURE spArticulo_Stock(p_ArticuloID INT, p_almacenID INT)
+BEGIN
+  SELECT IFNULL((SELECT art_stock FROM Articulos WHERE art_id = p_ArticuloID), 0) AS Stock;
+END//
+DELIMITER ;
+
+CREATE TABLE IF NOT EXISTS ModeloBus (
+  mod_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  mod_nombre VARCHAR(100) NOT NULL
+);
+
+-- Units (FRMRegistroUnidades; sp_vehiculo_insert passes its 18 values in this order).
+CREATE TABLE IF NOT EXISTS Vehiculos (
+  vehi_id INT NOT NULL PRIMARY KEY,
+  vehi_fecha DATETIME NULL,
+  vehi_nro VARCHAR(20) NOT NULL DEFAULT '',
+  vehi_placa VARCHAR(15) NOT NULL DEFAULT '',
+  vehi_mar_id INT NULL,
+  vehi_mod_id INT NULL,
+  vehi_chasis VARCHAR(50) NOT NULL DEFAULT '',
+  vehi_motor VARCHAR(50) NOT NULL DEFAULT '',
+  vehi_anio INT NOT NULL DEFAULT 0,
+  vehi_color VARCHAR(50) NOT NULL DEFAULT '',
+  vehi_asientos DECIMAL(10,2) NOT NULL DEFAULT 0,
+  vehi_pax DECIMAL(10,2) NOT NULL DEFAULT 0,
+  vehi_TipoServicio VARCHAR(50) NOT NULL DEFAULT '',
+  vehi_observacion VARCHAR(200) NOT NULL DEFAULT '',
+  vehi_galonaje DECIMAL(10,2) NOT NULL DEFAULT 0,
+  vehi_tanqueo DECIMAL(10,2) NOT NULL DEFAULT 0,
+  vehi_gps VARCHAR(50) NOT NULL DEFAULT '',
+  vehi_estado VARCHAR(20) NOT NULL DEFAULT 'Activo'
+);
+
+-- Quotations: the legacy screens (frmCotizacion, FrmNuevacotizacion: ven_* columns, app ids) and the
+-- corporate quotation (FrmCotizacionNew: spCotizar_*, spDTCotizar_*) share Cotizacion and DTCotizacion,
+-- so a line's dtcoti_coti_id and V_DTCotizacion.Doc_id are the quotation's ven_id in both.
+
+-- Sale conditions offered on a quotation (FrmCondionespago, the GrupoCondi panel of frmCotizacion).
+CREATE TABLE IF NOT EXISTS CondicionesVenta (
+  cond_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  cond_nombre VARCHAR(300) NOT NULL,
+  cond_estado VARCHAR(20) NOT NULL DEFAULT 'Activo'
+);
+
+-- Quotation header. Legacy rows get ven_id from the program (top 1 ... desc + 1), corporate ones from
+-- spCotizar_Insert. ven_estcoti_id is the corporate quotation's state (2 venta registrada, 3 cotización,
+-- 4 aprobada, 6 anulada, 7 rechazada; FrmCotizacionNew.EstadoCotizacion) and NULL on legacy rows,
+-- whose state is ven_est_id (Estado).
+CREATE TABLE IF NOT EXISTS Cotizacion (
+  ven_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  Ven_Fecha DATETIME NOT NULL,
+  Ven_Observa VARCHAR(1000) NULL,
+  ven_coti_id INT NULL,
+  ven_doc_id INT NULL,
+  ven_serie VARCHAR(10) NOT NULL DEFAULT '',
+  ven_numdoc VARCHAR(20) NOT NULL DEFAULT '',
+  ven_cli_id INT NOT NULL,
+  Ven_monto DECIMAL(18,2) NOT NULL DEFAULT 0,
+  ven_us_id INT NULL,
+  ven_estcompra INT NULL,
+  ven_cpago_id INT NULL,
+  ven_epag_id INT NULL,
+  ven_est_id INT NULL,
+  ven_incigv BIT NOT NULL DEFAULT 1,
+  ven_NroGuia VARCHAR(30) NULL,
+  ven_FechaVcto DATETIME NULL,
+  ven_clisede_id INT NULL,
+  ven_loc_id INT NULL,
+  ven_vendedor_id INT NULL,        -- T_EMPLEADOS (spVendedor)
+  ven_moneda VARCHAR(3) NULL,      -- 'PEN' / 'USD'
+  ven_validez INT NULL,            -- days
+  ven_condiciones VARCHAR(2000) NULL,
+  ven_subtotal DECIMAL(18,2) NULL,
+  ven_igv DECIMAL(18,2) NULL,
+  ven_estcoti_id INT NULL
+);
+
+-- Quotation lines. Legacy lines: id, quotation, article, quantity, IGV-inclusive price, note
+-- (sp_DTCotiza_insert); corporate lines also keep item number and the amounts of ClsCalculos.
+CREATE TABLE IF NOT EXISTS DTCotizacion (
+  dtcoti_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  dtcoti_coti_id INT NOT NULL,
+  dtcoti_item INT NULL,
+  dtcoti_art_id INT NOT NULL,
+  dtcoti_cantidad DECIMAL(18,3) NOT NULL DEFAULT 0,
+  dtcoti_precio DECIMAL(18,4) NOT NULL DEFAULT 0,
+  dtcoti_descuento DECIMAL(18,2) NULL,
+  dtcoti_valorunitario DECIMAL(18,4) NULL,
+  dtcoti_subtotal DECIMAL(18,2) NULL,
+  dtcoti_igv DECIMAL(18,2) NULL,
+  dtcoti_total DECIMAL(18,2) NULL,
+  dtcoti_observa VARCHAR(500) NULL,
+  dtcoti_factor DECIMAL(18,4) NULL,
+  dtcoti_costounitario DECIMAL(18,4) NULL,
+  dtcoti_costototal DECIMAL(18,2) NULL,
+  KEY (dtcoti_coti_id)
+);
+
+-- Lines of a quotation (Doc_id) for the screens and the typed DataSetCotiza (frmRepcotizacion).
+-- Legacy lines have only the IGV-inclusive price; the amounts without IGV come from the IGV rate.
+CREATE OR REPLACE VIEW V_DTCotizacion AS
+SELECT d.dtcoti_id, a.art_nombre AS Articulo, d.dtcoti_cantidad AS Cantidad, d.dtcoti_precio AS Precio,
+       IFNULL(d.dtcoti_total, ROUND(d.dtcoti_cantidad * d.dtcoti_precio, 2)) AS Importe, d.dtcoti_art_id AS Art_id,
+       IFNULL(d.dtcoti_valorunitario, d.dtcoti_precio / t.factor) AS PreciosinIgv,
+       IFNULL(d.dtcoti_subtotal, d.dtcoti_cantidad * d.dtcoti_precio / t.factor) AS subtotal,
+       d.dtcoti_coti_id AS Doc_id, IFNULL(p.pres_nombre, '') AS Presentacion, c.ven_incigv AS incigv,
+       IFNULL(ROUND(d.dtcoti_total / d.dtcoti_cantidad, 2), d.dtcoti_precio) AS precioigv,
+       IFNULL(d.dtcoti_observa, '') AS Observaitem, a.art_foto AS Foto
+FROM DTCotizacion d
+JOIN Cotizacion c ON c.ven_id = d.dtcoti_coti_id
+JOIN Articulos a ON a.art_id = d.dtcoti_art_id
+LEFT JOIN Presentacion p ON p.pres_id = a.art_pres_id
+CROSS JOIN (SELECT IFNULL(MAX(1 + partrib_tasa / 100), 1.18) AS factor FROM ParametroTributario WHERE partrib_nombre = 'IGV') t;
+
+-- The seller's signature on the printed quotation (frmRepcotizacion reads NombreCompleto, Cargo,
+-- correo, Telefono by usuario).
+CREATE OR REPLACE VIEW V_Usuarios AS
+SELECT u.us_id, u.us_usuario AS usuario,
+       IFNULL(CONCAT_WS(' ', e.emp_nombres, e.emp_appaterno, e.emp_apmaterno), u.us_usuario) AS NombreCompleto,
+       IFNULL(e.emp_cargo, '') AS Cargo, IFNULL(e.emp_correo, '') AS correo, IFNULL(e.emp_telefono, '') AS Telefono
+FROM Usuarios u
+LEFT JOIN T_EMPLEADOS e ON e.emp_id = u.us_emp_id;
+
+
+DELIMITER //
+
+-- Payment terms for the combos (LlenarCBO2: value column 0, text column 1). 1 = Contado.
+DROP PROCEDURE IF EXISTS spCondicionPago//
+CREATE PROCEDURE spCondicionPago()
+BEGIN
+  SELECT cpag_id AS CondPagoID, cpag_nombre AS CondicionPago FROM CondicionPago ORDER BY cpag_id;
+END//
+
+-- Sellers: the active employees.
+DROP PROCEDURE IF EXISTS spVendedor//
+CREATE PROCEDURE spVendedor()
+BEGIN
+  SELECT emp_id AS VendedorID, CONCAT_WS(' ', emp_nombres, emp_appaterno, emp_apmaterno) AS Vendedor
+  FROM T_EMPLEADOS WHERE emp_estado = 'Activo' ORDER BY 2;
+END//
+
+-- New corporate quotation in state 3 (cotización), numbered COT-0000001, COT-0000002...
+DROP PROCEDURE IF EXISTS spCotizar_Insert//
+CREATE PROCEDURE spCotizar_Insert(p_coti_fecha DATE, p_coti_cli_id INT, p_coti_clisede_id INT, p_coti_ven_id INT,
+  p_coti_cpago_id INT, p_coti_moneda VARCHAR(3), p_coti_incigv BIT, p_coti_validez INT, p_coti_fechavcto DATE,
+  p_coti_condiciones VARCHAR(2000), p_coti_observa VARCHAR(1000), p_coti_subtotal DECIMAL(18,2),
+  p_coti_igv DECIMAL(18,2), p_coti_total DECIMAL(18,2), p_coti_us_id INT)
+BEGIN
+  DECLARE v_num VARCHAR(20);
+  SELECT LPAD(IFNULL(MAX(CAST(ven_numdoc AS UNSIGNED)), 0) + 1, 7, '0') INTO v_num FROM Cotizacion WHERE ven_serie = 'COT';
+  INSERT INTO Cotizacion (Ven_Fecha, ven_serie, ven_numdoc, ven_cli_id, ven_clisede_id, ven_vendedor_id, ven_cpago_id,
+         ven_moneda, ven_incigv, ven_validez, ven_FechaVcto, ven_condiciones, Ven_Observa, ven_subtotal, ven_igv,
+         Ven_monto, ven_us_id, ven_estcoti_id)
+  VALUES (p_coti_fecha, 'COT', v_num, p_coti_cli_id, p_coti_clisede_id, p_coti_ven_id, p_coti_cpago_id,
+         p_coti_moneda, p_coti_incigv, p_coti_validez, p_coti_fechavcto, p_coti_condiciones, p_coti_observa,
+         p_coti_subtotal, p_coti_igv, p_coti_total, p_coti_us_id, 3);
+  SELECT CAST(LAST_INSERT_ID() AS INT) AS coti_id, CONCAT('COT-', v_num) AS coti_numero;
+END//
+
+DROP PROCEDURE IF EXISTS spDTCotizar_Insert//
+CREATE PROCEDURE spDTCotizar_Insert(p_dtcoti_coti_id INT, p_dtcoti_item INT, p_dtcoti_art_id INT,
+  p_dtcoti_cantidad DECIMAL(18,3), p_dtcoti_precio DECIMAL(18,4), p_dtcoti_descuento DECIMAL(18,2),
+  p_dtcoti_valorunitario DECIMAL(18,4), p_dtcoti_subtotal DECIMAL(18,2), p_dtcoti_igv DECIMAL(18,2),
+  p_dtcoti_total DECIMAL(18,2), p_dtcoti_observa VARCHAR(500), p_dtcoti_factor DECIMAL(18,4),
+  p_dtcoti_costounitario DECIMAL(18,4), p_dtcoti_costototal DECIMAL(18,2))
+BEGIN
+  INSERT INTO DTCotizacion (dtcoti_coti_id, dtcoti_item, dtcoti_art_id, dtcoti_cantidad, dtcoti_precio, dtcoti_descuento,
+         dtcoti_valorunitario, dtcoti_subtotal, dtcoti_igv, dtcoti_total, dtcoti_observa, dtcoti_factor,
+         dtcoti_costounitario, dtcoti_costototal)
+  VALUES (p_dtcoti_coti_id, p_dtcoti_item, p_dtcoti_art_id, p_dtcoti_cantidad, p_dtcoti_precio, p_dtcoti_descuento,
+         p_dtcoti_valorunitario, p_dtcoti_subtotal, p_dtcoti_igv, p_dtcoti_total, p_dtcoti_observa, p_dtcoti_factor,
+         p_dtcoti_costounitario, p_dtcoti_costototal);
+END//
+
+DROP PROCEDURE IF EXISTS spCotizar_Update//
+CREATE PROCEDURE spCotizar_Update(p_CotizacionID BIGINT, p_Fecha DATE, p_ClienteID INT, p_ClienteSedeID INT,
+  p_VendedorID INT, p_CondicionPagoID INT, p_Moneda VARCHAR(3), p_IncluyeIGV BIT, p_Validez INT,
+  p_FechaVencimiento DATE, p_Condiciones VARCHAR(2000), p_Observacion VARCHAR(1000), p_SubTotal DECIMAL(18,2),
+  p_IGV DECIMAL(18,2), p_Total DECIMAL(18,2), p_UsuarioID INT)
+BEGIN
+  UPDATE Cotizacion SET Ven_Fecha = p_Fecha, ven_cli_id = p_ClienteID, ven_clisede_id = p_ClienteSedeID,
+         ven_vendedor_id = p_VendedorID, ven_cpago_id = p_CondicionPagoID, ven_moneda = p_Moneda,
+         ven_incigv = p_IncluyeIGV, ven_validez = p_Validez, ven_FechaVcto = p_FechaVencimiento,
+         ven_condiciones = p_Condiciones, Ven_Observa = p_Observacion, ven_subtotal = p_SubTotal,
+         ven_igv = p_IGV, Ven_monto = p_Total, ven_us_id = p_UsuarioID
+  WHERE ven_id = p_CotizacionID;
+END//
+
+DROP PROCEDURE IF EXISTS spDTCotizar_Delete//
+CREATE PROCEDURE spDTCotizar_Delete(p_CotizacionID INT)
+BEGIN
+  DELETE FROM DTCotizacion WHERE dtcoti_coti_id = p_CotizacionID;
+END//
+
+DROP PROCEDURE IF EXISTS spCotizar_Get//
+CREATE PROCEDURE spCotizar_Get(p_CotizacionID INT)
+BEGIN
+  SELECT q.ven_id AS CotizacionID, CONCAT(q.ven_serie, '-', q.ven_numdoc) AS Numero, q.Ven_Fecha AS Fecha,
+         q.ven_cli_id AS ClienteID, c.cli_nombre AS Cliente, c.cli_doc AS Ruc_Doc, q.ven_clisede_id AS SedeID,
+         q.ven_vendedor_id AS VendedorID, q.ven_moneda AS Moneda, q.ven_incigv AS IncluyeIGV,
+         q.ven_cpago_id AS CondicionPagoID, q.ven_subtotal AS SubTotal, q.ven_igv AS IGV, q.Ven_monto AS Total,
+         q.ven_FechaVcto AS FechaVencimiento, IFNULL(q.Ven_Observa, '') AS Observacion,
+         IFNULL(q.ven_condiciones, '') AS Condiciones, q.ven_estcoti_id AS EstadoID,
+         CASE q.ven_estcoti_id WHEN 2 THEN 'VENTA REGISTRADA' WHEN 3 THEN 'COTIZACIÓN' WHEN 4 THEN 'APROBADA'
+              WHEN 6 THEN 'ANULADA' WHEN 7 THEN 'RECHAZADA' END AS Estado
+  FROM Cotizacion q
+  JOIN Clientes c ON c.cli_id = q.ven_cli_id
+  WHERE q.ven_id = p_CotizacionID AND q.ven_estcoti_id IS NOT NULL;
+END//
+
+DROP PROCEDURE IF EXISTS spDTCotizar_List//
+CREATE PROCEDURE spDTCotizar_List(p_CotizacionID INT)
+BEGIN
+  SELECT d.dtcoti_item AS Item, d.dtcoti_art_id AS ArticuloID, a.art_nombre AS Articulo,
+         IFNULL(d.dtcoti_observa, '') AS Observacion, d.dtcoti_cantidad AS Cantidad, d.dtcoti_precio AS Precio,
+         d.dtcoti_total AS Total, d.dtcoti_valorunitario AS ValorUnitario, d.dtcoti_subtotal AS SubTotal,
+         d.dtcoti_igv AS IGV, d.dtcoti_factor AS Factor, d.dtcoti_descuento AS Descuento,
+         d.dtcoti_costounitario AS CostoUnitario, d.dtcoti_costototal AS CostoTotal
+  FROM DTCotizacion d
+  JOIN Articulos a ON a.art_id = d.dtcoti_art_id
+  WHERE d.dtcoti_coti_id = p_CotizacionID
+  ORDER BY d.dtcoti_item;
+END//
+
+-- FrmCotizacioncorporativa: corporate quotations of a date range; @Cliente ('' = all) matches the
+-- client's name or document.
+DROP PROCEDURE IF EXISTS spCotizar_Listar//
+CREATE PROCEDURE spCotizar_Listar(p_FechaIni DATE, p_FechaFin DATE, p_Cliente VARCHAR(150))
+BEGIN
+  SELECT q.ven_id AS CotizacionID, CONCAT(q.ven_serie, '-', q.ven_numdoc) AS Numero, q.Ven_Fecha AS Fecha,
+         c.cli_doc AS Ruc, c.cli_nombre AS Cliente, q.ven_moneda AS Moneda, q.Ven_monto AS Total,
+         CASE q.ven_estcoti_id WHEN 2 THEN 'VENTA REGISTRADA' WHEN 3 THEN 'COTIZACIÓN' WHEN 4 THEN 'APROBADA'
+              WHEN 6 THEN 'ANULADA' WHEN 7 THEN 'RECHAZADA' END AS Estado
+  FROM Cotizacion q
+  JOIN Clientes c ON c.cli_id = q.ven_cli_id
+  WHERE q.ven_estcoti_id IS NOT NULL
+    AND q.Ven_Fecha >= p_FechaIni AND q.Ven_Fecha < p_FechaFin + INTERVAL 1 DAY
+    AND (IFNULL(p_Cliente, '') = '' OR c.cli_nombre LIKE CONCAT('%', p_Cliente, '%') OR c.cli_doc LIKE CONCAT(p_Cliente, '%'))
+  ORDER BY q.Ven_Fecha DESC, q.ven_id DESC;
+END//
+
+-- State changes of a corporate quotation (FrmCotizacionNew.5).
+DROP PROCEDURE IF EXISTS spCotizar_Aprobar//
+CREATE PROCEDURE spCotizar_Aprobar(p_CotizacionID BIGINT, p_UsuarioID INT)
+BEGIN
+  UPDATE Cotizacion SET ven_estcoti_id = 4 WHERE ven_id = p_CotizacionID;
+END//
+
+DROP PROCEDURE IF EXISTS spCotizar_Desaprobar//
+CREATE PROCEDURE spCotizar_Desaprobar(p_CotizacionID BIGINT, p_UsuarioID INT)
+BEGIN
+  UPDATE Cotizacion SET ven_estcoti_id = 3 WHERE ven_id = p_CotizacionID;
+END//
+
+DROP PROCEDURE IF EXISTS spCotizar_Rechazar//
+CREATE PROCEDURE spCotizar_Rechazar(p_CotizacionID BIGINT, p_UsuarioID INT)
+BEGIN
+  UPDATE Cotizacion SET ven_estcoti_id = 7 WHERE ven_id = p_CotizacionID;
+END//
+
+DROP PROCEDURE IF EXISTS spCotizar_Anular//
+CREATE PROCEDURE spCotizar_Anular(p_CotizacionID BIGINT, p_UsuarioID INT)
+BEGIN
+  UPDATE Cotizacion SET ven_estcoti_id = 6 WHERE ven_id = p_CotizacionID;
+END//
+
+DELIMITER ;
+
+-- Sales: the corporate-sale list (FrmVentaCorporativa), opening a corporate sale (FrmRegistroVentaNew),
+-- the day list of frmcontrolVentas (V_VentasNew), annulling a sale (frmanularventa, frmcontrolVentas),
+-- and the remission guide's printed lines and its sending (RepGuiaventa, FrmEnviarGuias_GRT).
+
+-- Payment states of a sale: 1 Pendiente, 3 Cancelado Total (FRMCobranzaVenta).
+CREATE TABLE IF NOT EXISTS EstadoPago (
+  epago_id INT NOT NULL PRIMARY KEY,
+  epago_nombre VARCHAR(50) NOT NULL
+);
+
+-- Lines of a corporate sale (spDTVentas_Insert's parameters).
+CREATE TABLE IF NOT EXISTS DTVentas (
+  dtven_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  dtven_ven_id INT NOT NULL,
+  dtven_item INT NOT NULL,
+  dtven_art_id INT NOT NULL,
+  dtven_alm_id INT NULL,
+  dtven_cantidad DECIMAL(18,3) NOT NULL DEFAULT 0,
+  dtven_precio DECIMAL(18,4) NOT NULL DEFAULT 0,
+  dtven_descuento DECIMAL(18,2) NOT NULL DEFAULT 0,
+  dtven_valorunitario DECIMAL(18,4) NOT NULL DEFAULT 0,
+  dtven_subtotal DECIMAL(18,2) NOT NULL DEFAULT 0,
+  dtven_igv DECIMAL(18,2) NOT NULL DEFAULT 0,
+  dtven_total DECIMAL(18,2) NOT NULL DEFAULT 0,
+  dtven_observacion VARCHAR(200) NOT NULL DEFAULT '',
+  dtven_factor DECIMAL(18,4) NOT NULL DEFAULT 1,
+  dtven_costounitario DECIMAL(18,4) NOT NULL DEFAULT 0,
+  dtven_costototal DECIMAL(18,2) NOT NULL DEFAULT 0,
+  KEY (dtven_ven_id)
+);
+
+-- Remission guides, in the order of sp_guia_insert's 26 arguments (FRMGuiaDeRemision.vb:291-295).
+-- Guia_pesototal takes txtPesototal and Guia_bultos txtBultos.
+CREATE TABLE IF NOT EXISTS GuiaVenta (
+  Guia_id INT NOT NULL PRIMARY KEY,
+  Guia_ven_id INT NOT NULL,
+  Guia_serie VARCHAR(10) NOT NULL,
+  Guia_nro VARCHAR(20) NOT NULL DEFAULT '0',
+  Guia_fechaemision DATETIME NULL,
+  Guia_fechatraslado DATETIME NULL,
+  Guia_ptopartida VARCHAR(200) NULL,
+  Guia_ubigeo_partida INT NULL,
+  Guia_ptollegada VARCHAR(200) NULL,
+  Guia_ubigeo_llegada INT NULL,
+  Guia_vehi_id INT NULL,
+  Guia_licencia VARCHAR(30) NULL,
+  Guia_certificado VARCHAR(50) NULL,
+  Guia_mot_id INT NULL,
+  Guia_tipodocventa VARCHAR(50) NULL,
+  Guia_transportista VARCHAR(150) NULL,
+  Guia_transportistaruc VARCHAR(11) NULL,
+  Guia_observacion VARCHAR(500) NULL,
+  Guia_detalle VARCHAR(500) NULL,
+  Guia_est_id INT NULL,
+  Guia_tipodoc_id TINYINT UNSIGNED NULL,   -- TipodocIdent of the driver (SUNAT code: 1 DNI)
+  Guia_conddoc VARCHAR(15) NULL,
+  Guia_condnombres VARCHAR(100) NULL,
+  Guia_condapellidos VARCHAR(100) NULL,
+  Guia_pesototal DECIMAL(18,2) NOT NULL DEFAULT 0,
+  Guia_bultos DECIMAL(18,2) NOT NULL DEFAULT 0
+);
+
+-- Every sale with its names. frmcontrolVentas reads SELECT * by position: 0 id, 1 Fecha, 5 Monto, 7 Cliente.
+CREATE OR REPLACE VIEW V_VentasNew AS
+SELECT v.ven_id AS id, v.ven_fecha AS Fecha, IFNULL(d.doc_nombre, '') AS Documento, v.ven_serie AS Serie,
+       v.ven_numdoc AS NumDoc, v.Ven_monto AS Monto, IFNULL(c.cli_doc, '') AS Ruc, IFNULL(c.cli_nombre, '') AS Cliente,
+       IFNULL(e.est_nombre, '') AS Estado, IFNULL(ep.epago_nombre, '') AS EstadoPago,
+       IFNULL(c.cli_direccion, '') AS Direccion, IFNULL(v.ven_oc, '') AS OrdenCompra, v.ven_coti_id AS Coti_id,
+       IFNULL(cp.cpag_nombre, '') AS Cpago, v.ven_incigv AS IncluyeIgv, IFNULL(u.us_usuario, '') AS Usuario,
+       IFNULL(l.Loc_Nombre, '') AS Ven_local, IFNULL(v.ven_NroGuia, '') AS NroGuia,
+       IFNULL(v.ven_FechaVcto, '1900-01-01') AS FechaVcto, IFNULL(v.ven_observa, '') AS Observacion
+FROM Ventas v
+LEFT JOIN Documentos d ON d.doc_id = v.ven_doc_id
+LEFT JOIN Clientes c ON c.cli_id = v.ven_cli_id
+LEFT JOIN Estado e ON e.est_id = v.ven_est_id
+LEFT JOIN EstadoPago ep ON ep.epago_id = v.ven_epag_id
+LEFT JOIN CondicionPago cp ON cp.cpag_id = v.ven_cpago_id
+LEFT JOIN Usuarios u ON u.us_id = v.ven_us_id
+LEFT JOIN Locales l ON l.loc_id = v.ven_loc_id;
+
+DELIMITER //
+
+-- FrmVentaCorporativa: the corporate sales (those with lines in DTVentas) of a date range.
+DROP PROCEDURE IF EXISTS spVentas_Listar//
+CREATE PROCEDURE spVentas_Listar(p_FechaDesde DATE, p_FechaHasta DATE)
+BEGIN
+  SELECT id AS VentaID, Fecha, Documento, Serie, NumDoc, Ruc, Cliente, Cpago AS CondicionPago, Monto, Estado,
+         EstadoPago, Usuario
+  FROM V_VentasNew
+  WHERE Fecha >= p_FechaDesde AND Fecha < p_FechaHasta + INTERVAL 1 DAY
+    AND EXISTS (SELECT 1 FROM DTVentas t WHERE t.dtven_ven_id = V_VentasNew.id)
+  ORDER BY Fecha, id;
+END//
+
+-- FrmRegistroVentaNew.CargarCabecera (EXEC spVentas_Obtener <id>).
+DROP PROCEDURE IF EXISTS spVentas_Obtener//
+CREATE PROCEDURE spVentas_Obtener(p_ven_id INT)
+BEGIN
+  SELECT v.ven_id, v.ven_fecha, IFNULL(v.ven_oc, '') AS ven_oc, v.ven_coti_id, v.ven_cli_id,
+         IFNULL(c.cli_nombre, '') AS cli_nombre, IFNULL(c.cli_doc, '') AS cli_doc,
+         IFNULL(c.cli_direccion, '') AS cli_direccion, v.ven_doc_id, v.ven_serie, v.ven_numdoc, v.ven_loc_id,
+         v.ven_cpago_id, v.ven_incigv, IFNULL(v.ven_NroGuia, '') AS ven_NroGuia, v.ven_FechaVcto,
+         IFNULL(e.est_nombre, '') AS est_nombre, IFNULL(ep.epago_nombre, '') AS epago_nombre, v.Ven_monto AS ven_monto
+  FROM Ventas v
+  LEFT JOIN Clientes c ON c.cli_id = v.ven_cli_id
+  LEFT JOIN Estado e ON e.est_id = v.ven_est_id
+  LEFT JOIN EstadoPago ep ON ep.epago_id = v.ven_epag_id
+  WHERE v.ven_id = p_ven_id;
+END//
+
+-- FrmRegistroVentaNew.CargarDetalle (EXEC spDTVentas_Listar <id>).
+DROP PROCEDURE IF EXISTS spDTVentas_Listar//
+CREATE PROCEDURE spDTVentas_Listar(p_ven_id INT)
+BEGIN
+  SELECT t.dtven_item, t.dtven_art_id, IFNULL(a.art_codigo, '') AS art_codigo, IFNULL(a.art_nombre, '') AS art_nombre,
+         t.dtven_cantidad, t.dtven_precio, t.dtven_total, t.dtven_valorunitario, t.dtven_subtotal, t.dtven_igv,
+         t.dtven_factor, t.dtven_costounitario
+  FROM DTVentas t
+  LEFT JOIN Articulos a ON a.art_id = t.dtven_art_id
+  WHERE t.dtven_ven_id = p_ven_id
+  ORDER BY t.dtven_item;
+END//
+
+-- FrmRegistroVentaNew's combos (LlenarCBO2: column 0 value, column 1 display); spCondicionPago is in cotizacion.sql.
+DROP PROCEDURE IF EXISTS spAlmacenes//
+CREATE PROCEDURE spAlmacenes()
+  SELECT loc_id AS AlmacenID, Loc_Nombre AS Almacen FROM Locales WHERE loc_estado = 'Activo' ORDER BY Loc_Nombre//
+
+DROP PROCEDURE IF EXISTS spTipoDocumento//
+CREATE PROCEDURE spTipoDocumento()
+  SELECT doc_id AS DocumentoID, doc_nombre AS Documento FROM Documentos WHERE doc_id IN (4, 5, 6, 8) ORDER BY doc_id//
+
+-- frmanularventa and frmcontrolVentas: marks the sale Anulado. For a factura or boleta electrónica it
+-- returns the void request (generar_anulacion) to send; for any other document it returns ''.
+DROP PROCEDURE IF EXISTS sp_venta_anular//
+CREATE PROCEDURE sp_venta_anular(p_ven_id INT)
+BEGIN
+  UPDATE Ventas SET ven_est_id = (SELECT est_id FROM Estado WHERE est_tabla = 'Ventas' AND est_nombre = 'Anulado')
+  WHERE ven_id = p_ven_id;
+  SELECT CASE WHEN ven_doc_id IN (5, 6) THEN
+           JSON_OBJECT('operacion', 'generar_anulacion', 'tipo_de_comprobante', IF(ven_doc_id = 5, 1, 2),
+                       'serie', ven_serie, 'numero', CAST(ven_numdoc AS UNSIGNED),
+                       'motivo', 'ANULACION DE LA OPERACION', 'codigo_unico', '')
+         ELSE '' END AS json
+  FROM Ventas WHERE ven_id = p_ven_id;
+END//
+
+-- RepGuiaventa (DataSet1.sp_guia_verdatos) and FrmEnviarGuias_GRT: the lines of the guide's sale, from the
+-- legacy sale lines (V_Inventario, as FRMGuiaDeRemision.verdetallesguia reads them) and the corporate ones.
+DROP PROCEDURE IF EXISTS sp_guia_verdatos//
+CREATE PROCEDURE sp_guia_verdatos(p_ven_id INT)
+BEGIN
+  SELECT Cantidad, Presentacion, Articulo FROM V_Inventario WHERE Doc_id = p_ven_id AND TipoInventario = 'Ventas'
+  UNION ALL
+  SELECT t.dtven_cantidad, IFNULL(p.pres_nombre, ''), a.art_nombre
+  FROM DTVentas t
+  JOIN Articulos a ON a.art_id = t.dtven_art_id
+  LEFT JOIN Presentacion p ON p.pres_id = a.art_pres_id
+  WHERE t.dtven_ven_id = p_ven_id;
+END//
+
+-- FrmEnviarGuias_GRT: the guide with its sale's client, the vehicle's plate and the ubigeo codes.
+DROP PROCEDURE IF EXISTS spGuia_DatosEnvio//
+CREATE PROCEDURE spGuia_DatosEnvio(p_serie VARCHAR(10), p_numero VARCHAR(20))
+BEGIN
+  SELECT g.Guia_ven_id, g.Guia_fechaemision, g.Guia_fechatraslado, IFNULL(g.Guia_ptopartida, '') AS Partida,
+         LPAD(IFNULL(g.Guia_ubigeo_partida, 0), 6, '0') AS UbigeoPartida, IFNULL(g.Guia_ptollegada, '') AS Llegada,
+         LPAD(IFNULL(g.Guia_ubigeo_llegada, 0), 6, '0') AS UbigeoLlegada,
+         IFNULL((SELECT vehi_placa FROM vehiculos WHERE vehi_id = g.Guia_vehi_id), '') AS Placa,
+         IFNULL(g.Guia_licencia, '') AS Licencia, IFNULL(g.Guia_tipodoc_id, 1) AS TipoDocCond,
+         IFNULL(g.Guia_conddoc, '') AS NroDocCond, IFNULL(g.Guia_condnombres, '') AS NombreCond,
+         IFNULL(g.Guia_condapellidos, '') AS ApellidosCond, IFNULL(g.Guia_observacion, '') AS Observacion,
+         g.Guia_pesototal AS PesoTotal, IFNULL(c.cli_doc, '') AS RucCliente, IFNULL(c.cli_nombre, '') AS Cliente,
+         IFNULL(c.cli_direccion, '') AS DireccionCliente
+  FROM GuiaVenta g
+  LEFT JOIN Ventas v ON v.ven_id = g.Guia_ven_id
+  LEFT JOIN Clientes c ON c.cli_id = v.ven_cli_id
+  WHERE g.Guia_serie = p_serie AND CAST(g.Guia_nro AS UNSIGNED) = CAST(p_numero AS UNSIGNED);
+END//
+
+DELIMITER ;
+
+-- Purchases and purchase orders (FrmCompras, frmlistadoOC, FrmReporteOC, FrmBuscaComprasArt) and the store
+-- order lines that Frmguiasdespacho prints. Re-runnable.
+
+-- COMPRAS is the purchase order: oc_id is its number. Columns the list and the report need.
+
+CREATE TABLE IF NOT EXISTS DTOrdenCompra (
+  dtoc_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  dtoc_oc_id INT NOT NULL,
+  dtoc_art_id INT NOT NULL,
+  dtoc_cantidad DECIMAL(18,2) NOT NULL DEFAULT 0,
+  dtoc_precio DECIMAL(18,4) NOT NULL DEFAULT 0
+);
+
+-- Lines of a purchase order (typed DataSetOC, ReporteOC.rdlc).
+CREATE OR REPLACE VIEW V_DTOrdenCompra AS
+SELECT a.art_nombre AS Articulo, IFNULL(p.pres_nombre, '') AS Presentacion, d.dtoc_cantidad AS Cantidad,
+       d.dtoc_precio AS Precio, ROUND(d.dtoc_cantidad * d.dtoc_precio, 2) AS Importe, d.dtoc_oc_id AS Oc_id
+FROM DTOrdenCompra d
+JOIN Articulos a ON a.art_id = d.dtoc_art_id
+LEFT JOIN Presentacion p ON p.pres_id = a.art_pres_id;
+
+-- Header of each purchase order, with the columns frmlistadoOC hands to FrmReporteOC.
+CREATE OR REPLACE VIEW V_OrdenCompra AS
+SELECT o.oc_id AS Numero, CAST(o.oc_fecha AS DATE) AS FechaOrden, IFNULL(pv.prov_nombre, '') AS Proveedor,
+       IFNULL(pv.prov_doc, '') AS RucProv, IFNULL(pv.prov_contacto, '') AS ContactoProv,
+       IFNULL(pv.prov_telefono, '') AS TelefonoProv, IFNULL(pv.prov_correo, '') AS Correoprov,
+       IFNULL(o.oc_moneda, 'SOLES') AS TipoMoneda,
+       IFNULL((SELECT SUM(ROUND(d.dtoc_cantidad * d.dtoc_precio, 2)) FROM DTOrdenCompra d WHERE d.dtoc_oc_id = o.oc_id), 0) AS Monto,
+       IFNULL(o.oc_formapago, 'Contado') AS condicionPago, IFNULL(pv.prov_direccion, '') AS DireccionProv,
+       IFNULL(o.oc_usuario, '') AS Usuario
+FROM COMPRAS o
+LEFT JOIN Proveedores pv ON pv.prov_id = o.oc_prov_id;
+
+-- Supplies are bought as articles: ins_id is the art_id.
+CREATE OR REPLACE VIEW v_Insumos AS
+SELECT a.art_id AS ins_id, a.art_codigo AS Codigo, a.art_nombre AS Nombre, '' AS Color,
+       a.art_precioCompra AS PrecioCompra, a.art_stock AS Stock
+FROM Articulos a;
+
+DROP PROCEDURE IF EXISTS spCompras_Insert;
+DELIMITER //
+-- FrmCompras: one purchase with its line; returns the new oc_id.
+CREATE PROCEDURE spCompras_Insert(p_fecha DATETIME, p_prov_id INT, p_moneda VARCHAR(10), p_formapago VARCHAR(20),
+  p_motivo VARCHAR(200), p_usuario VARCHAR(50), p_art_id INT, p_cantidad DECIMAL(18,2), p_precio DECIMAL(18,4))
+BEGIN
+  DECLARE v_id INT;
+  SELECT IFNULL(MAX(oc_id), 0) + 1 INTO v_id FROM COMPRAS;
+  INSERT INTO COMPRAS (oc_id, Oc_estadopago, oc_formapago, oc_motivo, oc_fecha, oc_prov_id, oc_moneda, oc_usuario)
+  VALUES (v_id, 'PENDIENTE', p_formapago, p_motivo, p_fecha, p_prov_id, p_moneda, p_usuario);
+  INSERT INTO DTOrdenCompra (dtoc_oc_id, dtoc_art_id, dtoc_cantidad, dtoc_precio) VALUES (v_id, p_art_id, p_cantidad, p_precio);
+  SELECT v_id;
+END //
+DELIMITER ;
+
+-- Store order lines (FrmguiaPedido, Frmguiasdespacho). The pick list joins preg_prod_id to Producto, the
+-- order screen stores preg_art_id: both are the article.
+CREATE TABLE IF NOT EXISTS Preguiadespacho (
+  preg_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  preg_MovID INT NOT NULL,
+  preg_fecha DATE NULL,
+  preg_loc_id INT NULL,
+  preg_art_id INT NULL,
+  preg_prod_id INT AS (preg_art_id) VIRTUAL,
+  preg_SaldoAnt DECIMAL(18,2) NOT NULL DEFAULT 0,
+  preg_cantSolicitado DECIMAL(18,2) NOT NULL DEFAULT 0,
+  preg_cantEntregada DECIMAL(18,2) NOT NULL DEFAULT 0,
+  preg_obs VARCHAR(200) NOT NULL DEFAULT '',
+  preg_estado VARCHAR(20) NOT NULL DEFAULT 'Pedido'
+);
+
+-- The pick list's product and type names are the article and its class; the class id is the print order.
+CREATE OR REPLACE VIEW Producto AS
+SELECT art_id AS prod_id, art_nombre AS prod_nombre, art_clas_id AS prod_tipo_id FROM Articulos;
+
+CREATE OR REPLACE VIEW TipoProducto AS
+SELECT clas_id AS tipo_id, clas_nombre AS tipo_nombre, clas_id AS tipo_orderprint FROM ClasesArt;
+
+
+-- E-invoice staging rows that spGeneraFactElectronicaNubeFact fills and FrmventaElectronica/FrmEnvioDocsSunat
+-- send, read by position: every value is text, Estado is the ven_id.
+CREATE TABLE IF NOT EXISTS NUBEFACT (
+  operacion VARCHAR(100) NULL,
+  tipo_de_comprobante VARCHAR(100) NULL,
+  serie VARCHAR(100) NULL,
+  numero VARCHAR(100) NULL,
+  sunat_transaction VARCHAR(100) NULL,
+  cliente_tipo_de_documento VARCHAR(100) NULL,
+  cliente_numero_de_documento VARCHAR(100) NULL,
+  cliente_denominacion VARCHAR(250) NULL,
+  cliente_direccion VARCHAR(250) NULL,
+  cliente_email VARCHAR(100) NULL,
+  cliente_email_1 VARCHAR(100) NULL,
+  cliente_email_2 VARCHAR(100) NULL,
+  fecha_de_emision VARCHAR(100) NULL,
+  fecha_de_vencimiento VARCHAR(100) NULL,
+  moneda VARCHAR(100) NULL,
+  tipo_de_cambio VARCHAR(100) NULL,
+  porcentaje_de_igv VARCHAR(100) NULL,
+  descuento_global VARCHAR(100) NULL,
+  total_descuento VARCHAR(100) NULL,
+  total_anticipo VARCHAR(100) NULL,
+  total_gravada VARCHAR(100) NULL,
+  total_inafecta VARCHAR(100) NULL,
+  total_exonerada VARCHAR(100) NULL,
+  total_igv VARCHAR(100) NULL,
+  total_gratuita VARCHAR(100) NULL,
+  total_otros_cargos VARCHAR(100) NULL,
+  total VARCHAR(100) NULL,
+  percepcion_tipo VARCHAR(100) NULL,
+  percepcion_base_imponible VARCHAR(100) NULL,
+  total_percepcion VARCHAR(100) NULL,
+  total_incluido_percepcion VARCHAR(100) NULL,
+  detraccion VARCHAR(100) NULL,
+  observaciones VARCHAR(250) NULL,
+  documento_que_se_modifica_tipo VARCHAR(100) NULL,
+  documento_que_se_modifica_serie VARCHAR(100) NULL,
+  documento_que_se_modifica_numero VARCHAR(100) NULL,
+  tipo_de_nota_de_credito VARCHAR(100) NULL,
+  tipo_de_nota_de_debito VARCHAR(100) NULL,
+  enviar_automaticamente_a_la_sunat VARCHAR(100) NULL,
+  enviar_automaticamente_al_cliente VARCHAR(100) NULL,
+  codigo_unico VARCHAR(100) NULL,
+  condiciones_de_pago VARCHAR(250) NULL,
+  medio_de_pago VARCHAR(250) NULL,
+  placa_vehiculo VARCHAR(100) NULL,
+  orden_compra_servicio VARCHAR(100) NULL,
+  formato_de_pdf VARCHAR(100) NULL,
+  Estado VARCHAR(20) NOT NULL
+);
+
+CREATE TABLE IF NOT EXISTS NUBEFACT_ITEMS (
+  item VARCHAR(100) NULL,
+  unidad_medida VARCHAR(100) NULL,
+  codigo_interno VARCHAR(100) NULL,
+  descripcion_producto VARCHAR(250) NULL,
+  cantidad VARCHAR(100) NULL,
+  valor_unitario VARCHAR(100) NULL,
+  precio_unitario VARCHAR(100) NULL,
+  descuento_antesdimpuesto VARCHAR(100) NULL,
+  subtotal VARCHAR(100) NULL,
+  tipo_igv VARCHAR(100) NULL,
+  total_igv VARCHAR(100) NULL,
+  total_linea VARCHAR(100) NULL,
+  anticipo VARCHAR(100) NULL,
+  serie_anticipo VARCHAR(100) NULL,
+  numero_anticipo VARCHAR(100) NULL,
+  codigo_sunat VARCHAR(100) NULL,
+  Estado VARCHAR(20) NOT NULL
+);
+
+-- Stock objects: movement lines (Inventario), movement headers (MovInventario), store orders, warehouse
+-- balances, for FrmMovInventario, FrmAsignacionArticulos, FrmTransferencias, frmPedidosyTraslados,
+-- FrmguiaPedido, Frmguiasdespacho and the sale-line lookups. Re-runnable.
+
+-- Movement lines, also the legacy sale lines (tipo 2, inv_Doc_id = ven_id). inv_Doc_id is the ven_id,
+-- movinv_id or ninv_id of the line's type; inv_alm_id the warehouse (Locales).
+CREATE TABLE IF NOT EXISTS Inventario (
+  inv_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  inv_fecha DATETIME NOT NULL,
+  inv_tipoInv_id INT NOT NULL,
+  inv_Doc_id INT NOT NULL,
+  inv_art_id INT NOT NULL,
+  inv_cantidad DECIMAL(18,2) NOT NULL DEFAULT 0,
+  inv_precio DECIMAL(18,4) NOT NULL DEFAULT 0,
+  inv_alm_id INT NULL,
+  inv_area_id INT NULL,
+  inv_cc_id INT NULL,
+  KEY (inv_Doc_id, inv_tipoInv_id),
+  KEY (inv_art_id)
+);
+
+-- Lines with the article; prices include IGV, PreciosinIgv/subtotal take it out.
+CREATE OR REPLACE VIEW V_Inventario AS
+SELECT i.inv_id, i.inv_art_id AS art_id, a.art_nombre AS Articulo, i.inv_cantidad AS Cantidad, i.inv_precio AS Precio,
+       ROUND(i.inv_cantidad * i.inv_precio, 2) AS Importe, i.inv_precio / 1.18 AS PreciosinIgv,
+       i.inv_cantidad * i.inv_precio / 1.18 AS subtotal, IFNULL(p.pres_nombre, '') AS Presentacion,
+       i.inv_Doc_id AS Doc_id, t.TipoInv_Nombre AS TipoInventario, i.inv_tipoInv_id AS TipoInv_Id
+FROM Inventario i
+JOIN Articulos a ON a.art_id = i.inv_art_id
+LEFT JOIN Presentacion p ON p.pres_id = a.art_pres_id
+LEFT JOIN TipoInventario t ON t.TipoInv_id = i.inv_tipoInv_id;
+
+-- Stock per article and warehouse; sald_costo is the last entry cost there.
+CREATE TABLE IF NOT EXISTS SaldoArticulo (
+  sald_art_id INT NOT NULL,
+  sald_alm_id INT NOT NULL,
+  sald_cantidad DECIMAL(18,2) NOT NULL DEFAULT 0,
+  sald_costo DECIMAL(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (sald_art_id, sald_alm_id)
+);
+
+
+CREATE OR REPLACE VIEW vw_SaldoArticuloDisponible AS
+SELECT sald_art_id AS sald_Art_id, sald_alm_id, sald_cantidad AS sald_Disponible FROM SaldoArticulo;
+
+-- Every line moves the stock by its type's direction (TipoInv_Mov 2 = out): the article's total and,
+-- when the line has a warehouse, that warehouse's balance. Deleting a line undoes it, so the screens
+-- that delete and rewrite a document's lines keep the stock right.
+DELIMITER //
+CREATE OR REPLACE TRIGGER Inventario_stock_ins AFTER INSERT ON Inventario FOR EACH ROW
+BEGIN
+  DECLARE v DECIMAL(18,2) DEFAULT NEW.inv_cantidad *
+    IF((SELECT TipoInv_Mov FROM TipoInventario WHERE TipoInv_id = NEW.inv_tipoInv_id) = 2, -1, 1);
+  UPDATE Articulos SET art_stock = art_stock + v WHERE art_id = NEW.inv_art_id;
+  IF NEW.inv_alm_id IS NOT NULL THEN
+    INSERT INTO SaldoArticulo (sald_art_id, sald_alm_id, sald_cantidad) VALUES (NEW.inv_art_id, NEW.inv_alm_id, v)
+    ON DUPLICATE KEY UPDATE sald_cantidad = sald_cantidad + v;
+  END IF;
+END//
+
+CREATE OR REPLACE TRIGGER Inventario_stock_del AFTER DELETE ON Inventario FOR EACH ROW
+BEGIN
+  DECLARE v DECIMAL(18,2) DEFAULT OLD.inv_cantidad *
+    IF((SELECT TipoInv_Mov FROM TipoInventario WHERE TipoInv_id = OLD.inv_tipoInv_id) = 2, -1, 1);
+  UPDATE Articulos SET art_stock = art_stock - v WHERE art_id = OLD.inv_art_id;
+  UPDATE SaldoArticulo SET sald_cantidad = sald_cantidad - v WHERE sald_art_id = OLD.inv_art_id AND sald_alm_id = OLD.inv_alm_id;
+END//
+DELIMITER ;
+
+-- Movement headers. movinv_tipoinv_id is the motive (TipoInventario), movinv_tipodoc_id 13 'Guia Traslado';
+-- movinv_ot_id 0 means no work order. Store orders (motive 'Pedido') go from movinv_almO_id to movinv_almD_id.
+CREATE TABLE IF NOT EXISTS MovInventario (
+  movinv_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  movinv_fecha DATETIME NOT NULL,
+  movinv_tipoinv_id INT NOT NULL,
+  movinv_tipodoc_id INT NULL,
+  movinv_numdoc VARCHAR(30) NOT NULL DEFAULT '',
+  movinv_ot_id INT NULL,
+  movinv_cc_id INT NULL,
+  movinv_almO_id INT NULL,
+  movinv_almD_id INT NULL,
+  movinv_resp_id INT NULL,
+  movinv_monto DECIMAL(18,2) NOT NULL DEFAULT 0,
+  movinv_usuario VARCHAR(50) NOT NULL DEFAULT '',
+  movinv_local VARCHAR(100) NOT NULL DEFAULT '',
+  movinv_estado VARCHAR(20) NOT NULL DEFAULT 'Activo',
+  movinv_observa VARCHAR(300) NOT NULL DEFAULT '',
+  movinv_area_id INT NULL
+);
+
+CREATE OR REPLACE VIEW V_MovInventario AS
+SELECT m.movinv_id, m.movinv_fecha AS Fecha, t.TipoInv_Nombre AS Motivo, m.movinv_numdoc AS Numdoc,
+       IFNULL(o.Loc_Nombre, '') AS Origen, IFNULL(d.Loc_Nombre, '') AS Destino, IFNULL(c.cc_nombre, '') AS CCosto,
+       m.movinv_observa AS observa, m.movinv_estado AS Estado, m.movinv_tipoinv_id AS TipoInvID,
+       t.TipoInv_Mov AS NroMov, NULLIF(m.movinv_ot_id, 0) AS NroOt
+FROM MovInventario m
+JOIN TipoInventario t ON t.TipoInv_id = m.movinv_tipoinv_id
+LEFT JOIN Locales o ON o.loc_id = m.movinv_almO_id
+LEFT JOIN Locales d ON d.loc_id = m.movinv_almD_id
+LEFT JOIN CCostos c ON c.cc_id = m.movinv_cc_id;
+
+-- Article families of the store orders: the article classes.
+CREATE OR REPLACE VIEW FamiliaArt AS
+SELECT clas_id AS fam_id, clas_nombre AS fam_Nombre FROM ClasesArt;
+
+-- Inventario2020's count sheet: one row per article (inv_id = art_id), quantities per store, office, warehouse.
+CREATE TABLE IF NOT EXISTS InventarioVigente (
+  inv_id INT NOT NULL PRIMARY KEY,
+  inv_tda01 DECIMAL(18,2) NOT NULL DEFAULT 0, inv_tda02 DECIMAL(18,2) NOT NULL DEFAULT 0,
+  inv_tda03 DECIMAL(18,2) NOT NULL DEFAULT 0, inv_tda04 DECIMAL(18,2) NOT NULL DEFAULT 0,
+  inv_tda05 DECIMAL(18,2) NOT NULL DEFAULT 0,
+  inv_of01 DECIMAL(18,2) NOT NULL DEFAULT 0, inv_of02 DECIMAL(18,2) NOT NULL DEFAULT 0,
+  inv_of03 DECIMAL(18,2) NOT NULL DEFAULT 0, inv_of04 DECIMAL(18,2) NOT NULL DEFAULT 0,
+  inv_of05 DECIMAL(18,2) NOT NULL DEFAULT 0,
+  inv_alm01 DECIMAL(18,2) NOT NULL DEFAULT 0, inv_alm02 DECIMAL(18,2) NOT NULL DEFAULT 0,
+  inv_alm03 DECIMAL(18,2) NOT NULL DEFAULT 0, inv_alm04 DECIMAL(18,2) NOT NULL DEFAULT 0,
+  inv_alm05 DECIMAL(18,2) NOT NULL DEFAULT 0
+);
+
+CREATE OR REPLACE VIEW v_InventarioVigente AS
+SELECT v.inv_id, a.art_nombre AS Articulo, IFNULL(e.est_nombre, '') AS Estado,
+       v.inv_tda01, v.inv_tda02, v.inv_tda03, v.inv_tda04, v.inv_tda05,
+       v.inv_of01, v.inv_of02, v.inv_of03, v.inv_of04, v.inv_of05,
+       v.inv_alm01, v.inv_alm02, v.inv_alm03, v.inv_alm04, v.inv_alm05,
+       v.inv_tda01 + v.inv_tda02 + v.inv_tda03 + v.inv_tda04 + v.inv_tda05 AS tottda,
+       v.inv_of01 + v.inv_of02 + v.inv_of03 + v.inv_of04 + v.inv_of05 AS totof,
+       v.inv_alm01 + v.inv_alm02 + v.inv_alm03 + v.inv_alm04 + v.inv_alm05 AS totalm,
+       v.inv_tda01 + v.inv_tda02 + v.inv_tda03 + v.inv_tda04 + v.inv_tda05 + v.inv_of01 + v.inv_of02 + v.inv_of03
+       + v.inv_of04 + v.inv_of05 + v.inv_alm01 + v.inv_alm02 + v.inv_alm03 + v.inv_alm04 + v.inv_alm05 AS TotGen
+FROM InventarioVigente v
+JOIN Articulos a ON a.art_id = v.inv_id
+LEFT JOIN Estado e ON e.est_id = a.art_est_id;
+
+
+DELIMITER //
+
+DROP PROCEDURE IF EXISTS spMovInventario_insert//
+CREATE PROCEDURE spMovInventario_insert(p_fecha DATETIME, p_motivo_id INT, p_tipodoc_id INT, p_numdoc VARCHAR(30),
+  p_ot_id INT, p_cc_id INT, p_almO_id INT, p_almD_id INT, p_resp_id INT, p_monto DECIMAL(18,2), p_usuario VARCHAR(50),
+  p_local VARCHAR(100), p_estado VARCHAR(20), p_observa VARCHAR(300), p_area_id INT)
+BEGIN
+  INSERT INTO MovInventario (movinv_fecha, movinv_tipoinv_id, movinv_tipodoc_id, movinv_numdoc, movinv_ot_id, movinv_cc_id,
+         movinv_almO_id, movinv_almD_id, movinv_resp_id, movinv_monto, movinv_usuario, movinv_local, movinv_estado,
+         movinv_observa, movinv_area_id)
+  VALUES (p_fecha, p_motivo_id, p_tipodoc_id, IFNULL(p_numdoc, ''), p_ot_id, p_cc_id, NULLIF(p_almO_id, 0), NULLIF(p_almD_id, 0),
+          p_resp_id, IFNULL(p_monto, 0), IFNULL(p_usuario, ''), IFNULL(p_local, ''), IFNULL(p_estado, 'Activo'),
+          IFNULL(p_observa, ''), p_area_id);
+  SELECT LAST_INSERT_ID() AS movinv_id;
+END//
+
+DROP PROCEDURE IF EXISTS spMovInventario_update//
+CREATE PROCEDURE spMovInventario_update(p_id INT, p_fecha DATETIME, p_motivo_id INT, p_tipodoc_id INT, p_numdoc VARCHAR(30),
+  p_ot_id INT, p_cc_id INT, p_almO_id INT, p_almD_id INT, p_resp_id INT, p_monto DECIMAL(18,2), p_usuario VARCHAR(50),
+  p_local VARCHAR(100), p_estado VARCHAR(20), p_observa VARCHAR(300), p_area_id INT)
+  UPDATE MovInventario SET movinv_fecha = p_fecha, movinv_tipoinv_id = p_motivo_id, movinv_tipodoc_id = p_tipodoc_id,
+         movinv_numdoc = IFNULL(p_numdoc, ''), movinv_ot_id = p_ot_id, movinv_cc_id = p_cc_id,
+         movinv_almO_id = NULLIF(p_almO_id, 0), movinv_almD_id = NULLIF(p_almD_id, 0), movinv_resp_id = p_resp_id,
+         movinv_monto = IFNULL(p_monto, 0), movinv_usuario = IFNULL(p_usuario, ''), movinv_local = IFNULL(p_local, ''),
+         movinv_estado = IFNULL(p_estado, 'Activo'), movinv_observa = IFNULL(p_observa, ''), movinv_area_id = p_area_id
+  WHERE movinv_id = p_id//
+
+-- A line of a sale (type 2: doc = ven_id, warehouse = the sale's store), of a manual movement (doc = movinv_id
+-- of that type, warehouse = its origin) or of a physical count (doc = ninv_id, no warehouse).
+DROP PROCEDURE IF EXISTS sp_inventario_nuevo//
+CREATE PROCEDURE sp_inventario_nuevo(p_doc_id INT, p_fecha DATETIME, p_tipoinv_id INT, p_art_id INT,
+  p_cantidad DECIMAL(18,2), p_precio DECIMAL(18,4))
+  INSERT INTO Inventario (inv_fecha, inv_tipoInv_id, inv_Doc_id, inv_art_id, inv_cantidad, inv_precio, inv_alm_id)
+  VALUES (p_fecha, p_tipoinv_id, p_doc_id, p_art_id, p_cantidad, p_precio,
+          IF(p_tipoinv_id = 2, (SELECT ven_loc_id FROM Ventas WHERE ven_id = p_doc_id),
+             (SELECT movinv_almO_id FROM MovInventario WHERE movinv_id = p_doc_id AND movinv_tipoinv_id = p_tipoinv_id)))//
+
+-- An entry line of a movement at its warehouse; a cost above 0 becomes the article's and the warehouse's cost.
+DROP PROCEDURE IF EXISTS sp_inventario_compras//
+CREATE PROCEDURE sp_inventario_compras(p_doc_id INT, p_fecha DATETIME, p_tipoinv_id INT, p_art_id INT,
+  p_cantidad DECIMAL(18,2), p_costo DECIMAL(18,4))
+BEGIN
+  DECLARE v_alm INT DEFAULT (SELECT movinv_almO_id FROM MovInventario WHERE movinv_id = p_doc_id);
+  INSERT INTO Inventario (inv_fecha, inv_tipoInv_id, inv_Doc_id, inv_art_id, inv_cantidad, inv_precio, inv_alm_id)
+  VALUES (p_fecha, p_tipoinv_id, p_doc_id, p_art_id, p_cantidad, p_costo, v_alm);
+  IF p_costo > 0 THEN
+    UPDATE Articulos SET art_precioCompra = p_costo WHERE art_id = p_art_id;
+    UPDATE SaldoArticulo SET sald_costo = p_costo WHERE sald_art_id = p_art_id AND sald_alm_id = v_alm;
+  END IF;
+END//
+
+DROP PROCEDURE IF EXISTS spInventario_insert//
+CREATE PROCEDURE spInventario_insert(p_alm_id INT, p_doc_id INT, p_fecha DATETIME, p_tpinv_id INT, p_art_id INT,
+  p_cant DECIMAL(18,2), p_precio DECIMAL(18,4), p_area_id INT, p_cc_id INT)
+  INSERT INTO Inventario (inv_fecha, inv_tipoInv_id, inv_Doc_id, inv_art_id, inv_cantidad, inv_precio, inv_alm_id, inv_area_id, inv_cc_id)
+  VALUES (p_fecha, p_tpinv_id, p_doc_id, p_art_id, p_cant, p_precio, NULLIF(p_alm_id, 0), p_area_id, p_cc_id)//
+
+-- A transfer line: out of the origin (type 'Transferencia', the one listed with the movement) and into the
+-- destination (the entry type of the same grouping), both on the movement.
+DROP PROCEDURE IF EXISTS sp_inventario_traslado//
+CREATE PROCEDURE sp_inventario_traslado(p_movID INT, p_fec DATETIME, p_art_id INT, p_cant DECIMAL(18,2),
+  p_precio DECIMAL(18,4), p_almO_id INT, p_almD_id INT, p_kard_id INT)
+BEGIN
+  INSERT INTO Inventario (inv_fecha, inv_tipoInv_id, inv_Doc_id, inv_art_id, inv_cantidad, inv_precio, inv_alm_id)
+  SELECT p_fec, TipoInv_id, p_movID, p_art_id, p_cant, p_precio, IF(TipoInv_Mov = 2, p_almO_id, p_almD_id)
+  FROM TipoInventario WHERE agrupacion = 'Transferencia' ORDER BY TipoInv_Mov DESC;
+END//
+
+-- Store orders (FrmguiaPedido, Frmguiasdespacho).
+DROP PROCEDURE IF EXISTS spArticulosxFamilia//
+CREATE PROCEDURE spArticulosxFamilia(p_familia VARCHAR(100))
+  SELECT CONCAT(a.art_nombre, '|', a.art_id) AS Articulo
+  FROM Articulos a JOIN FamiliaArt f ON f.fam_id = a.art_clas_id
+  WHERE f.fam_Nombre = p_familia AND a.art_est_id = 1 ORDER BY a.art_nombre//
+
+-- The order's lines, of one family or of all when the family is the text 'Null'.
+DROP PROCEDURE IF EXISTS spArticulosPreGuiaDespacho//
+CREATE PROCEDURE spArticulosPreGuiaDespacho(p_MovID INT, p_familia VARCHAR(100))
+  SELECT g.preg_id AS Preg_id, a.art_nombre AS Articulo, g.preg_SaldoAnt AS SaldoAnt, IFNULL(u.unim_ncorto, '') AS UM,
+         g.preg_cantSolicitado AS CantSol, g.preg_obs AS Observacion, g.preg_cantEntregada AS CantEntregada,
+         g.preg_estado AS Estado
+  FROM Preguiadespacho g
+  JOIN Articulos a ON a.art_id = g.preg_art_id
+  LEFT JOIN UnidadMedida u ON u.unim_id = a.art_um_id
+  LEFT JOIN FamiliaArt f ON f.fam_id = a.art_clas_id
+  WHERE g.preg_MovID = p_MovID AND (p_familia = 'Null' OR f.fam_Nombre = p_familia)
+  ORDER BY a.art_nombre//
+
+-- Adds a requested article to the order with the store's balance at that moment.
+DROP PROCEDURE IF EXISTS spPreguia_Insert//
+CREATE PROCEDURE spPreguia_Insert(p_MovId INT, p_Fecha DATE, p_LocId INT, p_ArtId INT, p_CantSolicitado DECIMAL(18,2))
+  INSERT INTO Preguiadespacho (preg_MovID, preg_fecha, preg_loc_id, preg_art_id, preg_SaldoAnt, preg_cantSolicitado)
+  VALUES (p_MovId, p_Fecha, p_LocId, p_ArtId,
+          IFNULL((SELECT sald_cantidad FROM SaldoArticulo WHERE sald_art_id = p_ArtId AND sald_alm_id = p_LocId), 0),
+          p_CantSolicitado)//
+
+-- Mode 2 (dispatch, Frmguiasdespacho): the lines given a delivered quantity ('Programado') leave the origin
+-- warehouse as a transfer and become 'Atendido'. Mode 1 (receipt, FrmguiaPedido): the 'Atendido' lines enter
+-- the ordering store as 'Pedido'.
+DROP PROCEDURE IF EXISTS sp_InsertarInventarioxPedidoAlmacen//
+CREATE PROCEDURE sp_InsertarInventarioxPedidoAlmacen(p_MovID INT, p_modo INT)
+BEGIN
+  -- The lines take the article's cost afterwards: a statement that inserts lines cannot read Articulos,
+  -- which the stock trigger updates.
+  DECLARE v_tipo INT DEFAULT IF(p_modo = 2,
+    (SELECT TipoInv_id FROM TipoInventario WHERE agrupacion = 'Transferencia' AND TipoInv_Mov = 2 LIMIT 1),
+    (SELECT movinv_tipoinv_id FROM MovInventario WHERE movinv_id = p_MovID));
+  INSERT INTO Inventario (inv_fecha, inv_tipoInv_id, inv_Doc_id, inv_art_id, inv_cantidad, inv_precio, inv_alm_id)
+  SELECT NOW(), v_tipo, p_MovID, g.preg_art_id, g.preg_cantEntregada, 0,
+         IF(p_modo = 2, m.movinv_almO_id, IFNULL(m.movinv_almD_id, g.preg_loc_id))
+  FROM Preguiadespacho g JOIN MovInventario m ON m.movinv_id = g.preg_MovID
+  WHERE g.preg_MovID = p_MovID AND g.preg_estado = IF(p_modo = 2, 'Programado', 'Atendido') AND g.preg_cantEntregada > 0;
+  UPDATE Inventario i JOIN Articulos a ON a.art_id = i.inv_art_id SET i.inv_precio = a.art_precioCompra
+  WHERE i.inv_Doc_id = p_MovID AND i.inv_tipoInv_id = v_tipo AND i.inv_precio = 0;
+  IF p_modo = 2 THEN
+    UPDATE Preguiadespacho SET preg_estado = 'Atendido' WHERE preg_MovID = p_MovID AND preg_estado = 'Programado';
+  END IF;
+END//
+
+-- Stock lookups shared by the sales and quotation screens.
+DROP PROCEDURE IF EXISTS spSaldoArt//
+CREATE PROCEDURE spSaldoArt(p_art_id INT)
+  SELECT art_nombre AS Articulo, art_precioventa AS PrecioVenta, art_precioventamayor AS PrecioVentaMayor, art_stock AS Stock
+  FROM Articulos WHERE art_id = p_art_id//
+
+DROP PROCEDURE IF EXISTS spSaldoArticuloDisponible//
+CREATE PROCEDURE spSaldoArticuloDisponible(p_ArticuloID INT, p_AlmacenID INT)
+  SELECT s.sald_alm_id AS AlmacenID, l.Loc_Nombre AS Almacen, s.sald_art_id AS ArtID, a.art_nombre AS Articulo,
+         s.sald_cantidad AS Disponible
+  FROM SaldoArticulo s JOIN Locales l ON l.loc_id = s.sald_alm_id JOIN Articulos a ON a.art_id = s.sald_art_id
+  WHERE s.sald_art_id = p_ArticuloID AND (p_AlmacenID IS NULL OR s.sald_alm_id = p_AlmacenID)
+  ORDER BY l.Loc_Nombre//
+
+DELIMITER ;
+
+-- Sales, collections, quotations and their lists: the point of sale (FRMGeneracionTiket, FrmventaElectronica),
+-- collections (FRMCobranzaVenta, FrmLiquidacion, FrmControlfacturasvb), the remission guide (FRMGuiaDeRemision),
+-- credit notes (FrmNotaCredito), the legacy quotations (FrmNuevacotizacion, frmCotizacion), supplier accounts
+-- (frmCuentaproveedor) and the corporate sale's save path (FrmRegistroVentaNew). Re-runnable.
+
+-- Payments. cob_id comes from the program (top 1 ... desc + 1) or, in the 7-argument call of the
+-- points of sale, from sp_cobranza_nuevo. cob_estadoFact: 'TXT', then the QR text or the OSE's error.
+CREATE TABLE IF NOT EXISTS Cobranza (
+  cob_id INT NOT NULL PRIMARY KEY,
+  cob_fecha DATETIME NOT NULL,
+  cob_ven_id INT NOT NULL,
+  cob_monto DECIMAL(18,2) NOT NULL DEFAULT 0,
+  cob_fpago_id INT NULL,
+  cob_detalle VARCHAR(200) NULL,
+  cob_estado VARCHAR(10) NOT NULL DEFAULT '1',
+  cob_us_id INT NULL,
+  cob_estadoFact LONGTEXT NULL,
+  cob_FechaReg DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP,
+  KEY (cob_ven_id)
+);
+
+-- Kardex lines: the points of sale stamp 'serie-numero' on the sale's rows (kard_docES_id = ven_id) once it is
+-- numbered. No procedure of these screens writes rows here.
+CREATE TABLE IF NOT EXISTS Kardex (
+  kard_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  kard_fecha DATETIME NULL,
+  kard_tipoinv_id INT NOT NULL,
+  kard_docES_id INT NOT NULL,
+  kard_numdoc VARCHAR(30) NOT NULL DEFAULT '',
+  kard_art_id INT NULL,
+  kard_cantidad DECIMAL(18,2) NOT NULL DEFAULT 0,
+  KEY (kard_docES_id)
+);
+
+-- Reasons for a remission guide (SUNAT catalogue 20) and identity document types of its driver.
+CREATE TABLE IF NOT EXISTS MotivoTraslado (
+  mot_id INT NOT NULL PRIMARY KEY,
+  mot_nombre VARCHAR(100) NOT NULL
+);
+
+
+-- tipodoc_id is the SUNAT code (read into a Byte).
+CREATE TABLE IF NOT EXISTS TipodocIdent (
+  tipodoc_id TINYINT UNSIGNED NOT NULL PRIMARY KEY,
+  tipoDoc_ncorto VARCHAR(10) NOT NULL,
+  tipodoc_nombre VARCHAR(60) NOT NULL DEFAULT ''
+);
+
+
+-- Lines of the credit note's text file for the OSE (spGeneraNotaCredito): a cell 'FIN' ends a line,
+-- Estado is the nc_id.
+CREATE TABLE IF NOT EXISTS TSunatNC (
+  C0 VARCHAR(500) NULL, C1 VARCHAR(500) NULL, C2 VARCHAR(500) NULL, C3 VARCHAR(500) NULL, C4 VARCHAR(500) NULL,
+  C5 VARCHAR(500) NULL, C6 VARCHAR(500) NULL, C7 VARCHAR(500) NULL, C8 VARCHAR(500) NULL, C9 VARCHAR(500) NULL,
+  C10 VARCHAR(500) NULL, C11 VARCHAR(500) NULL, C12 VARCHAR(500) NULL, C13 VARCHAR(500) NULL, C14 VARCHAR(500) NULL,
+  C15 VARCHAR(500) NULL, C16 VARCHAR(500) NULL, C17 VARCHAR(500) NULL, C18 VARCHAR(500) NULL, C19 VARCHAR(500) NULL,
+  C20 VARCHAR(500) NULL, C21 VARCHAR(500) NULL, C22 VARCHAR(500) NULL, C23 VARCHAR(500) NULL, C24 VARCHAR(500) NULL,
+  C25 VARCHAR(500) NULL, C26 VARCHAR(500) NULL, C27 VARCHAR(500) NULL, C28 VARCHAR(500) NULL, C29 VARCHAR(500) NULL,
+  Estado VARCHAR(20) NOT NULL
+);
+
+-- One row per sale with its last payment (FRMCobranzaVenta reads columns 2-11 of this list by position;
+-- FrmLiquidacion sums the paid ones by day and document type). Estado is the payment state too.
+CREATE OR REPLACE VIEW V_Cobranza AS
+SELECT v.ven_id AS id, v.ven_fecha AS FechaVenta, c.cob_fecha AS FechaPago, IFNULL(d.doc_nombre, '') AS Documento,
+       v.ven_serie AS Serie, v.ven_numdoc AS NumDoc, v.Ven_monto AS Monto,
+       IFNULL((SELECT SUM(x.cob_monto) FROM Cobranza x WHERE x.cob_ven_id = v.ven_id), 0) AS MontoCobrado,
+       IFNULL(f.fpago_nombre, '') AS FormaPago, IFNULL(ep.epago_nombre, '') AS EstadoPago,
+       IFNULL(c.cob_detalle, '') AS DetallePago, IFNULL(cl.cli_doc, '') AS Ruc, v.ven_id,
+       IFNULL(d.doc_nombre, '') AS TipoDocumento, IFNULL(ep.epago_nombre, '') AS Estado
+FROM Ventas v
+LEFT JOIN Cobranza c ON c.cob_id = (SELECT MAX(y.cob_id) FROM Cobranza y WHERE y.cob_ven_id = v.ven_id)
+LEFT JOIN Documentos d ON d.doc_id = v.ven_doc_id
+LEFT JOIN FormaPago f ON f.fpago_id = c.cob_fpago_id
+LEFT JOIN EstadoPago ep ON ep.epago_id = v.ven_epag_id
+LEFT JOIN Clientes cl ON cl.cli_id = v.ven_cli_id;
+
+-- One row per payment with its sale (FrmControlfacturasvb, FrmLiquidacion). Estado is the sale's state
+-- when it was annulled ('Anulado...'), else the payment state ('Cancelado Total').
+CREATE OR REPLACE VIEW V_CobranzaNueva AS
+SELECT v.ven_id, v.ven_fecha AS FechaEmision, IFNULL(cl.cli_nombre, '') AS RazonSocial, v.ven_serie AS Serie,
+       v.ven_numdoc AS Correlativo, v.Ven_monto AS Monto,
+       CASE WHEN CHAR_LENGTH(cl.cli_doc) = 11 THEN 'RUC' ELSE 'DNI' END AS TipoDocCliente,
+       IFNULL(cl.cli_doc, '') AS NroRuc_Dni,
+       CASE WHEN e.est_nombre LIKE 'Anulado%' THEN e.est_nombre ELSE IFNULL(ep.epago_nombre, '') END AS Estado,
+       IFNULL(c.cob_estadoFact, '') AS EstadoFact, c.cob_id AS NroControl, c.cob_fecha AS FechaPago,
+       IFNULL(u.us_coperaciones, '') AS Coperaciones, c.cob_FechaReg, IFNULL(u.us_usuario, '') AS usuario
+FROM Cobranza c
+JOIN Ventas v ON v.ven_id = c.cob_ven_id
+LEFT JOIN Clientes cl ON cl.cli_id = v.ven_cli_id
+LEFT JOIN Estado e ON e.est_id = v.ven_est_id
+LEFT JOIN EstadoPago ep ON ep.epago_id = v.ven_epag_id
+LEFT JOIN Usuarios u ON u.us_id = c.cob_us_id;
+
+-- A supplier's bank accounts (frmCuentaproveedor; FrmRegPagos looks them up by Ruc).
+CREATE OR REPLACE VIEW V_CuentaProv AS
+SELECT cp.cp_id, IFNULL(b.ban_nombre, '') AS Banco, IFNULL(t.tpc_nombre, '') AS TipoCuenta,
+       cp.cp_numerocuenta AS NumCuenta, cp.cp_titular AS Titular, cp.cp_principal AS Principal,
+       cp.cp_estado AS Estado, cp.cp_prov_id AS Prov_id, IFNULL(p.prov_doc, '') AS Ruc
+FROM CuentaProv cp
+LEFT JOIN Bancos b ON b.ban_id = cp.cp_ban_id
+LEFT JOIN TiposCuenta t ON t.tpc_id = cp.cp_tpc_id
+LEFT JOIN Proveedores p ON p.prov_id = cp.cp_prov_id;
+
+-- Credit notes with the sale they modify (FrmNotaCredito).
+CREATE OR REPLACE VIEW V_NotaCredito AS
+SELECT n.nc_id, n.nc_feha AS FechaEmi, n.nc_serie AS SerieNC, n.nc_numero AS NumNC, v.ven_serie AS SerieDoc,
+       v.ven_numdoc AS NumDoc, IFNULL(c.cli_nombre, '') AS Cliente, IFNULL(c.cli_doc, '') AS rucCli,
+       n.nc_monto AS Total, v.ven_fecha AS FechaFact, v.ven_id, n.nc_estado AS Estado
+FROM NotaCredito n
+JOIN Ventas v ON v.ven_id = n.NC_VEN_ID
+LEFT JOIN Clientes c ON c.cli_id = v.ven_cli_id;
+
+DELIMITER //
+
+-- Points of sale: a pending sale header (state 'Pendiente de Pago', payment 'Pendiente'); returns its ven_id.
+-- @fec comes as 'yyyyMMdd HH:mm:ss' text.
+DROP PROCEDURE IF EXISTS spVentasPOS_Insert//
+CREATE PROCEDURE spVentasPOS_Insert(p_fec VARCHAR(30), p_tpdoc_id INT, p_serie VARCHAR(10), p_numdoc VARCHAR(20),
+  p_cli_id INT, p_monto DECIMAL(18,2), p_us_id INT, p_loc_id INT)
+BEGIN
+  DECLARE v_id INT;
+  SELECT IFNULL(MAX(ven_id), 0) + 1 INTO v_id FROM Ventas;
+  INSERT INTO Ventas (ven_id, ven_fecha, ven_doc_id, ven_serie, ven_numdoc, ven_cli_id, Ven_monto, ven_us_id, ven_loc_id,
+         ven_cpago_id, ven_epag_id, ven_est_id, ven_incigv)
+  VALUES (v_id, STR_TO_DATE(p_fec, '%Y%m%d %H:%i:%s'), p_tpdoc_id, IFNULL(p_serie, ''), IFNULL(p_numdoc, ''), p_cli_id,
+         IFNULL(p_monto, 0), p_us_id, p_loc_id, 1, 1, 13, 1);
+  SELECT v_id;
+END//
+
+-- Points of sale: drops a pending sale with its lines.
+DROP PROCEDURE IF EXISTS sp_venta_delete//
+CREATE PROCEDURE sp_venta_delete(p_ven_id INT)
+BEGIN
+  DELETE FROM Inventario WHERE inv_tipoInv_id = 2 AND inv_Doc_id = p_ven_id;
+  DELETE FROM Ventas WHERE ven_id = p_ven_id;
+END//
+
+-- A payment. Two argument lists reach it: FRMCobranzaVenta sends 8 (cob_id, fecha, ven_id, monto, fpago_id,
+-- detalle, estado, us_id); the points of sale send 7, without the id (fecha first), which then comes from here.
+DROP PROCEDURE IF EXISTS sp_cobranza_nuevo//
+CREATE PROCEDURE sp_cobranza_nuevo(p_1 VARCHAR(30), p_2 VARCHAR(30), p_3 VARCHAR(30), p_4 VARCHAR(30),
+  p_5 VARCHAR(200), p_6 VARCHAR(200), p_7 VARCHAR(10), p_8 VARCHAR(10))
+BEGIN
+  IF p_1 REGEXP '^[0-9]+$' THEN
+    INSERT INTO Cobranza (cob_id, cob_fecha, cob_ven_id, cob_monto, cob_fpago_id, cob_detalle, cob_estado, cob_us_id)
+    VALUES (p_1, p_2, p_3, p_4, p_5, p_6, p_7, p_8);
+  ELSE
+    INSERT INTO Cobranza (cob_id, cob_fecha, cob_ven_id, cob_monto, cob_fpago_id, cob_detalle, cob_estado, cob_us_id)
+    SELECT IFNULL(MAX(cob_id), 0) + 1, p_1, p_2, p_3, p_4, p_5, p_6, p_7 FROM Cobranza;
+  END IF;
+END//
+
+-- FrmLiquidacion: articles sold from a warehouse on a day (legacy lines in Inventario, corporate ones in DTVentas).
+DROP PROCEDURE IF EXISTS spArticulosVendidos//
+CREATE PROCEDURE spArticulosVendidos(p_alm_id INT, p_fecha DATE)
+BEGIN
+  SELECT a.art_nombre AS Articulo, SUM(l.cantidad) AS Cantidad
+  FROM (SELECT i.inv_Doc_id AS ven_id, i.inv_art_id AS art_id, i.inv_cantidad AS cantidad
+        FROM Inventario i WHERE i.inv_tipoInv_id = 2
+        UNION ALL
+        SELECT t.dtven_ven_id, t.dtven_art_id, t.dtven_cantidad FROM DTVentas t) l
+  JOIN Ventas v ON v.ven_id = l.ven_id
+  JOIN Articulos a ON a.art_id = l.art_id
+  LEFT JOIN Estado e ON e.est_id = v.ven_est_id
+  WHERE v.ven_loc_id = p_alm_id AND v.ven_fecha >= p_fecha AND v.ven_fecha < p_fecha + INTERVAL 1 DAY
+    AND IFNULL(e.est_nombre, '') NOT LIKE 'Anulado%'
+  GROUP BY a.art_id, a.art_nombre
+  ORDER BY a.art_nombre;
+END//
+
+-- FrmNotaCredito: a credit note for the whole sale, numbered in its series; the sale becomes 'ANULADO X NC'.
+DROP PROCEDURE IF EXISTS spNotaCredito_insert//
+CREATE PROCEDURE spNotaCredito_insert(p_ven_id INT, p_moneda VARCHAR(3), p_serie VARCHAR(10), p_monto DECIMAL(18,2))
+BEGIN
+  INSERT INTO NotaCredito (NC_VEN_ID, nc_feha, nc_serie, nc_numero, nc_moneda, nc_monto, nc_motivo, nc_estado)
+  SELECT p_ven_id, NOW(), p_serie, LPAD(IFNULL(MAX(CAST(nc_numero AS UNSIGNED)), 0) + 1, 8, '0'), p_moneda, p_monto,
+         'ANULACION DE LA OPERACION', 'Registrado'
+  FROM NotaCredito WHERE nc_serie = p_serie;
+  UPDATE Ventas SET ven_est_id = (SELECT est_id FROM Estado WHERE est_tabla = 'Ventas' AND est_nombre = 'ANULADO X NC')
+  WHERE ven_id = p_ven_id;
+END//
+
+-- FRMGuiaDeRemision: 26 values in GuiaVenta's order; a guide with number '0' gets the next one of its
+-- series, which is returned.
+DROP PROCEDURE IF EXISTS sp_guia_insert//
+CREATE PROCEDURE sp_guia_insert(p_id INT, p_ven_id INT, p_serie VARCHAR(10), p_nro VARCHAR(20), p_fechaemision DATETIME,
+  p_fechatraslado DATETIME, p_ptopartida VARCHAR(200), p_ubigeo_partida INT, p_ptollegada VARCHAR(200),
+  p_ubigeo_llegada INT, p_vehi_id INT, p_licencia VARCHAR(30), p_certificado VARCHAR(50), p_mot_id INT,
+  p_tipodocventa VARCHAR(50), p_transportista VARCHAR(150), p_transportistaruc VARCHAR(11), p_observacion VARCHAR(500),
+  p_detalle VARCHAR(500), p_est_id INT, p_tipodoc_id INT, p_conddoc VARCHAR(15), p_condnombres VARCHAR(100),
+  p_condapellidos VARCHAR(100), p_pesototal DECIMAL(18,2), p_bultos DECIMAL(18,2))
+BEGIN
+  DECLARE v_nro VARCHAR(20) DEFAULT p_nro;
+  IF IFNULL(p_nro, '0') IN ('', '0') THEN
+    SELECT IFNULL(MAX(CAST(Guia_nro AS UNSIGNED)), 0) + 1 INTO v_nro FROM GuiaVenta WHERE Guia_serie = p_serie;
+  END IF;
+  INSERT INTO GuiaVenta VALUES (p_id, p_ven_id, p_serie, v_nro, p_fechaemision, p_fechatraslado, p_ptopartida,
+         p_ubigeo_partida, p_ptollegada, p_ubigeo_llegada, p_vehi_id, p_licencia, p_certificado, p_mot_id, p_tipodocventa,
+         p_transportista, p_transportistaruc, p_observacion, p_detalle, p_est_id, p_tipodoc_id, p_conddoc, p_condnombres,
+         p_condapellidos, p_pesototal, p_bultos);
+  SELECT v_nro;
+END//
+
+DROP PROCEDURE IF EXISTS sp_guia_update//
+CREATE PROCEDURE sp_guia_update(p_id INT, p_ven_id INT, p_serie VARCHAR(10), p_nro VARCHAR(20), p_fechaemision DATETIME,
+  p_fechatraslado DATETIME, p_ptopartida VARCHAR(200), p_ubigeo_partida INT, p_ptollegada VARCHAR(200),
+  p_ubigeo_llegada INT, p_vehi_id INT, p_licencia VARCHAR(30), p_certificado VARCHAR(50), p_mot_id INT,
+  p_tipodocventa VARCHAR(50), p_transportista VARCHAR(150), p_transportistaruc VARCHAR(11), p_observacion VARCHAR(500),
+  p_detalle VARCHAR(500), p_est_id INT, p_tipodoc_id INT, p_conddoc VARCHAR(15), p_condnombres VARCHAR(100),
+  p_condapellidos VARCHAR(100), p_pesototal DECIMAL(18,2), p_bultos DECIMAL(18,2))
+  UPDATE GuiaVenta SET Guia_ven_id = p_ven_id, Guia_serie = p_serie, Guia_nro = p_nro, Guia_fechaemision = p_fechaemision,
+         Guia_fechatraslado = p_fechatraslado, Guia_ptopartida = p_ptopartida, Guia_ubigeo_partida = p_ubigeo_partida,
+         Guia_ptollegada = p_ptollegada, Guia_ubigeo_llegada = p_ubigeo_llegada, Guia_vehi_id = p_vehi_id,
+         Guia_licencia = p_licencia, Guia_certificado = p_certificado, Guia_mot_id = p_mot_id,
+         Guia_tipodocventa = p_tipodocventa, Guia_transportista = p_transportista,
+         Guia_transportistaruc = p_transportistaruc, Guia_observacion = p_observacion, Guia_detalle = p_detalle,
+         Guia_est_id = p_est_id, Guia_tipodoc_id = p_tipodoc_id, Guia_conddoc = p_conddoc,
+         Guia_condnombres = p_condnombres, Guia_condapellidos = p_condapellidos, Guia_pesototal = p_pesototal,
+         Guia_bultos = p_bultos
+  WHERE Guia_id = p_id//
+
+-- ===== Legacy quotations (FrmNuevacotizacion, frmCotizacion) =====
+
+-- FrmNuevacotizacion's combos.
+DROP PROCEDURE IF EXISTS spClienteCombo//
+CREATE PROCEDURE spClienteCombo()
+  SELECT cli_id AS ClienteID, cli_nombre AS ClienteNombre FROM Clientes WHERE cli_estado = 'Activo' ORDER BY cli_nombre//
+
+DROP PROCEDURE IF EXISTS spFormaPago//
+CREATE PROCEDURE spFormaPago()
+  SELECT fpago_id AS formapagoID, fpago_nombre AS FormaPagoNombre FROM FormaPago ORDER BY fpago_id//
+
+-- 19 values in Cotizacion's column order (the 11th is ven_estcompra, the 19th the warehouse). Two names
+-- for the same insert: frmCotizacion calls sp_Cotiza_insert, FrmNuevacotizacion sp_CotizacionInsert.
+DROP PROCEDURE IF EXISTS sp_Cotiza_insert//
+CREATE PROCEDURE sp_Cotiza_insert(p_ven_id INT, p_fecha DATETIME, p_observa VARCHAR(1000), p_coti_id INT, p_doc_id INT,
+  p_serie VARCHAR(10), p_numdoc VARCHAR(20), p_cli_id INT, p_monto DECIMAL(18,2), p_us_id INT, p_estcompra INT,
+  p_cpago_id INT, p_epag_id INT, p_est_id INT, p_incigv BIT, p_NroGuia VARCHAR(30), p_FechaVcto DATETIME,
+  p_clisede_id INT, p_loc_id INT)
+  INSERT INTO Cotizacion (ven_id, Ven_Fecha, Ven_Observa, ven_coti_id, ven_doc_id, ven_serie, ven_numdoc, ven_cli_id,
+         Ven_monto, ven_us_id, ven_estcompra, ven_cpago_id, ven_epag_id, ven_est_id, ven_incigv, ven_NroGuia,
+         ven_FechaVcto, ven_clisede_id, ven_loc_id)
+  VALUES (p_ven_id, p_fecha, p_observa, p_coti_id, p_doc_id, p_serie, p_numdoc, p_cli_id, p_monto, p_us_id, p_estcompra,
+         p_cpago_id, p_epag_id, p_est_id, p_incigv, p_NroGuia, p_FechaVcto, p_clisede_id, p_loc_id)//
+
+DROP PROCEDURE IF EXISTS sp_CotizacionInsert//
+CREATE PROCEDURE sp_CotizacionInsert(p_ven_id INT, p_fecha DATETIME, p_observa VARCHAR(1000), p_coti_id INT,
+  p_doc_id INT, p_serie VARCHAR(10), p_numdoc VARCHAR(20), p_cli_id INT, p_monto DECIMAL(18,2), p_us_id INT,
+  p_estcompra INT, p_cpago_id INT, p_epag_id INT, p_est_id INT, p_incigv BIT, p_NroGuia VARCHAR(30),
+  p_FechaVcto DATETIME, p_clisede_id INT, p_loc_id INT)
+  CALL sp_Cotiza_insert(p_ven_id, p_fecha, p_observa, p_coti_id, p_doc_id, p_serie, p_numdoc, p_cli_id, p_monto, p_us_id,
+         p_estcompra, p_cpago_id, p_epag_id, p_est_id, p_incigv, p_NroGuia, p_FechaVcto, p_clisede_id, p_loc_id)//
+
+DROP PROCEDURE IF EXISTS sp_Cotiza_update//
+CREATE PROCEDURE sp_Cotiza_update(p_ven_id INT, p_fecha DATETIME, p_observa VARCHAR(1000), p_coti_id INT, p_doc_id INT,
+  p_serie VARCHAR(10), p_numdoc VARCHAR(20), p_cli_id INT, p_monto DECIMAL(18,2), p_us_id INT, p_estcompra INT,
+  p_cpago_id INT, p_epag_id INT, p_est_id INT, p_incigv BIT, p_NroGuia VARCHAR(30), p_FechaVcto DATETIME,
+  p_clisede_id INT, p_loc_id INT)
+  UPDATE Cotizacion SET Ven_Fecha = p_fecha, Ven_Observa = p_observa, ven_coti_id = p_coti_id, ven_doc_id = p_doc_id,
+         ven_serie = p_serie, ven_numdoc = p_numdoc, ven_cli_id = p_cli_id, Ven_monto = p_monto, ven_us_id = p_us_id,
+         ven_estcompra = p_estcompra, ven_cpago_id = p_cpago_id, ven_epag_id = p_epag_id, ven_est_id = p_est_id,
+         ven_incigv = p_incigv, ven_NroGuia = p_NroGuia, ven_FechaVcto = p_FechaVcto, ven_clisede_id = p_clisede_id,
+         ven_loc_id = p_loc_id
+  WHERE ven_id = p_ven_id//
+
+-- A quotation line: id (from the program), quotation, article, quantity, IGV-inclusive price, note.
+DROP PROCEDURE IF EXISTS sp_DTCotiza_insert//
+CREATE PROCEDURE sp_DTCotiza_insert(p_dtcoti_id INT, p_coti_id INT, p_art_id INT, p_cantidad DECIMAL(18,3),
+  p_precio DECIMAL(18,4), p_observa VARCHAR(500))
+  INSERT INTO DTCotizacion (dtcoti_id, dtcoti_coti_id, dtcoti_art_id, dtcoti_cantidad, dtcoti_precio, dtcoti_observa)
+  VALUES (p_dtcoti_id, p_coti_id, p_art_id, p_cantidad, p_precio, p_observa)//
+
+-- The quotation becomes a sale (state Registrado, payment Pendiente) and is marked 'Venta Registrada';
+-- returns the new ven_id, to which the caller then adds the lines (sp_inventario_nuevo, tipo 2).
+DROP PROCEDURE IF EXISTS sp_CotiVenta_insert//
+CREATE PROCEDURE sp_CotiVenta_insert(p_coti_id INT)
+BEGIN
+  DECLARE v_id INT;
+  SELECT IFNULL(MAX(ven_id), 0) + 1 INTO v_id FROM Ventas;
+  INSERT INTO Ventas (ven_id, ven_fecha, ven_coti_id, ven_doc_id, ven_cli_id, Ven_monto, ven_us_id, ven_loc_id,
+         ven_cpago_id, ven_epag_id, ven_est_id, ven_incigv, ven_NroGuia, ven_FechaVcto, ven_observa, ven_clisede_id)
+  SELECT v_id, NOW(), q.ven_id, IFNULL(q.ven_doc_id, 8), q.ven_cli_id, q.Ven_monto, q.ven_us_id, q.ven_loc_id,
+         q.ven_cpago_id, 1, (SELECT est_id FROM Estado WHERE est_tabla = 'Ventas' AND est_nombre = 'Registrado'),
+         q.ven_incigv, q.ven_NroGuia, NULLIF(q.ven_FechaVcto, '1900-01-01'), q.Ven_Observa, q.ven_clisede_id
+  FROM Cotizacion q WHERE q.ven_id = p_coti_id;
+  UPDATE Cotizacion SET ven_est_id = (SELECT est_id FROM Estado WHERE est_tabla = 'Cotizacion' AND est_nombre = 'Venta Registrada')
+  WHERE ven_id = p_coti_id;
+  SELECT v_id;
+END//
+
+DROP PROCEDURE IF EXISTS sp_CotizacionGetByID//
+CREATE PROCEDURE sp_CotizacionGetByID(p_ven_id INT)
+  SELECT q.ven_serie, q.ven_numdoc, q.Ven_Fecha, q.ven_cli_id, IFNULL(c.cli_doc, '') AS cli_doc, q.ven_cpago_id,
+         q.ven_incigv, IFNULL(q.Ven_Observa, '') AS Ven_Observa, q.Ven_monto
+  FROM Cotizacion q
+  LEFT JOIN Clientes c ON c.cli_id = q.ven_cli_id
+  WHERE q.ven_id = p_ven_id//
+
+DROP PROCEDURE IF EXISTS sp_DTCotizacionGetByID//
+CREATE PROCEDURE sp_DTCotizacionGetByID(p_id INT)
+  SELECT dtcoti_id, Art_id AS art_id, Articulo, Cantidad, Precio, Importe, precioigv
+  FROM V_DTCotizacion WHERE Doc_id = p_id ORDER BY dtcoti_id//
+
+-- ===== Corporate sale (FrmRegistroVentaNew): each procedure takes the names its caller sends =====
+
+-- A new sale in state Registrado, payment Pendiente, as a Proforma until spVentas_Facturar; returns its ven_id.
+DROP PROCEDURE IF EXISTS spVentas_Insert//
+CREATE PROCEDURE spVentas_Insert(p_ven_fecha DATE, p_ven_oc VARCHAR(50), p_ven_coti_id INT, p_ven_cli_id INT,
+  p_ven_monto DECIMAL(18,2), p_ven_us_id INT, p_ven_loc_id INT, p_ven_cpago_id INT, p_ven_incigv BIT,
+  p_ven_guia VARCHAR(30), p_ven_fechavcto DATE)
+BEGIN
+  DECLARE v_id INT;
+  SELECT IFNULL(MAX(ven_id), 0) + 1 INTO v_id FROM Ventas;
+  INSERT INTO Ventas (ven_id, ven_fecha, ven_oc, ven_coti_id, ven_doc_id, ven_cli_id, Ven_monto, ven_us_id, ven_loc_id,
+         ven_cpago_id, ven_epag_id, ven_est_id, ven_incigv, ven_NroGuia, ven_FechaVcto)
+  VALUES (v_id, p_ven_fecha, p_ven_oc, IFNULL(p_ven_coti_id, 0), 8, p_ven_cli_id, p_ven_monto, p_ven_us_id, p_ven_loc_id,
+         p_ven_cpago_id, 1, (SELECT est_id FROM Estado WHERE est_tabla = 'Ventas' AND est_nombre = 'Registrado'),
+         p_ven_incigv, p_ven_guia, p_ven_fechavcto);
+  SELECT v_id;
+END//
+
+DROP PROCEDURE IF EXISTS spVentas_Update//
+CREATE PROCEDURE spVentas_Update(p_ven_id INT, p_ven_fecha DATE, p_ven_oc VARCHAR(50), p_ven_coti_id INT,
+  p_ven_cli_id INT, p_ven_monto DECIMAL(18,2), p_ven_us_id INT, p_ven_loc_id INT, p_ven_cpago_id INT,
+  p_ven_incigv BIT, p_ven_NroGuia VARCHAR(30), p_ven_FechaVcto DATE)
+  UPDATE Ventas SET ven_fecha = p_ven_fecha, ven_oc = p_ven_oc, ven_coti_id = IFNULL(p_ven_coti_id, 0),
+         ven_cli_id = p_ven_cli_id, Ven_monto = p_ven_monto, ven_us_id = p_ven_us_id, ven_loc_id = p_ven_loc_id,
+         ven_cpago_id = p_ven_cpago_id, ven_incigv = p_ven_incigv, ven_NroGuia = p_ven_NroGuia,
+         ven_FechaVcto = p_ven_FechaVcto
+  WHERE ven_id = p_ven_id//
+
+DROP PROCEDURE IF EXISTS spDTVentas_Insert//
+CREATE PROCEDURE spDTVentas_Insert(p_dtven_ven_id INT, p_dtven_item INT, p_dtven_art_id INT, p_dtven_alm_id INT,
+  p_dtven_cantidad DECIMAL(18,3), p_dtven_precio DECIMAL(18,4), p_dtven_descuento DECIMAL(18,2),
+  p_dtven_valorunitario DECIMAL(18,4), p_dtven_subtotal DECIMAL(18,2), p_dtven_igv DECIMAL(18,2),
+  p_dtven_total DECIMAL(18,2), p_dtven_observacion VARCHAR(200), p_dtven_factor DECIMAL(18,4),
+  p_dtven_costounitario DECIMAL(18,4), p_dtven_costototal DECIMAL(18,2))
+  INSERT INTO DTVentas (dtven_ven_id, dtven_item, dtven_art_id, dtven_alm_id, dtven_cantidad, dtven_precio,
+         dtven_descuento, dtven_valorunitario, dtven_subtotal, dtven_igv, dtven_total, dtven_observacion, dtven_factor,
+         dtven_costounitario, dtven_costototal)
+  VALUES (p_dtven_ven_id, p_dtven_item, p_dtven_art_id, p_dtven_alm_id, p_dtven_cantidad, p_dtven_precio,
+         IFNULL(p_dtven_descuento, 0), p_dtven_valorunitario, p_dtven_subtotal, p_dtven_igv, p_dtven_total,
+         IFNULL(p_dtven_observacion, ''), IFNULL(p_dtven_factor, 1), IFNULL(p_dtven_costounitario, 0),
+         IFNULL(p_dtven_costototal, 0))//
+
+DROP PROCEDURE IF EXISTS spDTVentas_Delete//
+CREATE PROCEDURE spDTVentas_Delete(p_ven_id INT)
+  DELETE FROM DTVentas WHERE dtven_ven_id = p_ven_id//
+
+-- Registrado -> Confirmado.
+DROP PROCEDURE IF EXISTS spVentas_Confirmar//
+CREATE PROCEDURE spVentas_Confirmar(p_ven_id INT)
+  UPDATE Ventas SET ven_est_id = (SELECT est_id FROM Estado WHERE est_tabla = 'Ventas' AND est_nombre = 'Confirmado')
+  WHERE ven_id = p_ven_id//
+
+-- Confirmado -> Facturado: the document type, the next number of its series and the invoice data.
+DROP PROCEDURE IF EXISTS spVentas_Facturar//
+CREATE PROCEDURE spVentas_Facturar(p_ven_id INT, p_ven_doc_id INT, p_ven_serie VARCHAR(10), p_ven_cpago_id INT,
+  p_ven_FechaVcto DATE, p_ven_partrib_id INT, p_ven_observa VARCHAR(500), p_ven_NroOc VARCHAR(50),
+  p_ven_NroGuia VARCHAR(30))
+BEGIN
+  DECLARE v_num INT;
+  SELECT IFNULL(MAX(CAST(ven_numdoc AS UNSIGNED)), 0) + 1 INTO v_num FROM Ventas WHERE ven_serie = p_ven_serie;
+  UPDATE Ventas SET ven_doc_id = p_ven_doc_id, ven_serie = p_ven_serie, ven_numdoc = v_num,
+         ven_cpago_id = p_ven_cpago_id, ven_FechaVcto = p_ven_FechaVcto, ven_partrib_id = p_ven_partrib_id,
+         ven_observa = p_ven_observa, ven_NroOc = p_ven_NroOc, ven_NroGuia = p_ven_NroGuia,
+         ven_est_id = (SELECT est_id FROM Estado WHERE est_tabla = 'Ventas' AND est_nombre = 'Facturado')
+  WHERE ven_id = p_ven_id;
+END//
+
+DROP PROCEDURE IF EXISTS spVentas_Delete//
+CREATE PROCEDURE spVentas_Delete(p_ven_id INT)
+BEGIN
+  DELETE FROM DTVentas WHERE dtven_ven_id = p_ven_id;
+  DELETE FROM Ventas WHERE ven_id = p_ven_id;
 END//
 
 DELIMITER ;

@@ -17,7 +17,8 @@ VALUES (1, 'IGV', 18), (2, 'Retencion', 3), (3, 'Detraccion', 15);
 -- Reference rows the screens assume (ids and names the code hard-codes).
 INSERT INTO Series (terminal, serie_doc_id, serie_printer, serie_numero, TipoDoc, Nro)
 VALUES ('CAJA01', 2, 'IMP-FACTURAS', 1, 'BOLETA', NULL),
-       ('CAJA01', 4, 'IMP-TICKETS', 999, 'VENTA LIBRE', NULL);
+       ('CAJA01', 4, 'IMP-TICKETS', 999, 'VENTA LIBRE', NULL),
+       ('CAJA01', 13, 'IMP-FACTURAS', 1, 'GUIA DE REMISION', 'T001');
 
 INSERT INTO Documentos (doc_id, doc_nombre) VALUES
   (1, 'Factura'), (2, 'Boleta'), (3, 'Otros'), (4, 'Venta Libre'), (5, 'FacturaElectronica'),
@@ -96,3 +97,35 @@ INSERT INTO TIPOEGRESO VALUES (1, 'Transferencia', 2, 'Activo', '1-2-3-4-5'), (2
                               (7, 'Pago a Proveedores', 1, 'Activo', '1-2-3-4-5');
 INSERT INTO SubTipoMovimientos VALUES (1, 'Ninguno', 0, 'Ingreso', 'Activo'), (2, 'Efectivo', 2, 'Ingreso', 'Activo'),
                                       (3, 'Ninguno', 0, 'Egreso', 'Activo');
+
+INSERT INTO CondicionesVenta (cond_id, cond_nombre, cond_estado) VALUES
+  (1, 'Precios expresados en soles, incluyen IGV.', 'Activo'),
+  (2, 'Validez de la oferta: 15 dias calendario.', 'Activo'),
+  (3, 'Entrega: inmediata, previa confirmacion de stock.', 'Activo'),
+  (4, 'Lugar de entrega: en almacen del cliente (Lima Metropolitana).', 'Activo'),
+  (5, 'Forma de pago: contado contra entrega.', 'Activo');
+
+INSERT INTO EstadoPago (epago_id, epago_nombre) VALUES (1, 'Pendiente'), (2, 'Cancelado Parcial'), (3, 'Cancelado Total');
+
+-- Opening balances: an article with no warehouse row yet has its stock at store 1.
+INSERT INTO SaldoArticulo (sald_art_id, sald_alm_id, sald_cantidad, sald_costo)
+SELECT art_id, 1, art_stock, art_precioCompra FROM Articulos a
+WHERE NOT EXISTS (SELECT 1 FROM SaldoArticulo s WHERE s.sald_art_id = a.art_id);
+
+INSERT INTO InventarioVigente (inv_id) SELECT art_id FROM Articulos;
+
+-- The central warehouse the store orders are dispatched from (Frmguiasdespacho looks it up by this name),
+-- and the entry side of a transfer (the exit side is the 'Transferencia' type).
+INSERT INTO Locales (loc_id, Loc_Nombre, loc_TipoArea, loc_estado, loc_codestab)
+VALUES (2, 'AlmacenCentral', 'Almacen', 'Activo', '0000');
+
+INSERT INTO TipoInventario (TipoInv_id, TipoInv_Nombre, TipoInv_Mov, tipoinv_codSunat, agrupacion)
+VALUES (7, 'Ingreso por transferencia', 1, '11', 'Transferencia');
+
+INSERT INTO MotivoTraslado (mot_id, mot_nombre) VALUES
+  (1, 'VENTA'), (2, 'COMPRA'), (4, 'TRASLADO ENTRE ESTABLECIMIENTOS DE LA MISMA EMPRESA'),
+  (8, 'IMPORTACION'), (9, 'EXPORTACION'), (13, 'OTROS');
+
+INSERT INTO TipodocIdent (tipodoc_id, tipoDoc_ncorto, tipodoc_nombre) VALUES
+  (1, 'DNI', 'DOCUMENTO NACIONAL DE IDENTIDAD'), (4, 'CE', 'CARNET DE EXTRANJERIA'),
+  (6, 'RUC', 'REGISTRO UNICO DE CONTRIBUYENTES'), (7, 'PAS', 'PASAPORTE');

@@ -107,6 +107,107 @@ Partial Public Class FRMRegistroVentas
         End Try
         Return endpoint
     End Function
+
+    ''' <summary>
+    ''' Sends the invoiced sale to the PSE as FrmventaElectronica.FacturaNubefact does: the NUBEFACT and
+    ''' NUBEFACT_ITEMS rows that spGeneraFactElectronicaNubeFact prepares become "campo|valor|" lines,
+    ''' written to the Facturador file and posted by sendTxt. FactElectOBS "True" (retención) puts the
+    ''' credit text of txtcomentario in observaciones; factElectDETRAC "True" marks the detracción.
+    ''' </summary>
+    Public Sub FacturarNubefact(FactElectOBS As String, factElectDETRAC As String)
+        Dim ven_id As Long = Val(txtven_id.Text)
+        Dim codigoDoc As String = "20000000001" & If(UCase(Strings.Left(txtserie.Text, 1)) = "F", "-01-", "-03-") & txtserie.Text & "-" & Strings.Right("00000000" & txtnumdoc.Text, 8)
+        Dim RutaFile As String = "D:\Sistema\Facturador\" & codigoDoc & ".txt"
+        Dim cadena As String = ""
+        Try
+            ctrl.GuardarDatos("spGeneraFactElectronicaNubeFact " & ven_id)
+            ctrl.LLenarGridview(dgsunat, "Select  operacion,tipo_de_comprobante,serie,numero,sunat_transaction,cliente_tipo_de_documento,cliente_numero_de_documento,cliente_denominacion,cliente_direccion,cliente_email,cliente_email_1,cliente_email_2,fecha_de_emision,fecha_de_vencimiento,moneda,	tipo_de_cambio,	porcentaje_de_igv,descuento_global,total_descuento,total_anticipo,total_gravada,total_inafecta,	total_exonerada,total_igv,total_gratuita,total_otros_cargos,total,percepcion_tipo,percepcion_base_imponible,total_percepcion,total_incluido_percepcion,detraccion,observaciones,documento_que_se_modifica_tipo,documento_que_se_modifica_serie,documento_que_se_modifica_numero,tipo_de_nota_de_credito,tipo_de_nota_de_debito,enviar_automaticamente_a_la_sunat,enviar_automaticamente_al_cliente,codigo_unico,condiciones_de_pago,medio_de_pago,placa_vehiculo,orden_compra_servicio,formato_de_pdf From NUBEFACT Where Estado='" & ven_id & "'")
+            ctrl.LLenarGridview(dgsunatitems, "select item,unidad_medida,codigo_interno,descripcion_producto,cantidad,valor_unitario,precio_unitario,descuento_antesdimpuesto,subtotal,tipo_igv,total_igv,total_linea,anticipo,serie_anticipo,numero_anticipo,codigo_sunat from NUBEFACT_ITEMS  Where Estado='" & ven_id & "'")
+
+            For Each row As DataGridViewRow In dgsunat.Rows
+                If row.IsNewRow Then Continue For
+                For Each c As DataGridViewCell In row.Cells
+                    Dim campo As String = dgsunat.Columns(c.ColumnIndex).HeaderText
+                    Dim valor As String = c.Value.ToString
+                    If campo = "observaciones" AndAlso FactElectOBS = "True" Then valor = txtcomentario.Text
+                    If campo = "detraccion" AndAlso factElectDETRAC = "True" Then valor = "true"
+                    cadena &= campo & "|" & valor & "|" & Environment.NewLine
+                    If campo = "formato_de_pdf" Then Exit For
+                Next
+            Next
+            For Each row As DataGridViewRow In dgsunatitems.Rows
+                If row.IsNewRow Then Continue For
+                For Each c As DataGridViewCell In row.Cells
+                    cadena &= c.Value.ToString & "|"
+                Next
+                cadena &= Environment.NewLine
+            Next
+            File.WriteAllText(RutaFile, cadena)
+            ctrl.actualizaDato("Update Cobranza Set cob_estadoFact='TXT' Where cob_ven_id=" & ven_id)
+
+            Dim respuesta As String = sendTxt(RutaFile)
+            lblmensaje.Text = respuesta
+            respuesta = respuesta.Replace(vbCrLf, "").Replace("""", "").Replace("(", "").Replace(")", "").Replace("'", "")
+            If respuesta.Substring(0, 5).ToUpper <> "ERROR" Then
+                ' The QR text lies between "cadena_para_codigo_qr|" and the "|" before codigo_hash.
+                Dim aa As Integer = InStr(respuesta, "cadena_para_codigo_qr|") + Len("cadena_para_codigo_qr|")
+                Dim bb As Integer = InStr(respuesta, "codigo_hash") - 3
+                ctrl.actualizaDato("Update Cobranza Set cob_estadoFact='" & Mid(respuesta, aa, bb - aa + 1) & "' Where cob_ven_id=" & ven_id)
+            Else
+                MsgBox("OCURRRIO PROBLEMAS DE ENVIO A OSE")
+                ctrl.actualizaDato("Update Cobranza Set cob_estadoFact='" & respuesta & "' Where cob_ven_id=" & ven_id)
+            End If
+        Catch ex As Exception
+            lblmensaje.Text = ex.Message
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sends the invoiced sale to the OSE as FrmventaElectronica.FacturarSunat does: spGeneraFactElectronica
+    ''' fills TSunat, whose rows are joined with "|" up to the "FIN" cell, written to the Facturador file
+    ''' and posted in base64 to the OSE parser. FactElectOBS (retención) and factElectDETRAC (detracción)
+    ''' are the procedure's two flags ('0' from FrmventaElectronica). Returns "OK" or the OSE's message.
+    ''' </summary>
+    Public Function FacturarSunat(FactElectOBS As String, factElectDETRAC As String) As String
+        Dim ven_id As Long = Val(txtven_id.Text)
+        Dim tipoComprobante As Integer = If(UCase(Strings.Left(txtserie.Text, 1)) = "F", 1, 2)
+        Dim serieDoc As String = txtserie.Text & "-" & Strings.Right("00000000" & txtnumdoc.Text, 8)
+        Dim codigoDoc As String = "20000000001" & If(tipoComprobante = 1, "-01-", "-03-") & serieDoc
+        Dim RutaFile As String = "D:\Sistema\Facturador\" & codigoDoc & ".txt"
+        Dim fechaVcto As String = If(UCase(cbocpagnombre.Text) = "CONTADO", "19000101", Format(dtfechavcto.Value, "yyyyMMdd"))
+        Dim cadena As String = ""
+        Dim respuesta As String
+        Try
+            ctrl.GuardarDatos("spGeneraFactElectronica " & ven_id & "," & tipoComprobante & ",'" & Replace(serieDoc, "'", "''") & "','" & Format(Now, "yyyy-MM-dd") & "','" & Replace(txtclidoc.Text, "'", "''") & "','" & Replace(txtvenmontoletras.Text, "'", "''") & "','" & FactElectOBS & "','" & factElectDETRAC & "','" & fechaVcto & "'")
+            ctrl.LLenarGridview(dgsunat, "Select C0,C1,C2,C3,C4,C5,C6,C7,C8,C9,C10,C11,C12,C13,C14,C15,C16,C17,C18,C19,C20,C21,C22,C23,C24,C25,C26,C27,C28,C29 From TSunat Where Estado='" & ven_id & "'")
+            For Each row As DataGridViewRow In dgsunat.Rows
+                If row.IsNewRow Then Continue For
+                Dim celdas As New List(Of String)
+                For Each c As DataGridViewCell In row.Cells
+                    If c.Value.ToString = "FIN" Then Exit For
+                    celdas.Add(c.Value.ToString)
+                Next
+                cadena &= String.Join("|", celdas) & Environment.NewLine
+            Next
+            File.WriteAllText(RutaFile, cadena)
+
+            Dim envio As New Newtonsoft.Json.Linq.JObject(
+                New Newtonsoft.Json.Linq.JProperty("customer", New Newtonsoft.Json.Linq.JObject(
+                    New Newtonsoft.Json.Linq.JProperty("username", "<USUARIO_OSE>"),
+                    New Newtonsoft.Json.Linq.JProperty("password", "<CLAVE_OSE>"))),
+                New Newtonsoft.Json.Linq.JProperty("fileName", codigoDoc & ".json"),
+                New Newtonsoft.Json.Linq.JProperty("fileContent", Convert.ToBase64String(File.ReadAllBytes(RutaFile))))
+            Using client As New WebClient()
+                client.Headers.Add(HttpRequestHeader.ContentType, "application/json")
+                Dim r As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.Linq.JObject.Parse(client.UploadString(My.Settings.OseParserRuta, "POST", envio.ToString()))
+                respuesta = If(r("responseCode").ToString() = "0", "OK", r("responseContent").ToString())
+            End Using
+        Catch ex As Exception
+            respuesta = ex.Message
+        End Try
+        lblmensaje.Text = respuesta
+        Return respuesta
+    End Function
     Public Sub generaqr(cadenaqr As String)
 
     End Sub

@@ -71,7 +71,7 @@ Partial Public Class FRMRegistroVentas
     ''' <summary>
     ''' This is Private at form level, because Dim in a class declares a private field.
     ''' </summary>
-    Dim ctrl As clasebd
+    Dim ctrl As New clasebd
     ''' <summary>
     ''' This is False until it is assigned, so a new form starts outside whatever state True marks.
     ''' </summary>

@@ -7,7 +7,7 @@ Public Class FrmAsignacionArticulos
     Public unidad As String
     Dim cc_id, area_id As Integer
     ''' <summary>
-    ''' 1 or 2. Chooses the article search form, whether the stock limit applies, and which
+    ''' 1 or 2. Chooses whether the stock limit applies, and which
     ''' procedure saves each line.
     ''' </summary>
     Public NroMov As Byte
@@ -185,10 +185,10 @@ Public Class FrmAsignacionArticulos
     End Sub
     Private Sub Txtart_id_DoubleClick(sender As Object, e As EventArgs) Handles Txtart_id.DoubleClick
         If NroMov = 1 Then
-            FrmBuscaArticulos.xfrom = "ASIGNA"
-            FrmBuscaArticulos.Almao = Cboalmacen.Text
-            FrmBuscaArticulos.ShowDialog()
-            FrmBuscaArticulos.Dispose()
+            FRMBuscarArticulo.xfrom = "ASIGNA"
+            FRMBuscarArticulo.Almao = Cboalmacen.Text
+            FRMBuscarArticulo.ShowDialog()
+            FRMBuscarArticulo.Dispose()
         ElseIf NroMov = 2 Then
             FRMBuscarArticulo.xfrom = "ASIGNA"
             FRMBuscarArticulo.Almao = Cboalmacen.Text

@@ -724,19 +724,18 @@ Public Class FrmNuevacotizacion
         cad = "spFormaPago"
         dt7 = New DataTable
         dt7 = cls.LlenarDT(cad)
-        CboCliente.DataSource = dt7
-        CboCliente.DisplayMember = "formapagoID"
-        CboCliente.ValueMember = "FormaPagoNombre"
+        CboFormaPago.DataSource = dt7
+        CboFormaPago.DisplayMember = "FormaPagoNombre"
+        CboFormaPago.ValueMember = "formapagoID"
 
         Dim sqlcbonombrecpago, sqlcbonombreepago, sqlcbonombreestado, sqlcbonombredoc, sqldgvcondiciones, xsql6 As String
         xsql6 = "select distinct Cpag_nombre from CondicionPago"
+        sqlcbonombreepago = "select distinct Epago_nombre from EstadoPago"
         sqlcbonombreestado = "select distinct Est_nombre from Estado where Est_tabla='Ventas'"
         sqlcbonombredoc = "select distinct doc_nombre from Documentos"
         sqldgvcondiciones = "Select cond_nombre From CondicionesVenta Where cond_estado='Activo'"
         Dim CadAlmacen As String
         CadAlmacen = "Select Loc_Nombre from Locales Where loc_TipoArea='Almacen' and loc_estado='Activo' order by 1"
-        cls.llenarcbo(CboCliente, sqlcbonombrecpago)
-        cls.llenarcbo(CboFormaPago, xsql6)
         cls.llenarcbo(cboepagnombre, sqlcbonombreepago)
         cls.llenarcbo(cboestnombre, sqlcbonombreestado)
         cls.llenarcbo(cbodocnombre, sqlcbonombredoc)

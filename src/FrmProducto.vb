@@ -319,7 +319,7 @@ Public Class FrmProducto
     End Sub
 
     Private Sub btnConsulta_Click(sender As Object, e As EventArgs) Handles btnConsulta.Click
-        frmConsultaArticulos.Show()
+        FrmStockArticulos.Show()
     End Sub
 
     Private Sub Btnunidadmed_Click(sender As Object, e As EventArgs) Handles Btnunidadmed.Click

@@ -23,7 +23,7 @@ Partial Public Class FrmRegistroVentaNew
             .Columns("Art_id").Visible = False
             .Columns("ValorUnitario").Visible = False
             .Columns("SubTotal").Visible = False
-            .Columns("IGV").Visible = False
+            .Columns("Igv").Visible = False
             .Columns("Factor").Visible = False
 
             .Columns("Cantidad").DefaultCellStyle.Format = "N3"

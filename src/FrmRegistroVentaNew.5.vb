@@ -4,6 +4,7 @@ Partial Public Class FrmRegistroVentaNew
     Inherits System.Windows.Forms.Form
 
     Public Enum EstadoFormulario
+        Ninguno = -1
         Consulta
         Nuevo
         Edicion

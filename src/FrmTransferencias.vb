@@ -291,15 +291,15 @@ Public Class FrmTransferencias
     ''' </summary>
     Private Sub Txtart_id_DoubleClick(sender As Object, e As EventArgs) Handles Txtart_id.DoubleClick
         If NroMov = 1 Then
-            FrmBuscaArticulos.xfrom = "ASIGNA"
-            FrmBuscaArticulos.almao = CboalmacenO.Text
-            FrmBuscaArticulos.ShowDialog()
-            FrmBuscaArticulos.Dispose()
+            FRMBuscarArticulo.xfrom = "ASIGNA"
+            FRMBuscarArticulo.almao = CboalmacenO.Text
+            FRMBuscarArticulo.ShowDialog()
+            FRMBuscarArticulo.Dispose()
         ElseIf NroMov = 2 Then
-            FrmBuscaArticulos.xfrom = "ASIGNA"
-            FrmBuscaArticulos.almao = CboalmacenO.Text
-            FrmBuscaArticulos.ShowDialog()
-            FrmBuscaArticulos.Dispose()
+            FRMBuscarArticulo.xfrom = "ASIGNA"
+            FRMBuscarArticulo.almao = CboalmacenO.Text
+            FRMBuscarArticulo.ShowDialog()
+            FRMBuscarArticulo.Dispose()
 
         End If
 
@@ -362,15 +362,15 @@ Public Class FrmTransferencias
     Private Sub Txtart_id_KeyDown(sender As Object, e As KeyEventArgs) Handles Txtart_id.KeyDown
         If e.KeyCode <> Keys.Enter Then Exit Sub
         If NroMov = 1 Then
-            FrmBuscaArticulos.xfrom = "ASIGNA"
-            FrmBuscaArticulos.almao = CboalmacenO.Text
-            FrmBuscaArticulos.ShowDialog()
-            FrmBuscaArticulos.Dispose()
+            FRMBuscarArticulo.xfrom = "ASIGNA"
+            FRMBuscarArticulo.almao = CboalmacenO.Text
+            FRMBuscarArticulo.ShowDialog()
+            FRMBuscarArticulo.Dispose()
         ElseIf NroMov = 2 Then
-            FrmBuscaArticulos.xfrom = "ASIGNA"
-            FrmBuscaArticulos.almao = CboalmacenO.Text
-            FrmBuscaArticulos.ShowDialog()
-            FrmBuscaArticulos.Dispose()
+            FRMBuscarArticulo.xfrom = "ASIGNA"
+            FRMBuscarArticulo.almao = CboalmacenO.Text
+            FRMBuscarArticulo.ShowDialog()
+            FRMBuscarArticulo.Dispose()
 
         End If
     End Sub

@@ -37,6 +37,20 @@ Public Class MDIPrincipal
 
     Private Sub FtnControlVentas_Click(sender As Object, e As EventArgs) Handles FtnControlVentas.Click
         MostrarSubmenu(PanelVentasSubmenu)
+        Abrir(frmcontrolVentas)
+    End Sub
+
+    Private Sub Fbtnventacoorp_Click(sender As Object, e As EventArgs) Handles Fbtnventacoorp.Click
+        AbrirFormulario(FrmVentaCorporativa)
+    End Sub
+
+    Private Sub BtnCotizacion_Click(sender As Object, e As EventArgs) Handles BtnCotizacion.Click
+        Abrir(FrmCotizacionNew)
+    End Sub
+
+    ''' <summary>Both open the point of sale the way frmcontrolVentas does: as a dialog.</summary>
+    Private Sub FbtnVentarapida_Click(sender As Object, e As EventArgs) Handles FbtnVentarapida.Click, Fbtncotizar.Click
+        FRMGeneracionTiket.ShowDialog()
     End Sub
 
     Private Sub MDIParent_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -66,6 +80,9 @@ Public Class MDIPrincipal
         AgregarPantalla(VentasToolStripMenuItem, "Sucursales por Cliente", Sub() Abrir(frmClisede))
         AgregarPantalla(VentasToolStripMenuItem, "Separar Cotización", Sub() Abrir(FrmCotizacionSepararcotizacion))
         AgregarPantalla(VentasToolStripMenuItem, "Parámetros de Inicio", Sub() Abrir(FRMInicio))
+        AgregarPantalla(VentasToolStripMenuItem, "Cotización de Productos", Sub() Abrir(frmCotizacion))
+        AgregarPantalla(VentasToolStripMenuItem, "Nueva Cotización", Sub() Abrir(FrmNuevacotizacion))
+        AgregarPantalla(VentasToolStripMenuItem, "Control de Facturas Electrónicas", Sub() Abrir(FrmControlfacturasvb))
         AgregarPantalla(AlmacenToolStripMenuItem, "Inventario Físico", Sub() Abrir(FrmInventario))
         AgregarPantalla(AlmacenToolStripMenuItem, "Stock por Tienda y Almacén", Sub() Abrir(Inventario2020))
         AgregarPantalla(AlmacenToolStripMenuItem, "Kardex", Sub() Abrir(FrmKardex))
@@ -73,8 +90,12 @@ Public Class MDIPrincipal
         AgregarPantalla(AlmacenToolStripMenuItem, "Control de Stock", Sub() Abrir(FrmStockArticulos))
         AgregarPantalla(AlmacenToolStripMenuItem, "Precios de Artículos", Sub() Abrir(FRMPrecioArticulos))
         AgregarPantalla(AlmacenToolStripMenuItem, "Clases de Artículos", Sub() Abrir(FrmClaseArticulos))
+        AgregarPantalla(AlmacenToolStripMenuItem, "Pedidos y Traslados", Sub() Abrir(frmPedidosyTraslados))
+        AgregarPantalla(AlmacenToolStripMenuItem, "Registro de Unidades", Sub() Abrir(FRMRegistroUnidades))
         AgregarPantalla(CajaToolStripMenuItem, "Proveedores", Sub() Abrir(FrmProveedor))
         AgregarPantalla(CajaToolStripMenuItem, "Registro de Pagos", Sub() Abrir(FrmRegPagos))
+        AgregarPantalla(CajaToolStripMenuItem, "Compras", Sub() Abrir(FrmCompras))
+        AgregarPantalla(CajaToolStripMenuItem, "Órdenes de Compra", Sub() Abrir(frmlistadoOC))
         AgregarPantalla(CajaToolStripMenuItem, "Ingresos de Caja", Sub() Abrir(frmCajaingreso))
         AgregarPantalla(CajaToolStripMenuItem, "Traslados de Efectivo", Sub() Abrir(frmCajatraslado))
         AgregarPantalla(CajaToolStripMenuItem, "Cajas", Sub() Abrir(frmcajas))

@@ -12,6 +12,7 @@
 '   spX 1,'a' / spX'a' / EXEC[UTE] spX ... -> CALL spX(1, 'a'); a bare word argument becomes a string, missing trailing
 '                                            arguments NULL (the procedure's parameter count comes from information_schema)
 '   SET FMTONLY ON|OFF; SET NO_BROWSETABLE ON|OFF;  -> removed (FMTONLY ON: the caller sends metadata only)
+'   SELECT a, * FROM t                    -> SELECT a, t.* FROM t (MariaDB takes a bare * only first)
 Imports System.Text.RegularExpressions
 
 Enum Clase
@@ -61,6 +62,8 @@ Module Reescritor
     Function Reescribir(texto As String, contarParametros As Func(Of String, Integer), ByRef soloFormato As Boolean) As String
         soloFormato = Regex.IsMatch(texto, "\bSET\s+FMTONLY\s+ON\b", RegexOptions.IgnoreCase)
         texto = Regex.Replace(texto, "\bSET\s+(FMTONLY|NO_BROWSETABLE)\s+(ON|OFF)\s*;?", " ", RegexOptions.IgnoreCase)
+        texto = Regex.Replace(texto, "^(\s*SELECT\b(?:(?!\bFROM\b).)*?),\s*\*(\s+FROM\s+(?:dbo\.)?(\w+))", "$1, $3.*$2",
+                              RegexOptions.IgnoreCase Or RegexOptions.Singleline)
         Dim resultado As New List(Of String)
         Dim actual As New List(Of Nodo)
         For Each n In Arbol(Tokens(texto)).Concat({New Nodo(Clase.Simbolo, ";")})

@@ -67,26 +67,58 @@ Public Class InicioTests
 
     <Fact>
     Public Sub ElMenuAbreCadaPantalla()
-        Dim principal = Arrancar(Sub(login)
-                                     LlenarLogin(login, "admin", "admin")
-                                     login.btnAceptar.PerformClick()
-                                 End Sub)
+        Dim principal = Entrar()
         Try
             Dim menus = {principal.VentasToolStripMenuItem, principal.AlmacenToolStripMenuItem, principal.CajaToolStripMenuItem, principal.UsuariosToolStripMenuItem}
             Dim opciones = menus.SelectMany(Function(m) m.DropDownItems.Cast(Of ToolStripItem)()).ToList()
-            Assert.Equal(24, opciones.Count)
+            Assert.Equal(31, opciones.Count)
             For Each opcion In opciones
-                Dim antes = Application.OpenForms.Cast(Of Form)().ToList()
-                Dim textos = Mensajes(Sub() opcion.PerformClick())
-                Assert.True(textos.Count = 0, opcion.Text & ": " & String.Join(" / ", textos))
-                Dim abierta = Application.OpenForms.Cast(Of Form)().Except(antes).FirstOrDefault()
-                If abierta Is Nothing Then abierta = principal.PanelContenedor.Controls.OfType(Of Form)().FirstOrDefault()
-                Assert.True(abierta IsNot Nothing AndAlso abierta.Visible, opcion.Text)
-                abierta.Dispose()
+                AbreUnaPantalla(principal, opcion.Text, Sub() opcion.PerformClick())
             Next
         Finally
             principal.Dispose()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub LosBotonesLateralesAbrenSusPantallas()
+        Dim principal = Entrar()
+        Try
+            Assert.IsType(Of PrineRa.frmcontrolVentas)(AbreUnaPantalla(principal, "Control Ventas", Sub() principal.FtnControlVentas.PerformClick()))
+            Assert.IsType(Of PrineRa.FrmVentaCorporativa)(AbreUnaPantalla(principal, "Venta Coorporativa", Sub() principal.Fbtnventacoorp.PerformClick()))
+            Assert.IsType(Of PrineRa.FrmCotizacionNew)(AbreUnaPantalla(principal, "Cotización", Sub() principal.BtnCotizacion.PerformClick()))
+            For Each boton As Button In {principal.Fbtncotizar, principal.FbtnVentarapida}
+                Dim tiket As Form = Nothing
+                Dim textos = Mensajes(Sub() ConTimer(Function()
+                                                         tiket = Application.OpenForms.OfType(Of PrineRa.FRMGeneracionTiket)().FirstOrDefault(Function(f) f.Visible)
+                                                         tiket?.Close()
+                                                         Return tiket IsNot Nothing
+                                                     End Function, Sub() boton.PerformClick()))
+                Assert.True(textos.Count = 0, boton.Text & ": " & String.Join(" / ", textos))
+                Assert.NotNull(tiket)
+            Next
+        Finally
+            principal.Dispose()
+        End Try
+    End Sub
+
+    Private Function Entrar() As PrineRa.MDIPrincipal
+        Return Arrancar(Sub(login)
+                            LlenarLogin(login, "admin", "admin")
+                            login.btnAceptar.PerformClick()
+                        End Sub)
+    End Function
+
+    ''' <summary>Clicks and returns the screen that opened, as a window or inside PanelContenedor, with no MsgBox.</summary>
+    Private Function AbreUnaPantalla(principal As PrineRa.MDIPrincipal, nombre As String, clic As Action) As Form
+        Dim antes = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim textos = Mensajes(clic)
+        Assert.True(textos.Count = 0, nombre & ": " & String.Join(" / ", textos))
+        Dim abierta = Application.OpenForms.Cast(Of Form)().Except(antes).FirstOrDefault()
+        If abierta Is Nothing Then abierta = principal.PanelContenedor.Controls.OfType(Of Form)().FirstOrDefault()
+        Assert.True(abierta IsNot Nothing AndAlso abierta.Visible, nombre)
+        abierta.Dispose()
+        Return abierta
+    End Function
 
 End Class
