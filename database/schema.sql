@@ -1876,3 +1876,236 @@ BEGIN
 END//
 
 DELIMITER ;
+
+-- E-invoicing of a sale and of its credit note: the PSE staging rows (NUBEFACT, NUBEFACT_ITEMS) sent as
+-- "campo|valor|" text (FRMRegistroVentas, FrmventaElectronica, FrmEnvioDocsSunat) or as JSON (FrmNotaCredito,
+-- FrmControlNC), the OSE text lines (TSunat, TSunatNC), the numbering of an invoiced sale and the void
+-- request (FrmFacturacionSUNAT). Amounts are text with a '.' decimal point, dates dd-mm-yyyy as the PSE takes
+-- them; line prices include IGV at the rate of ParametroTributario 1. Re-runnable.
+
+-- Lines of the sale's text file for the OSE (spGeneraFactElectronica): a cell 'FIN' ends a line, Estado is the ven_id.
+CREATE TABLE IF NOT EXISTS TSunat (
+  C0 VARCHAR(500) NULL, C1 VARCHAR(500) NULL, C2 VARCHAR(500) NULL, C3 VARCHAR(500) NULL, C4 VARCHAR(500) NULL,
+  C5 VARCHAR(500) NULL, C6 VARCHAR(500) NULL, C7 VARCHAR(500) NULL, C8 VARCHAR(500) NULL, C9 VARCHAR(500) NULL,
+  C10 VARCHAR(500) NULL, C11 VARCHAR(500) NULL, C12 VARCHAR(500) NULL, C13 VARCHAR(500) NULL, C14 VARCHAR(500) NULL,
+  C15 VARCHAR(500) NULL, C16 VARCHAR(500) NULL, C17 VARCHAR(500) NULL, C18 VARCHAR(500) NULL, C19 VARCHAR(500) NULL,
+  C20 VARCHAR(500) NULL, C21 VARCHAR(500) NULL, C22 VARCHAR(500) NULL, C23 VARCHAR(500) NULL, C24 VARCHAR(500) NULL,
+  C25 VARCHAR(500) NULL, C26 VARCHAR(500) NULL, C27 VARCHAR(500) NULL, C28 VARCHAR(500) NULL, C29 VARCHAR(500) NULL,
+  Estado VARCHAR(20) NOT NULL
+);
+
+DELIMITER //
+
+-- The sale's header row and one row per line (legacy lines in Inventario, corporate ones in DTVentas),
+-- Estado = ven_id, replacing earlier ones. 1 factura (series F) / 2 boleta; client 6 RUC / 1 DNI.
+DROP PROCEDURE IF EXISTS spGeneraFactElectronicaNubeFact//
+CREATE PROCEDURE spGeneraFactElectronicaNubeFact(p_ven_id INT)
+BEGIN
+  DECLARE v_igv DECIMAL(5,2) DEFAULT 18;
+  SELECT partrib_tasa INTO v_igv FROM ParametroTributario WHERE partrib_id = 1;
+  DELETE FROM NUBEFACT WHERE Estado = p_ven_id;
+  DELETE FROM NUBEFACT_ITEMS WHERE Estado = p_ven_id;
+  INSERT INTO NUBEFACT_ITEMS
+  SELECT ROW_NUMBER() OVER (ORDER BY l.orden), IF(a.art_tipo = 'SC', 'ZZ', 'NIU'), a.art_codigo,
+         REPLACE(REPLACE(REPLACE(a.art_nombre, '|', ' '), '\r', ' '), '\n', ' '), CAST(l.cantidad AS DECIMAL(18,2)),
+         CAST(l.total / (1 + v_igv / 100) / l.cantidad AS DECIMAL(18,4)), CAST(l.total / l.cantidad AS DECIMAL(18,4)), '',
+         CAST(l.total / (1 + v_igv / 100) AS DECIMAL(18,2)), '1',
+         l.total - CAST(l.total / (1 + v_igv / 100) AS DECIMAL(18,2)), l.total, 'false', '', '', '', p_ven_id
+  FROM (SELECT i.inv_id AS orden, i.inv_art_id AS art_id, i.inv_cantidad AS cantidad,
+               CAST(i.inv_cantidad * i.inv_precio AS DECIMAL(18,2)) AS total
+        FROM Inventario i WHERE i.inv_tipoInv_id = 2 AND i.inv_Doc_id = p_ven_id AND i.inv_cantidad > 0
+        UNION ALL
+        SELECT 1000000 + t.dtven_item, t.dtven_art_id, t.dtven_cantidad,
+               IF(t.dtven_total > 0, t.dtven_total, CAST(t.dtven_cantidad * t.dtven_precio AS DECIMAL(18,2)))
+        FROM DTVentas t WHERE t.dtven_ven_id = p_ven_id AND t.dtven_cantidad > 0) l
+  JOIN Articulos a ON a.art_id = l.art_id
+  ORDER BY l.orden;
+  INSERT INTO NUBEFACT
+  SELECT 'generar_comprobante', IF(LEFT(v.ven_serie, 1) = 'F' OR (v.ven_serie = '' AND v.ven_doc_id IN (1, 5)), '1', '2'),
+         v.ven_serie, CAST(CAST(v.ven_numdoc AS UNSIGNED) AS CHAR), IF(v.ven_partrib_id = 3, '30', '1'),
+         CASE CHAR_LENGTH(IFNULL(c.cli_doc, '')) WHEN 11 THEN '6' WHEN 8 THEN '1' ELSE '-' END,
+         IF(IFNULL(c.cli_doc, '') = '', '-', c.cli_doc),
+         REPLACE(REPLACE(REPLACE(IFNULL(c.cli_nombre, ''), '|', ' '), '\r', ' '), '\n', ' '),
+         REPLACE(REPLACE(REPLACE(IFNULL(c.cli_direccion, ''), '|', ' '), '\r', ' '), '\n', ' '),
+         IFNULL(c.cli_correo, ''), '', '', DATE_FORMAT(v.ven_fecha, '%d-%m-%Y'),
+         IF(YEAR(v.ven_FechaVcto) > 1900, DATE_FORMAT(v.ven_FechaVcto, '%d-%m-%Y'), ''), '1', '', v_igv, '', '', '',
+         IFNULL(s.gravada, 0), '', '', IFNULL(s.igv, 0), '', '', IFNULL(s.total, 0), '', '', '', '',
+         IF(v.ven_partrib_id = 3, 'true', 'false'),
+         REPLACE(REPLACE(REPLACE(IFNULL(v.ven_observa, ''), '|', ' '), '\r', ' '), '\n', ' '),
+         '', '', '', '', '', 'true', 'false', '', IFNULL(cp.cpag_nombre, ''), '', '',
+         IFNULL(NULLIF(v.ven_NroOc, ''), IFNULL(v.ven_oc, '')), '', p_ven_id
+  FROM Ventas v
+  LEFT JOIN Clientes c ON c.cli_id = v.ven_cli_id
+  LEFT JOIN CondicionPago cp ON cp.cpag_id = v.ven_cpago_id
+  LEFT JOIN (SELECT SUM(CAST(subtotal AS DECIMAL(18,2))) AS gravada, SUM(CAST(total_igv AS DECIMAL(18,2))) AS igv,
+                    SUM(CAST(total_linea AS DECIMAL(18,2))) AS total
+             FROM NUBEFACT_ITEMS WHERE Estado = p_ven_id) s ON 1 = 1
+  WHERE v.ven_id = p_ven_id;
+END//
+
+-- Stamps the series and number (padded to 8 digits) the screen gave the sale, and its e-document type and state.
+DROP PROCEDURE IF EXISTS sp_NuevaFE_Update//
+CREATE PROCEDURE sp_NuevaFE_Update(p_ven_id INT, p_serie VARCHAR(10), p_numero INT)
+BEGIN
+  UPDATE Ventas SET ven_serie = p_serie, ven_numdoc = LPAD(p_numero, 8, '0'), ven_doc_id = IF(LEFT(p_serie, 1) = 'F', 5, 6),
+         ven_est_id = (SELECT est_id FROM Estado WHERE est_tabla = 'Ventas' AND est_nombre = 'Facturado')
+  WHERE ven_id = p_ven_id;
+END//
+
+-- The OSE text of a sale, from its PSE staging rows: a header line, one line per item, the amount in words
+-- and, when flagged, the retención/detracción legends. Arguments: ven_id, 1/2 (factura/boleta),
+-- 'serie-numero', 'yyyy-MM-dd', client document, amount in words, retención '0'/'True', detracción
+-- '0'/'True', due date 'yyyyMMdd' (1900 = none).
+DROP PROCEDURE IF EXISTS spGeneraFactElectronica//
+CREATE PROCEDURE spGeneraFactElectronica(p_ven_id INT, p_tipo INT, p_documento VARCHAR(30), p_fecha VARCHAR(10),
+  p_ruc VARCHAR(15), p_letras VARCHAR(500), p_obs VARCHAR(10), p_detrac VARCHAR(10), p_fechavcto VARCHAR(8))
+BEGIN
+  CALL spGeneraFactElectronicaNubeFact(p_ven_id);
+  DELETE FROM TSunat WHERE Estado = p_ven_id;
+  INSERT INTO TSunat (C0, C1, C2, C3, C4, C5, C6, C7, C8, C9, C10, C11, C12, C13, C14, C15, C16, C17, C18, Estado)
+  SELECT '0101', p_fecha, DATE_FORMAT(NOW(), '%H:%i:%s'),
+         IF(p_fechavcto <= '19001231', '-', DATE_FORMAT(STR_TO_DATE(p_fechavcto, '%Y%m%d'), '%Y-%m-%d')), '0000',
+         IF(p_tipo = 1, '6', '1'), p_ruc, cliente_denominacion, 'PEN', total_igv, total_gravada, total, '0.00', '0.00',
+         '0.00', total, '2.1', '2.0', 'FIN', p_ven_id
+  FROM NUBEFACT WHERE Estado = p_ven_id;
+  INSERT INTO TSunat (C0, C1, C2, C3, C4, C5, C6, C7, C8, C9, C10, C11, C12, C13, C14, C15, C16, Estado)
+  SELECT unidad_medida, cantidad, codigo_interno, '-', descripcion_producto, valor_unitario, total_igv, '1000',
+         total_igv, subtotal, 'IGV', 'VAT', '10', (SELECT porcentaje_de_igv FROM NUBEFACT WHERE Estado = p_ven_id),
+         precio_unitario, subtotal, 'FIN', p_ven_id
+  FROM NUBEFACT_ITEMS WHERE Estado = p_ven_id ORDER BY CAST(item AS UNSIGNED);
+  INSERT INTO TSunat (C0, C1, C2, Estado) VALUES ('1000', p_letras, 'FIN', p_ven_id);
+  IF p_obs = 'True' THEN
+    INSERT INTO TSunat (C0, C1, C2, Estado) VALUES ('2000', 'OPERACION SUJETA A RETENCION', 'FIN', p_ven_id);
+  END IF;
+  IF p_detrac = 'True' THEN
+    INSERT INTO TSunat (C0, C1, C2, Estado) VALUES ('2006', 'OPERACION SUJETA A DETRACCION', 'FIN', p_ven_id);
+  END IF;
+END//
+
+-- FrmventaElectronica: stock (column 0) and cost of an article.
+DROP PROCEDURE IF EXISTS spVerStockyCosto//
+CREATE PROCEDURE spVerStockyCosto(p_art_id INT)
+BEGIN
+  SELECT art_stock AS Stock, art_precioCompra AS Costo FROM Articulos WHERE art_id = p_art_id;
+END//
+
+-- The credit note's PSE staging rows (Estado = 'NC' + nc_id): its sale's rows, as a note (3) of its series and
+-- number that annuls the sale (type 1) for the whole amount.
+DROP PROCEDURE IF EXISTS spGeneraNCElectronicaNubeFact//
+CREATE PROCEDURE spGeneraNCElectronicaNubeFact(p_nc_id INT)
+BEGIN
+  DECLARE v_ven_id INT;
+  SELECT NC_VEN_ID INTO v_ven_id FROM NotaCredito WHERE nc_id = p_nc_id;
+  CALL spGeneraFactElectronicaNubeFact(v_ven_id);
+  DELETE FROM NUBEFACT WHERE Estado = CONCAT('NC', p_nc_id);
+  DELETE FROM NUBEFACT_ITEMS WHERE Estado = CONCAT('NC', p_nc_id);
+  INSERT INTO NUBEFACT_ITEMS
+  SELECT item, unidad_medida, codigo_interno, descripcion_producto, cantidad, valor_unitario, precio_unitario,
+         descuento_antesdimpuesto, subtotal, tipo_igv, total_igv, total_linea, anticipo, serie_anticipo, numero_anticipo,
+         codigo_sunat, CONCAT('NC', p_nc_id)
+  FROM NUBEFACT_ITEMS WHERE Estado = v_ven_id ORDER BY CAST(item AS UNSIGNED);
+  INSERT INTO NUBEFACT
+  SELECT f.operacion, '3', n.nc_serie, CAST(CAST(n.nc_numero AS UNSIGNED) AS CHAR), '1', f.cliente_tipo_de_documento,
+         f.cliente_numero_de_documento, f.cliente_denominacion, f.cliente_direccion, f.cliente_email, f.cliente_email_1,
+         f.cliente_email_2, DATE_FORMAT(n.nc_feha, '%d-%m-%Y'), '', f.moneda, f.tipo_de_cambio, f.porcentaje_de_igv,
+         f.descuento_global, f.total_descuento, f.total_anticipo, f.total_gravada, f.total_inafecta, f.total_exonerada,
+         f.total_igv, f.total_gratuita, f.total_otros_cargos, f.total, f.percepcion_tipo, f.percepcion_base_imponible,
+         f.total_percepcion, f.total_incluido_percepcion, 'false', IFNULL(n.nc_motivo, ''), f.tipo_de_comprobante,
+         f.serie, f.numero, '1', '', f.enviar_automaticamente_a_la_sunat, f.enviar_automaticamente_al_cliente, '', '', '',
+         '', '', '', CONCAT('NC', p_nc_id)
+  FROM NotaCredito n JOIN NUBEFACT f ON f.Estado = v_ven_id
+  WHERE n.nc_id = p_nc_id;
+END//
+
+DROP PROCEDURE IF EXISTS spGeneraNCElectronicaNubeFactV2//
+CREATE PROCEDURE spGeneraNCElectronicaNubeFactV2(p_nc_id INT)
+BEGIN
+  CALL spGeneraNCElectronicaNubeFact(p_nc_id);
+END//
+
+-- The credit note as the PSE's JSON (one row), from its staging rows, with the series and number the screen shows.
+DROP PROCEDURE IF EXISTS sp_NUBEFACT_NC_JSON//
+CREATE PROCEDURE sp_NUBEFACT_NC_JSON(p_nc_id INT, p_Serie VARCHAR(10), p_Numero INT)
+BEGIN
+  SELECT JSON_OBJECT('operacion', operacion, 'tipo_de_comprobante', 3, 'serie', p_Serie, 'numero', p_Numero + 0,
+           'sunat_transaction', 1, 'cliente_tipo_de_documento', cliente_tipo_de_documento,
+           'cliente_numero_de_documento', cliente_numero_de_documento, 'cliente_denominacion', cliente_denominacion,
+           'cliente_direccion', cliente_direccion, 'cliente_email', cliente_email, 'fecha_de_emision', fecha_de_emision,
+           'moneda', 1, 'porcentaje_de_igv', CAST(porcentaje_de_igv AS DECIMAL(5,2)),
+           'total_gravada', CAST(total_gravada AS DECIMAL(18,2)), 'total_igv', CAST(total_igv AS DECIMAL(18,2)),
+           'total', CAST(total AS DECIMAL(18,2)), 'observaciones', observaciones,
+           'documento_que_se_modifica_tipo', CAST(documento_que_se_modifica_tipo AS UNSIGNED),
+           'documento_que_se_modifica_serie', documento_que_se_modifica_serie,
+           'documento_que_se_modifica_numero', CAST(documento_que_se_modifica_numero AS UNSIGNED),
+           'tipo_de_nota_de_credito', 1, 'enviar_automaticamente_a_la_sunat', TRUE,
+           'enviar_automaticamente_al_cliente', FALSE, 'formato_de_pdf', '',
+           'items', JSON_EXTRACT(IFNULL((SELECT JSON_ARRAYAGG(JSON_OBJECT('unidad_de_medida', i.unidad_medida,
+                      'codigo', i.codigo_interno, 'descripcion', i.descripcion_producto,
+                      'cantidad', CAST(i.cantidad AS DECIMAL(18,2)), 'valor_unitario', CAST(i.valor_unitario AS DECIMAL(18,4)),
+                      'precio_unitario', CAST(i.precio_unitario AS DECIMAL(18,4)), 'subtotal', CAST(i.subtotal AS DECIMAL(18,2)),
+                      'tipo_de_igv', 1, 'igv', CAST(i.total_igv AS DECIMAL(18,2)), 'total', CAST(i.total_linea AS DECIMAL(18,2)),
+                      'anticipo_regularizacion', FALSE) ORDER BY CAST(i.item AS UNSIGNED))
+                    FROM NUBEFACT_ITEMS i WHERE i.Estado = CONCAT('NC', p_nc_id)), '[]'), '$')) AS json
+  FROM NUBEFACT WHERE Estado = CONCAT('NC', p_nc_id);
+END//
+
+-- The credit note's OSE text lines (TSunatNC, Estado = nc_id): header with the annulled document, one line per
+-- item, the amount in words. Arguments: nc_id, 1/2 (RUC/DNI), 'serie-numero', affected 'F001-00000123',
+-- 'yyyy-MM-dd', client document, amount in words.
+DROP PROCEDURE IF EXISTS spGeneraNotaCredito//
+CREATE PROCEDURE spGeneraNotaCredito(p_nc_id INT, p_tipo INT, p_documento VARCHAR(30), p_afectado VARCHAR(30),
+  p_fecha VARCHAR(10), p_ruc VARCHAR(15), p_letras VARCHAR(500))
+BEGIN
+  CALL spGeneraNCElectronicaNubeFact(p_nc_id);
+  DELETE FROM TSunatNC WHERE Estado = p_nc_id;
+  INSERT INTO TSunatNC (C0, C1, C2, C3, C4, C5, C6, C7, C8, C9, C10, C11, C12, C13, C14, C15, C16, C17, Estado)
+  SELECT '0101', p_fecha, DATE_FORMAT(NOW(), '%H:%i:%s'), '0000', IF(p_tipo = 1, '6', '1'), p_ruc, cliente_denominacion,
+         'PEN', '01', 'ANULACION DE LA OPERACION', IF(LEFT(p_afectado, 1) = 'F', '01', '03'), p_afectado, total_igv,
+         total_gravada, total, '2.1', '2.0', 'FIN', p_nc_id
+  FROM NUBEFACT WHERE Estado = CONCAT('NC', p_nc_id);
+  INSERT INTO TSunatNC (C0, C1, C2, C3, C4, C5, C6, C7, C8, C9, C10, C11, C12, C13, C14, C15, C16, Estado)
+  SELECT unidad_medida, cantidad, codigo_interno, '-', descripcion_producto, valor_unitario, total_igv, '1000',
+         total_igv, subtotal, 'IGV', 'VAT', '10', '18.00', precio_unitario, subtotal, 'FIN', p_nc_id
+  FROM NUBEFACT_ITEMS WHERE Estado = CONCAT('NC', p_nc_id) ORDER BY CAST(item AS UNSIGNED);
+  INSERT INTO TSunatNC (C0, C1, C2, Estado) VALUES ('1000', p_letras, 'FIN', p_nc_id);
+END//
+
+-- FrmFacturacionSUNAT: annuls the sale and returns the void request (generar_anulacion) of its e-invoice or
+-- e-receipt; for any other document it returns ''.
+DROP PROCEDURE IF EXISTS sp_BajaDocumentoSunat//
+CREATE PROCEDURE sp_BajaDocumentoSunat(p_ven_id INT)
+BEGIN
+  UPDATE Ventas SET ven_est_id = (SELECT est_id FROM Estado WHERE est_tabla = 'Ventas' AND est_nombre = 'Anulado')
+  WHERE ven_id = p_ven_id;
+  SELECT CASE WHEN LEFT(ven_serie, 1) IN ('F', 'B') THEN
+           JSON_OBJECT('operacion', 'generar_anulacion', 'tipo_de_comprobante', IF(LEFT(ven_serie, 1) = 'F', 1, 2),
+                       'serie', ven_serie, 'numero', CAST(ven_numdoc AS UNSIGNED),
+                       'motivo', 'ANULACION DE LA OPERACION', 'codigo_unico', '')
+         ELSE '' END AS json
+  FROM Ventas WHERE ven_id = p_ven_id;
+END//
+
+DELIMITER ;
+
+-- FrmFacturacionSUNAT: the credit notes listed for a communication date (no baja table of their own: a
+-- note's own date stands for it).
+CREATE OR REPLACE VIEW v_anulacionNC AS
+SELECT nc_id AS anu_id, DATE(nc_feha) AS FechaFacturacion, DATE(nc_feha) AS FechaComunicacion, 1 AS Item,
+       NC_VEN_ID AS Ven_id, nc_serie AS Seriedoc, nc_numero AS Numdoc, nc_monto AS Monto, nc_estado AS Estado
+FROM NotaCredito;
+
+DELIMITER //
+-- FrmFacturacionSUNAT: the facturas (5) or boletas (6) of the period that can still be voided; column 0 is ven_id.
+DROP PROCEDURE IF EXISTS spAnulacionDoc_ListarVentas//
+CREATE PROCEDURE spAnulacionDoc_ListarVentas(p_FechaIni DATE, p_FechaFin DATE, p_DocId INT)
+BEGIN
+  SELECT v.ven_id AS IdVenta, v.ven_fecha AS Fecha, v.ven_serie AS Serie, v.ven_numdoc AS Numero,
+         c.cli_nombre AS Cliente, v.Ven_monto AS Monto, e.est_nombre AS Estado
+  FROM Ventas v
+  JOIN Estado e ON e.est_id = v.ven_est_id
+  LEFT JOIN Clientes c ON c.cli_id = v.ven_cli_id
+  WHERE v.ven_doc_id = p_DocId AND e.est_nombre NOT LIKE 'Anulado%'
+    AND v.ven_fecha >= p_FechaIni AND v.ven_fecha < p_FechaFin + INTERVAL 1 DAY
+  ORDER BY v.ven_fecha, v.ven_id;
+END//
+DELIMITER ;

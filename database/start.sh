@@ -38,7 +38,7 @@ if ! mariadb-admin --no-defaults --socket="$SOCK" -uroot ping >/dev/null 2>&1; t
 fi
 mariadb-admin --no-defaults --socket="$SOCK" -uroot ping >/dev/null || { echo "MariaDB did not start, see $DATADIR/mariadb.err"; exit 1; }
 
-SQL="mariadb --no-defaults --socket=$SOCK -uroot"
+SQL="mariadb --no-defaults --default-character-set=utf8mb4 --socket=$SOCK -uroot"
 # PRINERA_DB_KEEP=1 (the program's start) keeps a database that is already loaded.
 if [ -n "${PRINERA_DB_KEEP:-}" ] && $SQL -e "USE BDASYSAC" 2>/dev/null; then
   echo "MariaDB ready on 127.0.0.1:$PORT, database BDASYSAC kept"; exit 0

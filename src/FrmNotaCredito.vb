@@ -373,7 +373,7 @@ Public Class FrmNotaCredito
             If vretorno.ToLower().Contains("""errors""") Then
                 vcadena = "ERROR DE ENVIO"
             Else
-                lquery = "UPDATE NOTACREDITO SET NC_ESTADO='ENVIADO' Where NC_VEN_ID=" & NroVenta
+                lquery = "UPDATE NOTACREDITO SET NC_ESTADO='ENVIADO' Where NC_ID=" & NroVenta
                 Bd.actualizaDato(lquery)
                 vcadena = "ENVIADO"
                 VerNotaCredito()
