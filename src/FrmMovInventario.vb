@@ -61,10 +61,10 @@ Public Class FrmMovInventario
             ' there shifts these reads. Prefixing "" turns a null cell into an empty string, so
             ' Val gives 0 instead of failing.
             Dim codigo As Long = Val("" & DgvGuiaSalida.Item(0, DgvGuiaSalida.CurrentCell.RowIndex).Value)
-            Dim fecha As String = DgvGuiaSalida.Item("fecha", DgvGuiaSalida.CurrentCell.RowIndex).Value
+            Dim fecha As String = DgvGuiaSalida.Item("Fecha", DgvGuiaSalida.CurrentCell.RowIndex).Value
             Dim movimiento As String = DgvGuiaSalida.Item(2, DgvGuiaSalida.CurrentCell.RowIndex).Value
             Dim almacen As String = DgvGuiaSalida.Item(4, DgvGuiaSalida.CurrentCell.RowIndex).Value
-            Dim numdoc0 As String = DgvGuiaSalida.Item("Numdoc", DgvGuiaSalida.CurrentCell.RowIndex).Value
+            Dim numdoc0 As String = DgvGuiaSalida.Item("NumDoc", DgvGuiaSalida.CurrentCell.RowIndex).Value
             Dim cCosto As String = DgvGuiaSalida.Item(5, DgvGuiaSalida.CurrentCell.RowIndex).Value
             Dim TipoInvId As String = DgvGuiaSalida.Item("TipoInvId", DgvGuiaSalida.CurrentCell.RowIndex).Value
             Dim Observa As String = DgvGuiaSalida.Item(6, DgvGuiaSalida.CurrentCell.RowIndex).Value

@@ -32,7 +32,7 @@ Public Class FrmProducto
         Cls.llenarcbo(cboestado, "Select est_nombre  from Estado where est_tabla='Articulo'")
         picFoto.Image = picFoto.InitialImage
         ' The initial listing shows the first 50 rows of V_Articulos.
-        Cls.LLenarGridview(Me.dataproducto, "Select top 50 art_id,Codigo,Articulo,Clase,Marca,UnidadMedida,Presentacion,Estado,PrecioVenta,PrecioVentaMayor,stockReal,Foto,PrecioDist,TipoArt from V_Articulos")
+        Cls.LLenarGridview(Me.dataproducto, "Select top 50 art_id,Codigo,Articulo,Clase,Marca,UnidadMedida,Presentacion,Estado,PrecioVenta,PrecioVentaMayor,stockReal,Foto,TipoArt from V_Articulos")
         GrupoTarifa.Visible = False
         Me.GrupoProducto.Visible = False
         Me.GrupoFoto.Visible = False
@@ -212,7 +212,7 @@ Public Class FrmProducto
             txtprecio.Text = dataproducto.Item("PrecioVenta", dataproducto.CurrentCell.RowIndex).Value
             txtprecioMayor.Text = dataproducto.Item("PrecioVentaMayor", dataproducto.CurrentCell.RowIndex).Value
             txtPrecioDist.Text = dataproducto.Item("PrecioDist", dataproducto.CurrentCell.RowIndex).Value
-            CboTipoArt.Text = dataproducto.Item("TipoArt", dataproducto.CurrentCell.RowIndex).Value
+            CboTipoArt.Text = dataproducto.Item("tipoart", dataproducto.CurrentCell.RowIndex).Value
 
             'FOTOS
 

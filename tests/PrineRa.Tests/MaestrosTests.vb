@@ -81,9 +81,7 @@ Public Class MaestrosTests
         Dim producto As New PrineRa.FrmProducto
         Dim marca As String = Nothing, unidad As String = Nothing
         Try
-            ' Only the lookup dialogs are checked here: under Mono, FrmProducto's grid raises SelectionChanged while
-            ' it is bound, before the row holds all its cells, and its handler shows that error.
-            Mensajes(AddressOf producto.Show)
+            Assert.Empty(Mensajes(AddressOf producto.Show))
             Dim textos = Mensajes(Sub()
                                       EnDialogo(Of PrineRa.FrmMarca)(Sub() producto.btnNuevaMarca.PerformClick(),
                                                                      Sub(frm)
@@ -164,6 +162,30 @@ Public Class MaestrosTests
         Assert.DoesNotContain("Compras", tipos)
         Assert.DoesNotContain("Salida por ajuste", tipos)
         Assert.Equal("9400|PRUEBA MAE ARTICULO|12.50|40.00", elegido)
+    End Sub
+
+    <Fact>
+    Public Sub MovimientoDelDiaSeAbreConSusLineas()
+        Conectar()
+        Ejecutar("Delete From Inventario Where inv_Doc_id=9400")
+        Ejecutar("Delete From MovInventario Where movinv_id=9400")
+        Ejecutar("Delete From Articulos Where art_id=9401")
+        Ejecutar("Insert Into Articulos (art_id,art_codigo,art_nombre,art_est_id,art_precioCompra,art_precioventa,art_stock) Values (9401,'MAE9401',@p0,1,2,3,0)", "PRUEBA MAE MOVIDO")
+        Dim tipo = Leer("Select TipoInv_id From TipoInventario Where TipoInv_Nombre=@p0", "Ingreso por ajuste")
+        Ejecutar("Insert Into MovInventario (movinv_id,movinv_fecha,movinv_tipoinv_id,movinv_numdoc,movinv_almO_id) Values (9400,@p0,@p1,'G-9400',2)", Date.Now, tipo)
+        Ejecutar("Insert Into Inventario (inv_fecha,inv_tipoInv_id,inv_Doc_id,inv_art_id,inv_cantidad,inv_precio) Values (@p0,@p1,9400,9401,5,2)", Date.Now, tipo)
+        Dim movimientos As New PrineRa.FrmMovInventario
+        Dim abierto As String = Nothing
+        Try
+            movimientos.Show()
+            Dim fila = movimientos.DgvGuiaSalida.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "9400")
+            movimientos.DgvGuiaSalida.CurrentCell = fila.Cells(1)
+            EnDialogo(Of PrineRa.FrmAsignacionArticulos)(Sub() Evento(movimientos.DgvGuiaSalida, "OnDoubleClick"),
+                                                         Sub(asigna) abierto = String.Join("|", asigna.lblid.Text, asigna.TxtNroDoc.Text, asigna.Cboalmacen.Text, asigna.lstVdetalle.Items.Count))
+        Finally
+            movimientos.Dispose()
+        End Try
+        Assert.Equal("9400|G-9400|AlmacenCentral|1", abierto)
     End Sub
 
     Private Shared Sub Conectar()
