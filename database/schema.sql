@@ -2109,3 +2109,74 @@ BEGIN
   ORDER BY v.ven_fecha, v.ven_id;
 END//
 DELIMITER ;
+
+-- Kardex and physical count: FrmKardex (spKardexArticulo, spSaldoArticulo), frmKardexAuditoria
+-- (spKardexAuditoria) and FrmInventario (ctrlInventario, V_CtrlInventario, sp_Newinventario_insertUnidad,
+-- sp_Newinventario_update). Built on the Inventario lines; re-runnable.
+
+-- One count line per article and day. ninv_tipoinv_id 0 (none yet), 3 or 4 once processed; ninv_conteo the
+-- counted quantity, ninv_cantidad the adjustment, ninv_stock the stock after it.
+CREATE TABLE IF NOT EXISTS ctrlInventario (
+  ninv_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  Ninv_Fecha DATE NOT NULL,
+  ninv_art_id INT NOT NULL,
+  ninv_tipoinv_id INT NOT NULL DEFAULT 0,
+  ninv_conteo DECIMAL(18,2) NOT NULL DEFAULT 0,
+  ninv_cantidad DECIMAL(18,2) NOT NULL DEFAULT 0,
+  ninv_stock DECIMAL(18,2) NOT NULL DEFAULT 0,
+  ninv_estado VARCHAR(20) NOT NULL DEFAULT 'Pendiente',
+  KEY (Ninv_Fecha, ninv_art_id)
+);
+
+-- Columns in the order FrmInventario reads them by position; StockReal is the article's current stock.
+CREATE OR REPLACE VIEW V_CtrlInventario AS
+SELECT c.ninv_id, c.ninv_art_id AS art_id, a.art_nombre AS Articulo, c.Ninv_Fecha AS Fecha, a.art_stock AS StockReal,
+       c.ninv_tipoinv_id AS tipoinv_id, IFNULL(t.TipoInv_Nombre, '') AS TipoInventario, c.ninv_conteo AS Conteo,
+       c.ninv_cantidad AS Cantidad, c.ninv_stock AS Stock, c.ninv_estado AS estado
+FROM ctrlInventario c
+JOIN Articulos a ON a.art_id = c.ninv_art_id
+LEFT JOIN TipoInventario t ON t.TipoInv_id = c.ninv_tipoinv_id;
+
+DELIMITER //
+DROP PROCEDURE IF EXISTS sp_Newinventario_insertUnidad//
+CREATE PROCEDURE sp_Newinventario_insertUnidad(p_fecha DATE, p_art_id INT)
+  INSERT INTO ctrlInventario (Ninv_Fecha, ninv_art_id) VALUES (p_fecha, p_art_id)//
+
+DROP PROCEDURE IF EXISTS sp_Newinventario_update//
+CREATE PROCEDURE sp_Newinventario_update(p_ninv_id INT, p_tipoinv_id INT, p_conteo DECIMAL(18,2),
+  p_cantidad DECIMAL(18,2), p_stock DECIMAL(18,2), p_estado VARCHAR(20))
+  UPDATE ctrlInventario SET ninv_tipoinv_id = p_tipoinv_id, ninv_conteo = p_conteo, ninv_cantidad = p_cantidad,
+         ninv_stock = p_stock, ninv_estado = p_estado
+  WHERE ninv_id = p_ninv_id//
+
+-- The article's lines in date order: entries (TipoInv_Mov 1), exits (2) and the running balance. A sale
+-- shows its 'serie-numero', any other line its document id.
+DROP PROCEDURE IF EXISTS spKardexArticulo//
+CREATE PROCEDURE spKardexArticulo(p_art_id INT)
+  SELECT i.inv_fecha AS Fecha, t.TipoInv_Nombre AS Movimiento,
+         IFNULL(CONCAT(v.ven_serie, '-', v.ven_numdoc), CAST(i.inv_Doc_id AS CHAR)) AS Documento,
+         IF(t.TipoInv_Mov = 2, 0, i.inv_cantidad) AS Entrada, IF(t.TipoInv_Mov = 2, i.inv_cantidad, 0) AS Salida,
+         SUM(IF(t.TipoInv_Mov = 2, -i.inv_cantidad, i.inv_cantidad)) OVER (ORDER BY i.inv_fecha, i.inv_id) AS Saldo
+  FROM Inventario i
+  JOIN TipoInventario t ON t.TipoInv_id = i.inv_tipoInv_id
+  LEFT JOIN Ventas v ON i.inv_tipoInv_id = 2 AND v.ven_id = i.inv_Doc_id
+  WHERE i.inv_art_id = p_art_id
+  ORDER BY i.inv_fecha, i.inv_id//
+
+-- The article's current stock (Articulos.art_stock, kept by the Inventario triggers); always one row.
+DROP PROCEDURE IF EXISTS spSaldoArticulo//
+CREATE PROCEDURE spSaldoArticulo(p_art_id INT)
+  SELECT IFNULL((SELECT art_stock FROM Articulos WHERE art_id = p_art_id), 0) AS Saldo//
+
+-- The article's lines at one warehouse, with their line and document ids, price and running balance there.
+DROP PROCEDURE IF EXISTS spKardexAuditoria//
+CREATE PROCEDURE spKardexAuditoria(p_Art_id INT, p_alm_id INT)
+  SELECT i.inv_id AS IdInventario, i.inv_Doc_id AS IdDocumento, i.inv_fecha AS Fecha, t.TipoInv_Nombre AS Movimiento,
+         IF(t.TipoInv_Mov = 2, 0, i.inv_cantidad) AS Entrada, IF(t.TipoInv_Mov = 2, i.inv_cantidad, 0) AS Salida,
+         i.inv_precio AS Precio,
+         SUM(IF(t.TipoInv_Mov = 2, -i.inv_cantidad, i.inv_cantidad)) OVER (ORDER BY i.inv_fecha, i.inv_id) AS Saldo
+  FROM Inventario i
+  JOIN TipoInventario t ON t.TipoInv_id = i.inv_tipoInv_id
+  WHERE i.inv_art_id = p_Art_id AND i.inv_alm_id = p_alm_id
+  ORDER BY i.inv_fecha, i.inv_id//
+DELIMITER ;

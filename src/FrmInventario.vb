@@ -19,6 +19,8 @@ Public Class FrmInventario
     End Sub
 
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
+        ' Mono raises SelectionChanged while a grid is bound again, before it has a current cell.
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         Try
             ' These indices follow the designer's column order: 0 id, 1 art_id, 2 name, 4 recorded
             ' stock, 5 type id, 6 type text, 7 count, 8 quantity, 9 new stock, 10 estado.
