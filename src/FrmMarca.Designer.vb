@@ -28,7 +28,7 @@ Partial Class FrmMarca
         Me.BtnNuevo = New System.Windows.Forms.Button()
         Me.BtnModifica = New System.Windows.Forms.Button()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.TxtMarca = New System.Windows.Forms.TextBox()
+        Me.TxtNombre = New System.Windows.Forms.TextBox()
         Me.TxtId = New System.Windows.Forms.TextBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
@@ -94,7 +94,7 @@ Partial Class FrmMarca
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.TxtMarca)
+        Me.GroupBox1.Controls.Add(Me.TxtNombre)
         Me.GroupBox1.Controls.Add(Me.TxtId)
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.Label4)
@@ -105,12 +105,12 @@ Partial Class FrmMarca
         Me.GroupBox1.TabIndex = 54
         Me.GroupBox1.TabStop = False
         '
-        'TxtMarca
+        'TxtNombre
         '
-        Me.TxtMarca.Location = New System.Drawing.Point(121, 39)
-        Me.TxtMarca.Name = "TxtMarca"
-        Me.TxtMarca.Size = New System.Drawing.Size(273, 23)
-        Me.TxtMarca.TabIndex = 51
+        Me.TxtNombre.Location = New System.Drawing.Point(121, 39)
+        Me.TxtNombre.Name = "TxtNombre"
+        Me.TxtNombre.Size = New System.Drawing.Size(273, 23)
+        Me.TxtNombre.TabIndex = 51
         '
         'TxtId
         '
@@ -183,7 +183,7 @@ Partial Class FrmMarca
     Friend WithEvents BtnNuevo As Button
     Friend WithEvents BtnModifica As Button
     Friend WithEvents GroupBox1 As GroupBox
-    Friend WithEvents TxtMarca As TextBox
+    Friend WithEvents TxtNombre As TextBox
     Friend WithEvents TxtId As TextBox
     Friend WithEvents Label2 As Label
     Friend WithEvents Label4 As Label

@@ -86,14 +86,14 @@ Public Class MaestrosTests
                                       EnDialogo(Of PrineRa.FrmMarca)(Sub() producto.btnNuevaMarca.PerformClick(),
                                                                      Sub(frm)
                                                                          frm.BtnNuevo.PerformClick()
-                                                                         frm.TxtMarca.Text = "PRUEBA MAE MARCA"
+                                                                         frm.TxtNombre.Text = "PRUEBA MAE MARCA"
                                                                          frm.BtnGuardar.PerformClick()
                                                                          marca = frm.TxtId.Text
                                                                      End Sub)
                                       EnDialogo(Of PrineRa.FrmUnidadMedida)(Sub() producto.Btnunidadmed.PerformClick(),
                                                                             Sub(frm)
                                                                                 frm.BtnNuevo.PerformClick()
-                                                                                frm.TxtUnidad.Text = "PRUEBA MAE UNIDAD"
+                                                                                frm.TxtNombre.Text = "PRUEBA MAE UNIDAD"
                                                                                 frm.BtnGuardar.PerformClick()
                                                                                 unidad = frm.TxtId.Text
                                                                             End Sub)
@@ -119,7 +119,7 @@ Public Class MaestrosTests
             Dim frm = PrineRa.My.MyProject.Forms.FRMModeloBuses
             Assert.True(frm.Visible)
             frm.BtnNuevo.PerformClick()
-            frm.TxtModelo.Text = "PRUEBA MAE MODELO"
+            frm.TxtNombre.Text = "PRUEBA MAE MODELO"
             Assert.Empty(Mensajes(Sub() frm.BtnGuardar.PerformClick()))
             Assert.Equal(frm.TxtId.Text, CStr(Leer("Select mod_id From ModeloBus Where mod_nombre=@p0", "PRUEBA MAE MODELO")))
             Assert.Contains("PRUEBA MAE MODELO", frm.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)))
