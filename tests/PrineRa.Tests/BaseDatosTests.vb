@@ -5,7 +5,6 @@ Public Class BaseDatosTests
 
     Private Shared Function Conectado() As PrineRa.clsBd
         Preparar()
-        PrineRa.modgen.cadenasql = PrineRa.My.MySettings.Default.BDASYSACConnectionString
         Return New PrineRa.clsBd
     End Function
 

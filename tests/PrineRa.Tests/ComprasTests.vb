@@ -1,14 +1,11 @@
-Imports System.Data.SqlClient
 Imports System.IO
-Imports System.Reflection
-Imports System.Runtime.ExceptionServices
 
 ' Purchases (FrmCompras, frmlistadoOC, FrmReporteOC) and the resend of an e-invoice (FrmControlfacturasvb, FrmEnvioDocsSunat).
 Public Class ComprasTests
 
     <Fact>
     Public Sub CompraSinArticuloNiCantidadPideCompletar()
-        Conectar()
+        Preparar()
         Dim antes = CInt(Leer("Select count(*) From COMPRAS"))
         Dim frm = PrineRa.My.MyProject.Forms.FrmCompras
         Try
@@ -25,7 +22,7 @@ Public Class ComprasTests
 
     <Fact>
     Public Sub CompraConArticuloBuscadoSeGuardaYSeLista()
-        Conectar()
+        Preparar()
         ProveedorYArticulos()
         Dim frm = PrineRa.My.MyProject.Forms.FrmCompras
         Dim lista = PrineRa.My.MyProject.Forms.frmlistadoOC
@@ -62,7 +59,7 @@ Public Class ComprasTests
 
     <Fact>
     Public Sub ImprimirOrdenLlevaSusLineasAlReporte()
-        Conectar()
+        Preparar()
         ProveedorYArticulos()
         Ejecutar("Delete From COMPRAS Where oc_id=9400")
         Ejecutar("Delete From DTOrdenCompra Where dtoc_oc_id=9400")
@@ -93,7 +90,7 @@ Public Class ComprasTests
 
     <Fact>
     Public Sub CorregirEnviarReenviaLaFacturaYGuardaLaRespuesta()
-        Conectar()
+        Preparar()
         ProveedorYArticulos()
         For Each orden In {"Delete From Ventas Where ven_id=9400", "Delete From DTVentas Where dtven_ven_id=9400", "Delete From Cobranza Where cob_id=9400"}
             Ejecutar(orden)
@@ -104,7 +101,7 @@ Public Class ComprasTests
         Ejecutar("Insert Into Cobranza (cob_id,cob_fecha,cob_ven_id,cob_monto,cob_estadoFact) Values (9400,@p0,9400,118,'TXT')", Date.Today)
         Dim control As New PrineRa.FrmControlfacturasvb
         Dim mensaje As String = Nothing
-        Dim antes = New FileInfo("/tmp/efacturacion.log").Length
+        Dim antes = New FileInfo(LogEFacturacion).Length
         Try
             control.Show()
             control.btnConsultar.PerformClick()
@@ -120,11 +117,7 @@ Public Class ComprasTests
             control.Dispose()
         End Try
         Assert.Equal("ENVIADO", mensaje)
-        Dim log As String
-        Using fs As New FileStream("/tmp/efacturacion.log", FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-            fs.Position = antes
-            log = New StreamReader(fs).ReadToEnd()
-        End Using
+        Dim log = LogDesde(antes)
         Assert.Contains("serie|F001|" & Environment.NewLine & "numero|00009400|", log)
         Assert.Contains("total|118.00|", log)
         Assert.Contains("1|NIU|MAE9401|PRUEBA MAE COMPRA UNO|2.00|", log)
@@ -137,55 +130,6 @@ Public Class ComprasTests
         Ejecutar("Insert Into Proveedores (prov_id,prov_nombre,prov_doc,prov_estado) Values (9400,'PRUEBA MAE PROVEEDOR','20100940001','Activo')")
         Ejecutar("Delete From Articulos Where art_id In (9401,9402)")
         Ejecutar("Insert Into Articulos (art_id,art_codigo,art_nombre,art_est_id,art_precioCompra) Values (9401,'MAE9401','PRUEBA MAE COMPRA UNO',1,7.5),(9402,'MAE9402','PRUEBA MAE COMPRA DOS',1,10)")
-    End Sub
-
-    Private Shared Sub Conectar()
-        Preparar()
-        PrineRa.modgen.cadenasql = PrineRa.My.MySettings.Default.BDASYSACConnectionString
-    End Sub
-
-    Private Shared Function Comando(cn As SqlConnection, sql As String, valores As Object()) As SqlCommand
-        Dim cmd As New SqlCommand(sql, cn)
-        For i = 0 To valores.Length - 1
-            cmd.Parameters.AddWithValue("@p" & i, valores(i))
-        Next
-        cn.Open()
-        Return cmd
-    End Function
-
-    Private Shared Function Leer(sql As String, ParamArray valores As Object()) As Object
-        Using cn As New SqlConnection(PrineRa.modgen.cadenasql)
-            Return Comando(cn, sql, valores).ExecuteScalar()
-        End Using
-    End Function
-
-    Private Shared Sub Ejecutar(sql As String, ParamArray valores As Object())
-        Using cn As New SqlConnection(PrineRa.modgen.cadenasql)
-            Comando(cn, sql, valores).ExecuteNonQuery()
-        End Using
-    End Sub
-
-    ''' <summary>Raises an event a test can't click, as OnDoubleClick, on a control.</summary>
-    Private Shared Sub Evento(control As Control, metodo As String)
-        GetType(Control).GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Runs abrir; once a T shows (and no MsgBox is up), acts on it with accion and closes it.</summary>
-    Private Shared Sub EnDialogo(Of T As Form)(abrir As Action, accion As Action(Of T))
-        Dim fallo As Exception = Nothing
-        ConTimer(Function()
-                     Dim frm = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-                     If frm Is Nothing OrElse Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "MessageBoxForm") Then Return False
-                     Try
-                         accion(frm)
-                     Catch ex As Exception
-                         fallo = ex
-                     Finally
-                         frm.Close()
-                     End Try
-                     Return True
-                 End Function, abrir)
-        If fallo IsNot Nothing Then ExceptionDispatchInfo.Capture(fallo).Throw()
     End Sub
 
 End Class

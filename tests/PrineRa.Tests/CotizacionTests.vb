@@ -15,7 +15,6 @@ Public Class CotizacionTests
     ''' <summary>Two clients (A with two active branches and a closed one), two articles, two conditions.</summary>
     Public Sub New()
         Preparar()
-        PrineRa.modgen.cadenasql = PrineRa.My.MySettings.Default.BDASYSACConnectionString
         PrineRa.modgen.xus_id = 1
         PrineRa.ClsParametrosTrib.Cargar()
         For Each orden In {
@@ -29,10 +28,7 @@ Public Class CotizacionTests
             "Insert Into ClienteSede (clised_id,clised_cli_id,clised_nombre,Clised_direccion,clised_estado) Values (9301,9301,'Sede Ate','Av. Central 101, Ate','Activo'),(9302,9301,'Sede Callao','Jr. Puerto 55, Callao','Activo'),(9303,9301,'Sede Cerrada','Jr. Viejo 1','Inactivo'),(9304,9302,'Sede Unica','Av. Norte 9, Comas','Activo')",
             "Insert Into Articulos (art_id,art_codigo,art_nombre,art_est_id,art_precioCompra,art_precioventa,art_precioventamayor,art_precioDistribuidor,art_stock) Values (9301,'PR000009301','" & Lapiz & "',1,6,10,9,8,50),(9302,'PR000009302','" & Borrador & "',1,3,5.55,5,4.9,40)",
             "Insert Into CondicionesVenta (cond_id,cond_nombre,cond_estado) Values (9301,'" & Entrega & "','Activo'),(9302,'" & Garantia & "','Activo')"}
-            Using cn As New SqlConnection(PrineRa.modgen.cadenasql)
-                cn.Open()
-                Call New SqlCommand(orden, cn).ExecuteNonQuery()
-            End Using
+            Ejecutar(orden)
         Next
     End Sub
 

@@ -6,7 +6,6 @@ Public Class ExportacionTests
     <Fact>
     Public Sub KardexAuditoriaExportaLaGrilla()
         Preparar()
-        PrineRa.modgen.cadenasql = PrineRa.My.MySettings.Default.BDASYSACConnectionString
         Dim carpeta = Path.Combine(Path.GetTempPath(), "prinera-exportes-" & Guid.NewGuid().ToString("N"))
         Environment.SetEnvironmentVariable("PRINERA_EXPORTS", carpeta)
         Dim frm As New PrineRa.frmKardexAuditoria

@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 
 ' The article kardex (FrmKardex), its audit per warehouse (frmKardexAuditoria) and the physical count (FrmInventario).
 Public Class KardexTests
@@ -71,7 +70,6 @@ Public Class KardexTests
     ''' <summary>Creates the article afresh (with no lines, counts or warehouse balances) holding stock.</summary>
     Private Shared Sub Articulo(id As Integer, nombre As String, stock As Decimal)
         Preparar()
-        PrineRa.modgen.cadenasql = PrineRa.My.MySettings.Default.BDASYSACConnectionString
         For Each orden In {"Delete From Inventario Where inv_art_id=@p0", "Delete From SaldoArticulo Where sald_art_id=@p0",
                          "Delete From ctrlInventario Where ninv_art_id=@p0", "Delete From Articulos Where art_id=@p0"}
             Ejecutar(orden, id)
@@ -83,21 +81,6 @@ Public Class KardexTests
     Private Shared Sub Linea(art As Integer, tipo As Integer, fecha As String, cantidad As Decimal, almacen As Object)
         Ejecutar("Insert Into Inventario (inv_fecha,inv_tipoInv_id,inv_Doc_id,inv_art_id,inv_cantidad,inv_precio,inv_alm_id) Values (@p0,@p1,0,@p2,@p3,1,@p4)",
                  Date.ParseExact(fecha, "yyyyMMdd", Nothing), tipo, art, cantidad, If(almacen, DBNull.Value))
-    End Sub
-
-    Private Shared Function Leer(sql As String, ParamArray valores As Object()) As Object
-        Using cn As New SqlConnection(PrineRa.modgen.cadenasql)
-            Dim cmd As New SqlCommand(sql, cn)
-            For i = 0 To valores.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valores(i))
-            Next
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
-    Private Shared Sub Ejecutar(sql As String, ParamArray valores As Object())
-        Leer(sql, valores)
     End Sub
 
 End Class

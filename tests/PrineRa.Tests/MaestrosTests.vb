@@ -1,13 +1,10 @@
-Imports System.Data.SqlClient
-Imports System.Reflection
-Imports System.Runtime.ExceptionServices
 
 ' Clients (FRMRegistroCliente, frmClientes), the lookup tables (FrmMarca, FrmUnidadMedida, FRMModeloBuses) and the article search of stock entries.
 Public Class MaestrosTests
 
     <Fact>
     Public Sub RegistroDeClienteConRucConocidoTraeElNombreYGuarda()
-        Conectar()
+        Preparar()
         Const ruc = "20481739021"
         Dim antes = CInt(Leer("Select count(*) From Clientes Where cli_doc=@p0", ruc))
         Dim nombre As String = Nothing
@@ -32,7 +29,7 @@ Public Class MaestrosTests
 
     <Fact>
     Public Sub RegistroDeClienteConRucDesconocidoYSinNombreNoGuarda()
-        Conectar()
+        Preparar()
         Const ruc = "20999999991"
         Dim antes = CInt(Leer("Select count(*) From Clientes Where cli_doc=@p0", ruc))
         Dim frm As New PrineRa.FRMRegistroCliente With {.ruccliente = ruc}
@@ -48,7 +45,7 @@ Public Class MaestrosTests
 
     <Fact>
     Public Sub ClienteNuevoYModificado()
-        Conectar()
+        Preparar()
         Ejecutar("Delete From Clientes Where cli_nombre=@p0", "PRUEBA MAE CLIENTE")
         Dim frm As New PrineRa.frmClientes
         Try
@@ -75,7 +72,7 @@ Public Class MaestrosTests
 
     <Fact>
     Public Sub MarcaYUnidadNuevasDesdeProducto()
-        Conectar()
+        Preparar()
         Ejecutar("Delete From Marcas Where Mar_Nombre=@p0", "PRUEBA MAE MARCA")
         Ejecutar("Delete From UnidadMedida Where unim_nombre=@p0", "PRUEBA MAE UNIDAD")
         Dim producto As New PrineRa.FrmProducto
@@ -108,7 +105,7 @@ Public Class MaestrosTests
 
     <Fact>
     Public Sub ModeloNuevoDesdeRegistroDeUnidades()
-        Conectar()
+        Preparar()
         Ejecutar("Delete From ModeloBus Where mod_nombre=@p0", "PRUEBA MAE MODELO")
         Dim unidades As New PrineRa.FRMRegistroUnidades
         Try
@@ -131,7 +128,7 @@ Public Class MaestrosTests
 
     <Fact>
     Public Sub IngresoNuevoBuscaElArticuloYLoLlevaALaAsignacion()
-        Conectar()
+        Preparar()
         Ejecutar("Delete From Articulos Where art_id=9400")
         Ejecutar("Insert Into Articulos (art_id,art_codigo,art_nombre,art_est_id,art_precioCompra,art_precioventa,art_stock) Values (9400,'MAE9400',@p0,1,8.5,12.5,40)", "PRUEBA MAE ARTICULO")
         Dim movimientos As New PrineRa.FrmMovInventario
@@ -166,7 +163,7 @@ Public Class MaestrosTests
 
     <Fact>
     Public Sub MovimientoDelDiaSeAbreConSusLineas()
-        Conectar()
+        Preparar()
         Ejecutar("Delete From Inventario Where inv_Doc_id=9400")
         Ejecutar("Delete From MovInventario Where movinv_id=9400")
         Ejecutar("Delete From Articulos Where art_id=9401")
@@ -186,55 +183,6 @@ Public Class MaestrosTests
             movimientos.Dispose()
         End Try
         Assert.Equal("9400|G-9400|AlmacenCentral|1", abierto)
-    End Sub
-
-    Private Shared Sub Conectar()
-        Preparar()
-        PrineRa.modgen.cadenasql = PrineRa.My.MySettings.Default.BDASYSACConnectionString
-    End Sub
-
-    Private Shared Function Comando(cn As SqlConnection, sql As String, valores As Object()) As SqlCommand
-        Dim cmd As New SqlCommand(sql, cn)
-        For i = 0 To valores.Length - 1
-            cmd.Parameters.AddWithValue("@p" & i, valores(i))
-        Next
-        cn.Open()
-        Return cmd
-    End Function
-
-    Private Shared Function Leer(sql As String, ParamArray valores As Object()) As Object
-        Using cn As New SqlConnection(PrineRa.modgen.cadenasql)
-            Return Comando(cn, sql, valores).ExecuteScalar()
-        End Using
-    End Function
-
-    Private Shared Sub Ejecutar(sql As String, ParamArray valores As Object())
-        Using cn As New SqlConnection(PrineRa.modgen.cadenasql)
-            Comando(cn, sql, valores).ExecuteNonQuery()
-        End Using
-    End Sub
-
-    ''' <summary>Raises an event a test can't click, as OnDoubleClick, on a control.</summary>
-    Private Shared Sub Evento(control As Control, metodo As String)
-        GetType(Control).GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Runs abrir; once a T shows (and no MsgBox is up), acts on it with accion and closes it.</summary>
-    Private Shared Sub EnDialogo(Of T As Form)(abrir As Action, accion As Action(Of T))
-        Dim fallo As Exception = Nothing
-        ConTimer(Function()
-                     Dim frm = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-                     If frm Is Nothing OrElse Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "MessageBoxForm") Then Return False
-                     Try
-                         accion(frm)
-                     Catch ex As Exception
-                         fallo = ex
-                     Finally
-                         frm.Close()
-                     End Try
-                     Return True
-                 End Function, abrir)
-        If fallo IsNot Nothing Then ExceptionDispatchInfo.Capture(fallo).Throw()
     End Sub
 
 End Class

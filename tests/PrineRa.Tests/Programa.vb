@@ -1,6 +1,8 @@
 Imports System.Configuration
+Imports System.Data.SqlClient
 Imports System.IO
 Imports System.Reflection
+Imports System.Runtime.ExceptionServices
 
 ''' <summary>
 ''' Runs the program's own forms as the program joins them: settings from src/App.config, the
@@ -9,16 +11,68 @@ Imports System.Reflection
 Friend Module Programa
     Private preparado As Boolean
     Public Const RutaConfig As String = "D:\Sistema\MELDETRO\Config.txt"
+    Public Const LogEFacturacion As String = "/tmp/efacturacion.log"
 
+    ''' <summary>Settings and terminal file once; then the connection the login's "Local" sets.</summary>
     Sub Preparar()
-        If preparado Then Return
-        preparado = True
-        ' Mono's settings provider reads the .config of the entry program, here the test runner, so
-        ' the settings of src/App.config, which this assembly's .config holds, are handed on.
-        For Each nombre As String In {"BDASYSACConnectionString", "BDQUANELIAConnectionString"}
-            PrineRa.My.MySettings.Default(nombre) = ConfigurationManager.ConnectionStrings("PrineRa.My.MySettings." & nombre).ConnectionString
-        Next
-        RestaurarConfig()
+        If Not preparado Then
+            preparado = True
+            ' Mono's settings provider reads the .config of the entry program, here the test runner, so
+            ' the settings of src/App.config, which this assembly's .config holds, are handed on.
+            For Each nombre As String In {"BDASYSACConnectionString", "BDQUANELIAConnectionString"}
+                PrineRa.My.MySettings.Default(nombre) = ConfigurationManager.ConnectionStrings("PrineRa.My.MySettings." & nombre).ConnectionString
+            Next
+            RestaurarConfig()
+        End If
+        PrineRa.modgen.cadenasql = PrineRa.My.MySettings.Default.BDASYSACConnectionString
+    End Sub
+
+    ''' <summary>The first cell of sql, its values given as @p0, @p1...</summary>
+    Function Leer(sql As String, ParamArray valores As Object()) As Object
+        Preparar()
+        Using cn As New SqlConnection(PrineRa.modgen.cadenasql)
+            Dim cmd As New SqlCommand(sql, cn)
+            For i = 0 To valores.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, valores(i))
+            Next
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Sub Ejecutar(sql As String, ParamArray valores As Object())
+        Leer(sql, valores)
+    End Sub
+
+    ''' <summary>What the e-invoicing stand-in logged after position desde.</summary>
+    Function LogDesde(desde As Long) As String
+        Using s As New FileStream(LogEFacturacion, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+            s.Seek(desde, SeekOrigin.Begin)
+            Return New StreamReader(s).ReadToEnd()
+        End Using
+    End Function
+
+    ''' <summary>Raises an event a test can't click, as OnDoubleClick, on a control.</summary>
+    Sub Evento(control As Control, metodo As String)
+        GetType(Control).GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Runs abrir; once a T shows (and no MsgBox is up), acts on it with accion and closes it.</summary>
+    Sub EnDialogo(Of T As Form)(abrir As Action, accion As Action(Of T))
+        Dim fallo As Exception = Nothing
+        ConTimer(Function()
+                     Dim frm = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                     If frm Is Nothing OrElse Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "MessageBoxForm") Then Return False
+                     Try
+                         accion(frm)
+                     Catch ex As Exception
+                         fallo = ex
+                     Finally
+                         frm.Close()
+                     End Try
+                     Return True
+                 End Function, abrir)
+        If fallo IsNot Nothing Then ExceptionDispatchInfo.Capture(fallo).Throw()
     End Sub
 
     ''' <summary>Writes the repository's Config.txt where the login reads it.</summary>

@@ -1,32 +1,9 @@
-Imports System.Data.SqlClient
 Imports System.IO
 
 ' The sales screens' jobs: the corporate-sale list (FrmVentaCorporativa → FrmRegistroVentaNew), annulling a
 ' proforma (frmcontrolVentas → frmanularventa), sending a remission guide (FRMGuiaDeRemision → FrmEnviarGuias_GRT),
 ' invoicing through the PSE (FRMRegistroVentas.FacturarNubefact) and printing a guide (RepGuiaventa).
 Public Class VentasTests
-
-    Private Const LogEFacturacion As String = "/tmp/efacturacion.log"
-
-    Private Shared Sub Ejecutar(sql As String, ParamArray valores As Object())
-        Preparar()
-        PrineRa.modgen.cadenasql = PrineRa.My.MySettings.Default.BDASYSACConnectionString
-        Using cn As New SqlConnection(PrineRa.modgen.cadenasql)
-            Dim cmd As New SqlCommand(sql, cn)
-            For i = 0 To valores.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valores(i))
-            Next
-            cn.Open()
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
-    Private Shared Function Dato(sql As String) As Object
-        Using cn As New SqlConnection(PrineRa.modgen.cadenasql)
-            cn.Open()
-            Return New SqlCommand(sql, cn).ExecuteScalar()
-        End Using
-    End Function
 
     ''' <summary>A sale of today (client 2, Registrado, Contado, store 1) with its lines (art_id, quantity), replacing any earlier one.</summary>
     Private Shared Sub NuevaVenta(ven_id As Integer, doc_id As Integer, serie As String, ParamArray lineas As Integer())
@@ -48,14 +25,6 @@ Public Class VentasTests
                  "Values (@p0,@p0,'T092',@p1,@p2,@p2,'Av. Colonial 500',150101,'Av. Larco 300',150122,'Q41234567',1,10,1,'41234567','Luis','Rojas',25,2)",
                  ven_id, CStr(ven_id), Date.Today)
     End Sub
-
-    ''' <summary>What the e-invoicing stand-in logged after position desde.</summary>
-    Private Shared Function LogDesde(desde As Long) As String
-        Using s As New FileStream(LogEFacturacion, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-            s.Seek(desde, SeekOrigin.Begin)
-            Return New StreamReader(s).ReadToEnd()
-        End Using
-    End Function
 
     <Fact>
     Public Sub VentaCorporativaListadaSeAbreConDobleClic()
@@ -110,7 +79,7 @@ Public Class VentasTests
                          Return False
                      End Function, Sub() anular.btnanular.PerformClick())
             Assert.True(anular.IsDisposed)
-            Assert.Equal("Anulado", Dato("Select Estado From V_VentasNew Where id=9202"))
+            Assert.Equal("Anulado", Leer("Select Estado From V_VentasNew Where id=9202"))
         Finally
             control.Dispose()
         End Try
@@ -123,7 +92,7 @@ Public Class VentasTests
         Try
             Assert.Equal({"El Tipo de Documento se debe de anular con Nota de Credito o Anular con BAJA"}, Mensajes(Sub() control.btnanular.PerformClick()))
             Assert.Empty(Application.OpenForms.OfType(Of PrineRa.frmanularventa)())
-            Assert.Equal("Registrado", Dato("Select Estado From V_VentasNew Where id=9203"))
+            Assert.Equal("Registrado", Leer("Select Estado From V_VentasNew Where id=9203"))
         Finally
             control.Dispose()
         End Try
