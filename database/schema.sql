@@ -2180,3 +2180,108 @@ CREATE PROCEDURE spKardexAuditoria(p_Art_id INT, p_alm_id INT)
   WHERE i.inv_art_id = p_Art_id AND i.inv_alm_id = p_alm_id
   ORDER BY i.inv_fecha, i.inv_id//
 DELIMITER ;
+
+-- ==== Issue 15: cash boxes, income, expenses, transfers, daily close, cash reports and supplier payments ====
+
+-- FrmTablas lists the expense types as it lists the income ones (V_tipoIngreso): 0 id, 1 nombre, 2 clase.
+CREATE OR REPLACE VIEW V_tipoEgreso AS
+SELECT t.tpegr_id AS Id, t.tpegr_Nombre AS Nombre, IFNULL(c.Clasegr_nombre, '') AS Clase,
+       t.tpegr_estado AS Estado, t.tpegr_nivelAcceso AS NivelAcceso
+FROM TIPOEGRESO t
+LEFT JOIN CLASEGRESO c ON c.Clasegr_id = t.tpegr_clasegr_id;
+
+-- Expenses "por rendir" with their cash movement; TipoEgr is the rubro the advance is accounted to.
+CREATE OR REPLACE VIEW V_GastosporRendir AS
+SELECT gr.GasRendir_Id, g.cajagen_id AS id, te.tpegr_Nombre AS TipoEgr, gr.GasRendir_Abonoa, gr.GasRendir_Responsable,
+       cc.cc_nombre, gr.GasRendir_liquidado, gr.GasRendir_notas, g.cajagen_fechaliquida AS fechaliquida,
+       g.cajagen_fechaopera AS fechaopera, c.Caja_Nombre, c.Caja_Descripcion, g.cajagen_monto AS Monto,
+       g.CAJAGEN_detalle AS Detalle
+FROM GastosporRendir gr
+JOIN Cajagen g ON g.cajagen_id = gr.GasRendir_cajagen_id
+LEFT JOIN Cajas c ON c.Caja_Nro = g.cajagen_caja_id
+LEFT JOIN TIPOEGRESO te ON te.tpegr_id = gr.GasRendir_tpegr_id
+LEFT JOIN CCostos cc ON cc.cc_id = gr.GasRendir_cc_id;
+
+-- A transfer: its outgoing row (Tipomov 4) with the box of the incoming row (Tipomov 3) that refers to it.
+CREATE OR REPLACE VIEW V_TrasladoCaja AS
+SELECT o.cajagen_id AS id, o.cajagen_fechaliquida AS fechaliquida, o.cajagen_fechaopera AS fechaopera,
+       co.Caja_Nombre AS CajaOrigen, cd.Caja_Nombre AS CajaDestino, td.tipodoc_nombre AS TipoDoc,
+       o.cajagen_nrodoc AS NroDoc, o.cajagen_monto AS Monto, o.CAJAGEN_detalle AS Detalle, o.cajagen_tc AS TC,
+       o.cajagen_tipomov AS TipoMov
+FROM Cajagen o
+LEFT JOIN Cajagen d ON d.cajagen_reftraslado = o.cajagen_id AND d.cajagen_tipomov = 3
+LEFT JOIN Cajas co ON co.Caja_Nro = o.cajagen_caja_id
+LEFT JOIN Cajas cd ON cd.Caja_Nro = d.cajagen_caja_id
+LEFT JOIN TIPODOCUMENTO td ON td.tipodoc_id = o.cajagen_tipodoc_id
+WHERE o.cajagen_tipomov = 4;
+
+-- Daily closes: the balance of a box at the end of a day, by liquidation or by operation date.
+CREATE TABLE IF NOT EXISTS CajaSaldos (
+  cajasal_id INT NOT NULL PRIMARY KEY,
+  cajasal_caja_id INT NOT NULL,
+  cajasal_Tipo VARCHAR(20) NOT NULL,          -- 'Liquidacion' / 'Operacion'
+  cajasal_fecha DATETIME NOT NULL,
+  cajasal_saldo DECIMAL(18,2) NOT NULL DEFAULT 0
+);
+
+-- A user's ledger of a box, read by position: 10 ingreso, 11 egreso, 12 saldo; 7 is the description.
+CREATE TABLE IF NOT EXISTS TempCaja (
+  Caja VARCHAR(100) NOT NULL,
+  Usuario VARCHAR(50) NOT NULL,
+  fechaliquida DATETIME NULL,
+  fechaopera DATETIME NULL,
+  Movimiento VARCHAR(30) NULL,
+  Tipo VARCHAR(100) NULL,
+  ClienteProv VARCHAR(150) NULL,
+  Detalle VARCHAR(500) NULL,
+  TipoDoc VARCHAR(60) NULL,
+  NroDoc VARCHAR(30) NULL,
+  Ingreso DECIMAL(18,2) NOT NULL DEFAULT 0,
+  Egreso DECIMAL(18,2) NOT NULL DEFAULT 0,
+  Saldo DECIMAL(18,2) NOT NULL DEFAULT 0,
+  nromov INT NOT NULL DEFAULT 0
+);
+
+DELIMITER //
+-- Rebuilds the user's ledger of a box for a period, by liquidation or operation date: first the opening
+-- balance (the last close before the period, plus the movements since that close), then each movement in
+-- date order with the running balance. Tipomov 1 and 3 come in, 2 and 4 go out.
+DROP PROCEDURE IF EXISTS sp_cajabanco//
+CREATE PROCEDURE sp_cajabanco(p_caja VARCHAR(100), p_desde DATE, p_hasta DATE, p_usuario VARCHAR(50), p_tipo VARCHAR(20))
+BEGIN
+  DECLARE v_caja INT;
+  DECLARE v_cierre DATE DEFAULT '19000101';
+  DECLARE v_saldo DECIMAL(18,2) DEFAULT 0;
+  DECLARE v_opera TINYINT DEFAULT (p_tipo = 'Operacion');
+  SELECT Caja_Nro INTO v_caja FROM Cajas WHERE Caja_Nombre = p_caja LIMIT 1;
+  SELECT cajasal_fecha, cajasal_saldo INTO v_cierre, v_saldo FROM CajaSaldos
+  WHERE cajasal_caja_id = v_caja AND cajasal_Tipo = p_tipo AND cajasal_fecha < p_desde
+  ORDER BY cajasal_fecha DESC LIMIT 1;
+  SET v_saldo = v_saldo + IFNULL((SELECT SUM(IF(cajagen_tipomov IN (1, 3), cajagen_monto, -cajagen_monto)) FROM Cajagen
+                                  WHERE cajagen_caja_id = v_caja
+                                    AND IF(v_opera, cajagen_fechaopera, cajagen_fechaliquida) > v_cierre
+                                    AND IF(v_opera, cajagen_fechaopera, cajagen_fechaliquida) < p_desde), 0);
+  DELETE FROM TempCaja WHERE Caja = p_caja AND Usuario = p_usuario;
+  INSERT INTO TempCaja VALUES (p_caja, p_usuario, p_desde, p_desde, 'Saldo Anterior', '', '', 'SALDO ANTERIOR', '', '',
+                               0, 0, v_saldo, 0);
+  INSERT INTO TempCaja
+  SELECT p_caja, p_usuario, v.fechaliquida, v.fechaopera, v.Movimiento, IFNULL(v.TipoIng, v.TipoEgr), v.ClienteProv,
+         v.Detalle, v.TipoDoc, v.NroDoc, IF(v.Tipomov IN (1, 3), v.Monto, 0), IF(v.Tipomov IN (1, 3), 0, v.Monto),
+         v_saldo + SUM(IF(v.Tipomov IN (1, 3), v.Monto, -v.Monto))
+                   OVER (ORDER BY IF(v_opera, v.fechaopera, v.fechaliquida), v.id),
+         ROW_NUMBER() OVER (ORDER BY IF(v_opera, v.fechaopera, v.fechaliquida), v.id)
+  FROM V_CAjagen v
+  JOIN Cajagen g ON g.cajagen_id = v.id
+  WHERE g.cajagen_caja_id = v_caja
+    AND IF(v_opera, v.fechaopera, v.fechaliquida) >= p_desde AND IF(v_opera, v.fechaopera, v.fechaliquida) < p_hasta + INTERVAL 1 DAY;
+END//
+
+-- Closes a box on a day: its balance goes into CajaSaldos (a second close of the same day replaces the first).
+DROP PROCEDURE IF EXISTS SP_CIERRECAJA//
+CREATE PROCEDURE SP_CIERRECAJA(p_fecha DATE, p_caja INT, p_saldo DECIMAL(18,2), p_tipo VARCHAR(20))
+BEGIN
+  DELETE FROM CajaSaldos WHERE cajasal_caja_id = p_caja AND cajasal_Tipo = p_tipo AND cajasal_fecha = p_fecha;
+  INSERT INTO CajaSaldos (cajasal_id, cajasal_caja_id, cajasal_Tipo, cajasal_fecha, cajasal_saldo)
+  SELECT IFNULL(MAX(cajasal_id), 0) + 1, p_caja, p_tipo, p_fecha, p_saldo FROM CajaSaldos;
+END//
+DELIMITER ;

@@ -94,6 +94,7 @@ Partial Class FrmRegPagos
         Me.NroDoc = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.MotivoOc = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.CEgreso = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Origenid = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.TipoCuenta = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.TEgreso = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Estado = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -153,7 +154,7 @@ Partial Class FrmRegPagos
         Me.DgvProvision.AllowUserToDeleteRows = False
         Me.DgvProvision.AllowUserToOrderColumns = True
         Me.DgvProvision.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DgvProvision.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.EstChk, Me.Id, Me.FechaProvision, Me.Ccostos, Me.Concepto, Me.Moneda, Me.Monto, Me.Ruc, Me.Proveedor, Me.Banco, Me.NroCuenta, Me.Titular, Me.FechaVcto, Me.Documento, Me.NroDoc, Me.MotivoOc, Me.CEgreso, Me.TipoCuenta, Me.TEgreso, Me.Estado, Me.EstPago, Me.MotivoPed, Me.NroPed})
+        Me.DgvProvision.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.EstChk, Me.Id, Me.FechaProvision, Me.Ccostos, Me.CEgreso, Me.TEgreso, Me.Concepto, Me.FechaVcto, Me.Moneda, Me.Monto, Me.Documento, Me.NroDoc, Me.Origenid, Me.Ruc, Me.Proveedor, Me.TipoCuenta, Me.Banco, Me.NroCuenta, Me.Titular, Me.Estado, Me.EstPago, Me.MotivoOc, Me.MotivoPed, Me.NroPed})
         Me.DgvProvision.Location = New System.Drawing.Point(6, 139)
         Me.DgvProvision.Name = "DgvProvision"
         Me.DgvProvision.ReadOnly = True
@@ -770,6 +771,13 @@ Partial Class FrmRegPagos
         Me.MotivoOc.Name = "MotivoOc"
         Me.MotivoOc.ReadOnly = True
         '
+        'Origenid
+        '
+        Me.Origenid.DataPropertyName = "Origenid"
+        Me.Origenid.HeaderText = "Origen"
+        Me.Origenid.Name = "Origenid"
+        Me.Origenid.ReadOnly = True
+        '
         'CEgreso
         '
         Me.CEgreso.DataPropertyName = "CEgreso"
@@ -939,6 +947,7 @@ Partial Class FrmRegPagos
     Friend WithEvents NroDoc As DataGridViewTextBoxColumn
     Friend WithEvents MotivoOc As DataGridViewTextBoxColumn
     Friend WithEvents CEgreso As DataGridViewTextBoxColumn
+    Friend WithEvents Origenid As DataGridViewTextBoxColumn
     Friend WithEvents TipoCuenta As DataGridViewTextBoxColumn
     Friend WithEvents TEgreso As DataGridViewTextBoxColumn
     Friend WithEvents Estado As DataGridViewTextBoxColumn

@@ -181,7 +181,7 @@ Public Class FrmRegPagos
         xclase = cls.buscarCodigo(cad)
         ' Rubros are limited to the chosen class, active entries with access level 4, excluding
         ' 'Por Rendir'.
-        cad = "Select tpegr_Nombre from TIPOEGRESO where tpegr_clasegr_id=" & xclase & "and tpegr_estado='Activo' And tpegr_Nombre<>'Por Rendir' And tpegr_nivelacceso like '%4%' Order by 1"
+        cad = "Select tpegr_Nombre from TIPOEGRESO where tpegr_clasegr_id=" & xclase & " and tpegr_estado='Activo' And tpegr_Nombre<>'Por Rendir' And tpegr_nivelacceso like '%4%' Order by 1"
         cls.llenarcbo(cborubro, cad)
     End Sub
 
@@ -316,6 +316,8 @@ Public Class FrmRegPagos
     End Sub
 
     Private Sub DgvProvision_SelectionChanged(sender As Object, e As EventArgs) Handles DgvProvision.SelectionChanged
+        ' Mono raises SelectionChanged while the grid is bound again, before it has a current cell.
+        If DgvProvision.CurrentCell Is Nothing Then Exit Sub
         ' Column 1 is the hidden Id column. LblId is what the pay, modify and check handlers act
         ' on.
         LblId.Text = DgvProvision.Item(1, DgvProvision.CurrentCell.RowIndex).Value

@@ -97,6 +97,7 @@ Public Class MDIPrincipal
         AgregarPantalla(CajaToolStripMenuItem, "Compras", Sub() Abrir(FrmCompras))
         AgregarPantalla(CajaToolStripMenuItem, "Órdenes de Compra", Sub() Abrir(frmlistadoOC))
         AgregarPantalla(CajaToolStripMenuItem, "Ingresos de Caja", Sub() Abrir(frmCajaingreso))
+        AgregarPantalla(CajaToolStripMenuItem, "Egresos de Caja", Sub() Abrir(frmCajaegreso))
         AgregarPantalla(CajaToolStripMenuItem, "Traslados de Efectivo", Sub() Abrir(frmCajatraslado))
         AgregarPantalla(CajaToolStripMenuItem, "Cajas", Sub() Abrir(frmcajas))
         AgregarPantalla(CajaToolStripMenuItem, "Tablas de Ingresos y Egresos", Sub() Abrir(FrmTablas))
