@@ -99,6 +99,8 @@ Public Class FrmCierreCaja
         Dim sql As String = "Select Caja_Nombre from Cajas Where Caja_estado='Activo' Order by 1"
 
         bd.llenarcbo(Me.cbocaja, sql)
+        ' Consulta waits for a caja; closing and exporting wait for a consulta.
+        desabilitabotones()
     End Sub
     ''' <summary>
     ''' Copies the grid into a new Excel sheet, trims and formats it, and adds the closing balance

@@ -26,6 +26,18 @@ Public Class CajaTests
         Ejecutar("Insert Into CCostos (cc_id,cc_nombre,cc_estado,cc_sede) Values (15000,'PRUEBA I15 CC','Activo','PRUEBA I15 SEDE')")
     End Sub
 
+    ''' <summary>Starts the program, logs in as admin and opens a screen from the "Caja y Proveedores" menu.</summary>
+    Private Shared Function DesdeElMenu(Of T As Form)(opcion As String, ByRef principal As PrineRa.MDIPrincipal) As T
+        Dim p As PrineRa.MDIPrincipal = Nothing
+        Assert.Empty(Mensajes(Sub() p = Arrancar(Sub(login)
+                                                     LlenarLogin(login, "admin", "admin")
+                                                     login.btnAceptar.PerformClick()
+                                                 End Sub)))
+        principal = p
+        principal.CajaToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = opcion).PerformClick()
+        Return Application.OpenForms.OfType(Of T)().Single()
+    End Function
+
     ''' <summary>Picks an item from the list as a user does: its text is set and SelectedIndexChanged runs.</summary>
     Private Shared Sub Elegir(cbo As ComboBox, texto As String)
         Dim i = cbo.FindStringExact(texto)
@@ -124,15 +136,16 @@ Public Class CajaTests
     <Fact>
     Public Sub IngresoDelDiaSeGuardaYSeSuma()
         Preparar15()
-        Dim frm As New PrineRa.frmCajaingreso
+        Dim principal As PrineRa.MDIPrincipal = Nothing
+        Dim frm = DesdeElMenu(Of PrineRa.frmCajaingreso)("Ingresos de Caja", principal)
         Try
-            frm.Show()
             Ingreso(frm, Caja, Dia, "500")
             Ingreso(frm, Caja, Dia, "250.50")
             Assert.Equal("750.50", frm.txtsaldo.Text)
             Assert.Equal({"500.00", "250.50"}, Celdas(frm.datagrid1, 9))
         Finally
             frm.Dispose()
+            principal.Dispose()
         End Try
         Assert.Equal("2|750.50|PRUEBA I15 CLIENTE|15000|1", Leer("Select CONCAT(count(*),'|',sum(cajagen_monto),'|',min(cajagen_cliprov),'|',min(cajagen_cc_id),'|',min(cajagen_tipomov)) From Cajagen Where cajagen_caja_id=150 And cajagen_fechaliquida=@p0 And cajagen_tping_id=2", Dia))
     End Sub
@@ -164,9 +177,9 @@ Public Class CajaTests
     <Fact>
     Public Sub EgresoYPorRendirSeGuardanYSeListan()
         Preparar15()
-        Dim frm As New PrineRa.frmCajaegreso
+        Dim principal As PrineRa.MDIPrincipal = Nothing
+        Dim frm = DesdeElMenu(Of PrineRa.frmCajaegreso)("Egresos de Caja", principal)
         Try
-            frm.Show()
             Egreso(frm, Caja, Dia, "Gastos Administrativos", "Detraccion", "80")
             Egreso(frm, Caja, Dia, "Gastos Operativos", "Por Rendir", "120", "Pago a Proveedores")
             Assert.Equal("200.00", frm.txtsaldo.Text)
@@ -176,6 +189,7 @@ Public Class CajaTests
             Assert.Equal("Pago a Proveedores|PRUEBA I15 ABONO|PRUEBA I15 RESPONSABLE", frm.cborubro.Text & "|" & frm.cboabono.Text & "|" & frm.cboresponsable.Text)
         Finally
             frm.Dispose()
+            principal.Dispose()
         End Try
         Assert.Equal("120.00|2|Pago a Proveedores|PRUEBA I15 ABONO|NO|15000", Leer("Select CONCAT(g.cajagen_monto,'|',g.cajagen_tipomov,'|',te.tpegr_Nombre,'|',r.GasRendir_Abonoa,'|',r.GasRendir_liquidado,'|',r.GasRendir_cc_id) From Cajagen g Join GastosporRendir r On r.GasRendir_cajagen_id=g.cajagen_id Join TIPOEGRESO te On te.tpegr_id=r.GasRendir_tpegr_id Where g.cajagen_caja_id=150"))
     End Sub
@@ -183,14 +197,15 @@ Public Class CajaTests
     <Fact>
     Public Sub TrasladoSaleDeLaCajaYEntraAlBanco()
         Preparar15()
-        Dim frm As New PrineRa.frmCajatraslado
+        Dim principal As PrineRa.MDIPrincipal = Nothing
+        Dim frm = DesdeElMenu(Of PrineRa.frmCajatraslado)("Traslados de Efectivo", principal)
         Try
-            frm.Show()
             Traslado(frm, Dia, "100")
             Assert.Equal({Banco}, Celdas(frm.datagrid1, 4))
             Assert.Equal({"100.00"}, Celdas(frm.datagrid1, 7))
         Finally
             frm.Dispose()
+            principal.Dispose()
         End Try
         Assert.Equal("150|4|100.00|A: PRUEBA I15 BANCO;151|3|100.00|De: PRUEBA I15 CAJA",
                      Leer("Select GROUP_CONCAT(CONCAT(cajagen_caja_id,'|',cajagen_tipomov,'|',cajagen_monto,'|',cajagen_cliprov) Order By cajagen_id Separator ';') From Cajagen Where cajagen_caja_id In (150,151)"))
@@ -200,9 +215,9 @@ Public Class CajaTests
     Public Sub CierreDiarioLlevaElSaldoAlDiaSiguienteYSeExporta()
         Preparar15()
         MovimientosDelDia()
-        Dim frm As New PrineRa.FrmCierreCaja
+        Dim principal As PrineRa.MDIPrincipal = Nothing
+        Dim frm = DesdeElMenu(Of PrineRa.FrmCierreCaja)("Cierre Diario", principal)
         Try
-            frm.Show()
             frm.rbtfechaliquida.Checked = True
             Elegir(frm.cbocaja, Caja)
             frm.dtfechaliquida.Value = Dia
@@ -223,6 +238,7 @@ Public Class CajaTests
             Assert.Equal("200.00", frm.txtsaldo.Text)
         Finally
             frm.Dispose()
+            principal.Dispose()
         End Try
     End Sub
 
@@ -247,6 +263,28 @@ Public Class CajaTests
             Assert.Contains(personal, Function(l) l.StartsWith("2/11/2026") AndAlso l.Contains("PRUEBA I15 COBRO"))
         Finally
             frm.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReportesSinCajaNoConsultan()
+        Preparar15()
+        Dim cierre As New PrineRa.FrmCierreCaja
+        Dim consulta As New PrineRa.FrmConsultaCaja
+        Dim rendir As New PrineRa.FrmConsultaGastoxRendir
+        Try
+            consulta.Show() : rendir.Show()
+            Assert.False(consulta.btnconsulta.Enabled Or consulta.btnexportaex.Enabled Or consulta.btnpersonal.Enabled)
+            Assert.False(rendir.btnconsulta.Enabled Or rendir.btnexportaex.Enabled)
+            cierre.Show()
+            Assert.False(cierre.btnconsulta.Enabled Or cierre.btncerrarcaja.Enabled Or cierre.btnexportaex.Enabled)
+            Elegir(cierre.cbocaja, Caja)
+            Assert.True(cierre.btnconsulta.Enabled)
+            Assert.False(cierre.btncerrarcaja.Enabled Or cierre.btnexportaex.Enabled)
+            Elegir(consulta.cbocaja, Caja)
+            Assert.True(consulta.btnconsulta.Enabled)
+        Finally
+            cierre.Dispose() : consulta.Dispose() : rendir.Dispose()
         End Try
     End Sub
 
