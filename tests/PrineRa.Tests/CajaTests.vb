@@ -185,13 +185,21 @@ Public Class CajaTests
             Assert.Equal("200.00", frm.txtsaldo.Text)
             Assert.Equal({"Detraccion", "Por Rendir"}, Celdas(frm.datagrid1, 4).OrderBy(Function(t) t))
             ' The por rendir row, chosen in the grid, shows its advance.
-            frm.datagrid1.CurrentCell = frm.datagrid1(0, Array.IndexOf(Celdas(frm.datagrid1, 4), "Por Rendir"))
+            Dim fila = Array.IndexOf(Celdas(frm.datagrid1, 4), "Por Rendir")
+            frm.datagrid1.CurrentCell = frm.datagrid1(0, fila)
+            GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(frm.datagrid1, {New DataGridViewCellEventArgs(0, fila)})
             Assert.Equal("Pago a Proveedores|PRUEBA I15 ABONO|PRUEBA I15 RESPONSABLE", frm.cborubro.Text & "|" & frm.cboabono.Text & "|" & frm.cboresponsable.Text)
+            Assert.Equal("120.00|2|Pago a Proveedores|PRUEBA I15 ABONO|NO|15000", Leer("Select CONCAT(g.cajagen_monto,'|',g.cajagen_tipomov,'|',te.tpegr_Nombre,'|',r.GasRendir_Abonoa,'|',r.GasRendir_liquidado,'|',r.GasRendir_cc_id) From Cajagen g Join GastosporRendir r On r.GasRendir_cajagen_id=g.cajagen_id Join TIPOEGRESO te On te.tpegr_id=r.GasRendir_tpegr_id Where g.cajagen_caja_id=150"))
+            ' Once accounted for, the advance is marked liquidated and its movement takes the rubro.
+            frm.btnmodificar.PerformClick()
+            frm.chkliquidado.Checked = True
+            Assert.Empty(Mensajes(Sub() frm.btnguardar.PerformClick()))
         Finally
             frm.Dispose()
             principal.Dispose()
         End Try
-        Assert.Equal("120.00|2|Pago a Proveedores|PRUEBA I15 ABONO|NO|15000", Leer("Select CONCAT(g.cajagen_monto,'|',g.cajagen_tipomov,'|',te.tpegr_Nombre,'|',r.GasRendir_Abonoa,'|',r.GasRendir_liquidado,'|',r.GasRendir_cc_id) From Cajagen g Join GastosporRendir r On r.GasRendir_cajagen_id=g.cajagen_id Join TIPOEGRESO te On te.tpegr_id=r.GasRendir_tpegr_id Where g.cajagen_caja_id=150"))
+        Assert.Equal("Pago a Proveedores|SI", Leer("Select CONCAT(te.tpegr_Nombre,'|',r.GasRendir_liquidado) From Cajagen g Join GastosporRendir r On r.GasRendir_cajagen_id=g.cajagen_id Join TIPOEGRESO te On te.tpegr_id=g.cajagen_tpegr_id Where g.cajagen_caja_id=150"))
     End Sub
 
     <Fact>
