@@ -2180,3 +2180,95 @@ CREATE PROCEDURE spKardexAuditoria(p_Art_id INT, p_alm_id INT)
   WHERE i.inv_art_id = p_Art_id AND i.inv_alm_id = p_alm_id
   ORDER BY i.inv_fecha, i.inv_id//
 DELIMITER ;
+
+-- ==== Issue 16: Quotations from entry to approval, sale and printout ====
+
+-- Every quotation of both models with its names, in the order FRMBuscarDocumento reads (0 id .. 18
+-- Observacion); frmJalarcoti reads id, Cliente, Monto of those still in 'Cotizacion'. A corporate
+-- quotation has no legacy state, so its Estado is named from ven_estcoti_id.
+CREATE OR REPLACE VIEW V_Cotizacion AS
+SELECT q.ven_id AS id, q.Ven_Fecha AS Fecha, IFNULL(d.doc_nombre, '') AS Documento, q.ven_serie AS Serie,
+       q.ven_numdoc AS NumDoc, IFNULL(c.cli_doc, '') AS Ruc, IFNULL(c.cli_nombre, '') AS Cliente,
+       IFNULL(c.cli_direccion, '') AS Direccion, IFNULL(cp.cpag_nombre, '') AS Cpago,
+       IFNULL(ep.epago_nombre, '') AS Estadopago,
+       IFNULL(e.est_nombre, CASE q.ven_estcoti_id WHEN 2 THEN 'Venta Registrada' WHEN 3 THEN 'Cotizacion'
+              WHEN 4 THEN 'Aprobada' WHEN 6 THEN 'Anulada' WHEN 7 THEN 'Rechazada' ELSE '' END) AS Estado,
+       q.Ven_monto AS Monto, q.ven_incigv AS IncluyeIgv, IFNULL(u.us_usuario, '') AS Usuario,
+       IFNULL(l.Loc_Nombre, '') AS Ven_local, IFNULL(q.ven_NroGuia, '') AS NroGuia,
+       IFNULL(q.ven_FechaVcto, '1900-01-01') AS FechaVcto, IFNULL(s.clised_nombre, '') AS ClienteSede,
+       IFNULL(q.Ven_Observa, '') AS Observacion
+FROM Cotizacion q
+LEFT JOIN Documentos d ON d.doc_id = q.ven_doc_id
+LEFT JOIN Clientes c ON c.cli_id = q.ven_cli_id
+LEFT JOIN CondicionPago cp ON cp.cpag_id = q.ven_cpago_id
+LEFT JOIN EstadoPago ep ON ep.epago_id = q.ven_epag_id
+LEFT JOIN Estado e ON e.est_id = q.ven_est_id
+LEFT JOIN Usuarios u ON u.us_id = q.ven_us_id
+LEFT JOIN Locales l ON l.loc_id = q.ven_loc_id
+LEFT JOIN ClienteSede s ON s.clised_id = q.ven_clisede_id;
+
+DELIMITER //
+
+-- FrmCotizacionNew's Generar Venta: an approved corporate quotation becomes a corporate sale (Proforma,
+-- Registrado, Pendiente, as spVentas_Insert leaves one) with its lines in DTVentas, and the quotation
+-- goes to state 2 (venta registrada). Returns the new ven_id; 0 when the quotation is not approved.
+DROP PROCEDURE IF EXISTS spCotizar_GenerarVenta//
+CREATE PROCEDURE spCotizar_GenerarVenta(p_CotizacionID BIGINT, p_UsuarioID INT)
+BEGIN
+  DECLARE v_id INT DEFAULT 0;
+  IF EXISTS (SELECT 1 FROM Cotizacion WHERE ven_id = p_CotizacionID AND ven_estcoti_id = 4) THEN
+    SELECT IFNULL(MAX(ven_id), 0) + 1 INTO v_id FROM Ventas;
+    INSERT INTO Ventas (ven_id, ven_fecha, ven_oc, ven_coti_id, ven_doc_id, ven_cli_id, Ven_monto, ven_us_id, ven_loc_id,
+           ven_cpago_id, ven_epag_id, ven_est_id, ven_incigv, ven_NroGuia, ven_FechaVcto, ven_observa, ven_clisede_id)
+    SELECT v_id, NOW(), '', q.ven_id, 8, q.ven_cli_id, q.Ven_monto, p_UsuarioID,
+           IFNULL(q.ven_loc_id, (SELECT us_loc_id FROM Usuarios WHERE us_id = p_UsuarioID)), q.ven_cpago_id, 1,
+           (SELECT est_id FROM Estado WHERE est_tabla = 'Ventas' AND est_nombre = 'Registrado'),
+           q.ven_incigv, '', q.ven_FechaVcto, LEFT(IFNULL(q.Ven_Observa, ''), 500), q.ven_clisede_id
+    FROM Cotizacion q WHERE q.ven_id = p_CotizacionID;
+    INSERT INTO DTVentas (dtven_ven_id, dtven_item, dtven_art_id, dtven_alm_id, dtven_cantidad, dtven_precio,
+           dtven_descuento, dtven_valorunitario, dtven_subtotal, dtven_igv, dtven_total, dtven_observacion,
+           dtven_factor, dtven_costounitario, dtven_costototal)
+    SELECT v_id, IFNULL(d.dtcoti_item, 0), d.dtcoti_art_id, (SELECT ven_loc_id FROM Ventas WHERE ven_id = v_id),
+           d.dtcoti_cantidad, d.dtcoti_precio, IFNULL(d.dtcoti_descuento, 0), IFNULL(d.dtcoti_valorunitario, 0),
+           IFNULL(d.dtcoti_subtotal, 0), IFNULL(d.dtcoti_igv, 0), IFNULL(d.dtcoti_total, 0),
+           LEFT(IFNULL(d.dtcoti_observa, ''), 200), IFNULL(d.dtcoti_factor, 1), IFNULL(d.dtcoti_costounitario, 0),
+           IFNULL(d.dtcoti_costototal, 0)
+    FROM DTCotizacion d WHERE d.dtcoti_coti_id = p_CotizacionID ORDER BY d.dtcoti_item;
+    UPDATE Cotizacion SET ven_estcoti_id = 2 WHERE ven_id = p_CotizacionID;
+  END IF;
+  SELECT v_id AS VentaID;
+END//
+
+-- FrmRepCotizacionV2: the header of the printed corporate quotation (client, branch, seller, totals).
+DROP PROCEDURE IF EXISTS spCotizar_Reporte//
+CREATE PROCEDURE spCotizar_Reporte(p_CotizacionID INT)
+BEGIN
+  SELECT c.cli_nombre AS Cliente, IFNULL(NULLIF(s.Clised_direccion, ''), IFNULL(c.cli_direccion, '')) AS Direccion,
+         IFNULL(NULLIF(s.clised_contacto, ''), IFNULL(c.Cli_contacto, '')) AS Contacto, c.cli_doc AS ClienteDocumento,
+         IFNULL(s.clised_nombre, '') AS Sede, IFNULL(cp.cpag_nombre, '') AS CondicionPago,
+         IFNULL(q.ven_subtotal, 0) AS SubTotal, IFNULL(q.ven_igv, 0) AS IGV, q.Ven_monto AS Total,
+         IFNULL(q.ven_condiciones, '') AS Condiciones, IFNULL(q.Ven_Observa, '') AS Observaciones,
+         IFNULL(CONCAT_WS(' ', e.emp_nombres, e.emp_appaterno, e.emp_apmaterno), '') AS Vendedor,
+         CONCAT(q.ven_serie, '-', q.ven_numdoc) AS Numero, q.Ven_Fecha AS Fecha,
+         IFNULL(e.emp_correo, '') AS VendedorCorreo, IFNULL(e.emp_telefono, '') AS VendedorTelefono
+  FROM Cotizacion q
+  JOIN Clientes c ON c.cli_id = q.ven_cli_id
+  LEFT JOIN ClienteSede s ON s.clised_id = q.ven_clisede_id
+  LEFT JOIN CondicionPago cp ON cp.cpag_id = q.ven_cpago_id
+  LEFT JOIN T_EMPLEADOS e ON e.emp_id = q.ven_vendedor_id
+  WHERE q.ven_id = p_CotizacionID AND q.ven_estcoti_id IS NOT NULL;
+END//
+
+-- FrmRepCotizacionV2: the lines as the report's DataSetCotiza reads them (V_DTCotizacion's shape); with
+-- IGV included the line shows the price and amount with IGV, else the value and subtotal without it.
+DROP PROCEDURE IF EXISTS spDTCotizar_Reporte//
+CREATE PROCEDURE spDTCotizar_Reporte(p_CotizacionID INT)
+BEGIN
+  SELECT dtcoti_id, Articulo, Cantidad, CAST(IF(incigv, precioigv, PreciosinIgv) AS DECIMAL(18,4)) AS Precio,
+         CAST(IF(incigv, Importe, subtotal) AS DECIMAL(18,2)) AS Importe, Presentacion, Art_id AS art_id, Observaitem, Foto
+  FROM V_DTCotizacion
+  WHERE Doc_id = p_CotizacionID
+  ORDER BY dtcoti_id;
+END//
+
+DELIMITER ;

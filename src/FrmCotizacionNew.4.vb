@@ -483,7 +483,7 @@ Partial Public Class FrmCotizacionNew
 
             btnguardar.Enabled = True
             btnAprobar.Enabled = True
-            btnRechazar.Enabled = False
+            btnRechazar.Enabled = True
             btnGenerarVenta.Enabled = False
             LbEstado.Text = "COTIZACIÓN"
             btnImprimir.Enabled = True
@@ -618,6 +618,9 @@ Partial Public Class FrmCotizacionNew
 
         CargarCabecera(CotizacionID)
         CargarDetalle(CotizacionID)
+        ' A recovered quotation is edited in place: Guardar updates it and its state buttons follow it.
+        EstadoActual = EstadoFormulario.Edicion
+        ActualizarEstadoFormulario()
 
     End Sub
 

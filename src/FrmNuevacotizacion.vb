@@ -230,7 +230,7 @@ Public Class FrmNuevacotizacion
         Dim vven_monto As Single
         xsqlmax = "select top 1 ven_id from Cotizacion order by ven_id desc"
         xsqldoc = "select doc_id from Documentos where doc_nombre='" & TextoSql(cbodocnombre.Text) & "'"
-        xsqlclien = "select cli_id from clientes where cli_nombre='" & TextoSql(CboCliente.SelectedItem) & "'"
+        xsqlclien = "select cli_id from clientes where cli_nombre='" & TextoSql(CboCliente.Text) & "'"
         xsqlsede = "Select Clised_id From V_ClienteSede Where ClienteSede='" & TextoSql(cbosucursal.Text) & "'"
         xsqltipoalmacen = "Select Loc_id from Locales Where loc_nombre='" & TextoSql(CboAlmacen.Text) & "'"
         xFech = dtpfecha.Text
@@ -689,6 +689,7 @@ Public Class FrmNuevacotizacion
     End Sub
 
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DgvDetalle.SelectionChanged
+        If DgvDetalle.CurrentCell Is Nothing Then Exit Sub
         Idcoti = DgvDetalle.Item(0, DgvDetalle.CurrentCell.RowIndex).Value
     End Sub
 

@@ -868,6 +868,7 @@ Public Class frmCotizacion
 
 
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         idcoti = DataGridView1(0, DataGridView1.CurrentCell.RowIndex).Value
     End Sub
 
