@@ -605,6 +605,8 @@ Partial Public Class FrmCotizacionNew
 
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
 
+            ' The quotation found is edited in place: Guardar updates it.
+            EstadoActual = EstadoFormulario.Edicion
             RecuperarCotizacion(frm.CotiID)
 
         End If
@@ -618,8 +620,6 @@ Partial Public Class FrmCotizacionNew
 
         CargarCabecera(CotizacionID)
         CargarDetalle(CotizacionID)
-        ' A recovered quotation is edited in place: Guardar updates it and its state buttons follow it.
-        EstadoActual = EstadoFormulario.Edicion
         ActualizarEstadoFormulario()
 
     End Sub

@@ -226,7 +226,7 @@ Public Class CotizacionFlujoTests
             Dim venta = CInt(Leer("Select ven_id From Ventas Where ven_coti_id=@p0", frm.CotiId))
             Assert.Equal("La Cotización fue convertida correctamente." & vbCrLf & vbCrLf & "Venta Generada Nº : " & venta, textos.Last())
             Assert.Equal({"2", "VENTA REGISTRADA"}, {CStr(Leer("Select ven_estcoti_id From Cotizacion Where ven_id=@p0", frm.CotiId)), frm.LbEstado.Text})
-            Assert.False(frm.btnGenerarVenta.Enabled)
+            Assert.False(frm.btnGenerarVenta.Enabled OrElse frm.btnAnular.Enabled)
             ' The sale is listed among the corporate sales and opens in FrmRegistroVentaNew.
             Dim lista As New PrineRa.FrmVentaCorporativa
             Try
