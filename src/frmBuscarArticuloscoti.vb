@@ -63,7 +63,8 @@ Public Class frmBuscarArticuloscoti
             frmCotizacion.txtvencant.Clear()
             frmCotizacion.txtvenimporte.Clear()
             frmCotizacion.txtvencant.Focus()
-            Me.Close()
+            ' Closed once the double click is over: Mono's grid reads the mouse position after this handler.
+            BeginInvoke(New MethodInvoker(AddressOf Close))
         Catch ex As Exception
 
         End Try

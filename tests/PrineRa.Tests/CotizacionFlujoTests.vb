@@ -138,7 +138,8 @@ Public Class CotizacionFlujoTests
             Tecla(art.txtCodigo, Keys.Enter)
             Assert.Equal({"AlmacenCentral 50.00", "Tienda Principal 20.00"},
                          art.DgvResultados.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("Almacen").Value & " " & CDec(r.Cells("Disponible").Value).ToString("0.00", Globalization.CultureInfo.InvariantCulture)))
-            Tecla(art.DataGridView1, Keys.Enter)
+            Evento(art.DataGridView1, "OnDoubleClick")
+            Application.DoEvents()
             Assert.True(art.IsDisposed OrElse Not art.Visible)
             Assert.Equal({"16001", Lapiz, "2.50", "2.00", "70.00"}, {coti.txtart_id.Text, coti.txtartnombre.Text, coti.txtartprecioventa.Text, coti.txtartprecioventamayor.Text, coti.txtartstock.Text})
         Finally
