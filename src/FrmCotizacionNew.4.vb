@@ -483,7 +483,7 @@ Partial Public Class FrmCotizacionNew
 
             btnguardar.Enabled = True
             btnAprobar.Enabled = True
-            btnRechazar.Enabled = False
+            btnRechazar.Enabled = True
             btnGenerarVenta.Enabled = False
             LbEstado.Text = "COTIZACIÓN"
             btnImprimir.Enabled = True
@@ -605,6 +605,8 @@ Partial Public Class FrmCotizacionNew
 
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
 
+            ' The quotation found is edited in place: Guardar updates it.
+            EstadoActual = EstadoFormulario.Edicion
             RecuperarCotizacion(frm.CotiID)
 
         End If
@@ -618,6 +620,7 @@ Partial Public Class FrmCotizacionNew
 
         CargarCabecera(CotizacionID)
         CargarDetalle(CotizacionID)
+        ActualizarEstadoFormulario()
 
     End Sub
 
