@@ -2180,3 +2180,36 @@ CREATE PROCEDURE spKardexAuditoria(p_Art_id INT, p_alm_id INT)
   WHERE i.inv_art_id = p_Art_id AND i.inv_alm_id = p_alm_id
   ORDER BY i.inv_fecha, i.inv_id//
 DELIMITER ;
+
+-- ==== Issue 12: articles, classes, prices, stock control and article search ====
+DELIMITER //
+-- A new article (FrmProducto): art_tipo keeps its default until the screen's next update; returns the new art_id.
+DROP PROCEDURE IF EXISTS spArticulo_Insert//
+CREATE PROCEDURE spArticulo_Insert(p_art_codigo VARCHAR(30), p_art_nombre VARCHAR(200), p_art_clas_id INT,
+  p_art_mar_id INT, p_art_precioCompra DECIMAL(18,4), p_art_precioventa DECIMAL(18,2),
+  p_art_precioventamayor DECIMAL(18,2), p_art_stockminimo DECIMAL(18,2), p_art_stock DECIMAL(18,2), p_art_um_id INT,
+  p_art_pres_id INT, p_art_est_id INT, p_art_alerta INT, p_art_precioDistribuidor DECIMAL(18,2))
+BEGIN
+  INSERT INTO Articulos (art_codigo, art_nombre, art_clas_id, art_mar_id, art_precioCompra, art_precioventa,
+         art_precioventamayor, art_stockminimo, art_stock, art_um_id, art_pres_id, art_est_id, art_alerta,
+         art_precioDistribuidor)
+  VALUES (p_art_codigo, p_art_nombre, p_art_clas_id, p_art_mar_id, IFNULL(p_art_precioCompra, 0), IFNULL(p_art_precioventa, 0),
+         IFNULL(p_art_precioventamayor, 0), IFNULL(p_art_stockminimo, 0), IFNULL(p_art_stock, 0), p_art_um_id, p_art_pres_id,
+         p_art_est_id, IFNULL(p_art_alerta, 0), IFNULL(p_art_precioDistribuidor, 0));
+  SELECT LAST_INSERT_ID();
+END//
+
+-- The article's photo (FrmProducto); a NULL photo clears it.
+DROP PROCEDURE IF EXISTS spArticuloimagen//
+CREATE PROCEDURE spArticuloimagen(p_id INT, p_foto LONGBLOB)
+  UPDATE Articulos SET art_foto = p_foto WHERE art_id = p_id//
+
+-- Article classes (FrmClaseArticulos), called as text: spClases_insert id,'nombre'.
+DROP PROCEDURE IF EXISTS spClases_insert//
+CREATE PROCEDURE spClases_insert(p_clas_id INT, p_clas_nombre VARCHAR(100))
+  INSERT INTO ClasesArt (clas_id, clas_nombre) VALUES (p_clas_id, p_clas_nombre)//
+
+DROP PROCEDURE IF EXISTS spClases_update//
+CREATE PROCEDURE spClases_update(p_clas_id INT, p_clas_nombre VARCHAR(100))
+  UPDATE ClasesArt SET clas_nombre = p_clas_nombre WHERE clas_id = p_clas_id//
+DELIMITER ;

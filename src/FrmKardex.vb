@@ -18,6 +18,8 @@ Public Class FrmKardex
 
     Private Sub FrmKardex_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         DTFecha1.Value = Now.Date
+        ' Mono keeps rows at the default height whatever the cell font, and draws no text taller than its row.
+        dgvKardex.RowTemplate.Height = dgvKardex.DefaultCellStyle.Font.Height + 9
         Autocompletar()
     End Sub
 
