@@ -103,8 +103,9 @@ Public Class FRMBuscarArticulo
         End Select
 
         ' Only the double-click path closes the search window. The Enter path in KeyDown leaves it
-        ' open.
-        Me.Close()
+        ' open. Mono's grid reads the mouse position after this handler, so a shown (not modal) form
+        ' closes once the double-click is over, not inside it.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
     End Sub
 
     Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyDown

@@ -8,6 +8,8 @@ Public Class FRMPrecioArticulos
         Q = "select distinct est_nombre from Estado where est_tabla='Articulo'"
         ctrl.llenarcbo(cboestado, Q)
         txtart_id.ReadOnly = True
+        ' The grid's cells are read in the query's column order; the designer's Articulo column would come first.
+        DataGridView1.Columns.Remove(Articulo)
     End Sub
 
     Private Sub txtdato_TextChanged(sender As Object, e As EventArgs) Handles txtdato.TextChanged
@@ -26,6 +28,8 @@ Public Class FRMPrecioArticulos
         DataGridView1.Columns(4).Visible = False
         DataGridView1.Columns(5).Visible = False
         DataGridView1.Columns(6).Visible = False
+        ' Mono raises this with no current row while the grid is bound again.
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         txtart_id.Text = DataGridView1.CurrentRow.Cells(0).Value
         txtcodigo.Text = DataGridView1.CurrentRow.Cells(1).Value
         txtnombre.Text = DataGridView1.CurrentRow.Cells(2).Value

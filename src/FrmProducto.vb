@@ -197,6 +197,8 @@ Public Class FrmProducto
         ' While xnew is set, typing a name refreshes the grid through txtdato1. This guard keeps
         ' those selection changes from overwriting the fields being entered.
         If xnew Then Exit Sub
+        ' Mono raises this with no current cell while the grid is bound again.
+        If dataproducto.CurrentCell Is Nothing Then Exit Sub
         Try
             ' Column 0 holds art_id.
             txtid.Text = dataproducto.Item(0, dataproducto.CurrentCell.RowIndex).Value
