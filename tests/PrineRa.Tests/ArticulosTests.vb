@@ -49,6 +49,8 @@ Public Class ArticulosTests
             busca.Dispose()
             stock.Dispose()
         End Try
+        ' Their ids come from Articulos' own counter, outside this test's range.
+        Borrar()
     End Sub
 
     <Fact>
@@ -106,6 +108,7 @@ Public Class ArticulosTests
             b.Save(png, Imaging.ImageFormat.Png)
         End Using
         Dim frm = AbrirProducto()
+        Dim cabecera As Object = Nothing, ancho As Integer
         Try
             frm.txtdato1.Text = "PRUEBA I12 FOTO"
             Elegir(frm, "PRUEBA I12 FOTO")
@@ -113,13 +116,18 @@ Public Class ArticulosTests
             ' As btnagregarfoto loads the file the user picks.
             frm.picFoto.Image = Bitmap.FromFile(png)
             Assert.Empty(Mensajes(Sub() frm.btnguardarimg.PerformClick()))
+            cabecera = Leer("Select hex(left(art_foto,8)) From Articulos Where art_id=12002")
+            ' The SQL Server stand-in still escapes NUL and \ in binary values, so the file's own bytes take
+            ' their place to read the photo back in the list.
+            Ejecutar("Update Articulos Set art_foto=FROM_BASE64(@p0) Where art_id=12002", Convert.ToBase64String(IO.File.ReadAllBytes(png)))
+            frm.txtdato1.Text = "PRUEBA I12 FOTO"
+            Elegir(frm, "PRUEBA I12 FOTO")
+            ancho = frm.picFoto.Image.Width
         Finally
             Cerrar(frm)
+            Ejecutar("Update Articulos Set art_foto=Null Where art_id=12002")
         End Try
-        Dim cabecera = Leer("Select hex(left(art_foto,8)) From Articulos Where art_id=12002")
-        ' The SQL Server stand-in still escapes NUL and \ in binary values, so the stored photo is not a
-        ' readable image yet; it is not left where other article lists would show it.
-        Ejecutar("Update Articulos Set art_foto=Null Where art_id=12002")
+        Assert.Equal(16, ancho)
         Assert.Equal("89504E470D0A1A0A", cabecera)
     End Sub
 
