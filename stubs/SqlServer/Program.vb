@@ -25,7 +25,7 @@ Module Program
         Return $"Server={Ajuste("MARIADB_HOST", "127.0.0.1")};Port={Ajuste("MARIADB_PORT", "3306")};" &
                $"User ID={Ajuste("MARIADB_USER", "prinera")};Password={Ajuste("MARIADB_PASSWORD", "prinera")};" &
                $"Database={If(String.IsNullOrEmpty(baseDatos), Ajuste("MARIADB_DATABASE", "BDASYSAC"), baseDatos)};" &
-               "Allow User Variables=true;Convert Zero Datetime=true;Character Set=utf8mb4;Default Command Timeout=0"
+               "Allow User Variables=true;Convert Zero Datetime=true;Character Set=utf8mb4;Default Command Timeout=0;No Backslash Escapes=true"
     End Function
 
     Sub Log(texto As String)
