@@ -117,9 +117,6 @@ Public Class ArticulosTests
             frm.picFoto.Image = Bitmap.FromFile(png)
             Assert.Empty(Mensajes(Sub() frm.btnguardarimg.PerformClick()))
             cabecera = Leer("Select hex(left(art_foto,8)) From Articulos Where art_id=12002")
-            ' The SQL Server stand-in still escapes NUL and \ in binary values, so the file's own bytes take
-            ' their place to read the photo back in the list.
-            Ejecutar("Update Articulos Set art_foto=FROM_BASE64(@p0) Where art_id=12002", Convert.ToBase64String(IO.File.ReadAllBytes(png)))
             frm.txtdato1.Text = "PRUEBA I12 FOTO"
             Elegir(frm, "PRUEBA I12 FOTO")
             ancho = frm.picFoto.Image.Width
