@@ -2180,3 +2180,75 @@ CREATE PROCEDURE spKardexAuditoria(p_Art_id INT, p_alm_id INT)
   WHERE i.inv_art_id = p_Art_id AND i.inv_alm_id = p_alm_id
   ORDER BY i.inv_fecha, i.inv_id//
 DELIMITER ;
+
+-- ==== Issue 19: Dispatch guides from a sale, vehicles, start parameters, document search ====
+
+-- FRMRegistroUnidades: 18 values in Vehiculos' column order, the id given by the program.
+DELIMITER //
+DROP PROCEDURE IF EXISTS sp_vehiculo_insert//
+CREATE PROCEDURE sp_vehiculo_insert(p_id INT, p_fecha DATETIME, p_nro VARCHAR(20), p_placa VARCHAR(15), p_mar_id INT,
+  p_mod_id INT, p_chasis VARCHAR(50), p_motor VARCHAR(50), p_anio INT, p_color VARCHAR(50), p_asientos DECIMAL(10,2),
+  p_pax DECIMAL(10,2), p_tiposervicio VARCHAR(50), p_observacion VARCHAR(200), p_galonaje DECIMAL(10,2),
+  p_tanqueo DECIMAL(10,2), p_gps VARCHAR(50), p_estado VARCHAR(20))
+  INSERT INTO Vehiculos VALUES (p_id, p_fecha, p_nro, p_placa, p_mar_id, p_mod_id, p_chasis, p_motor, p_anio, p_color,
+         p_asientos, p_pax, p_tiposervicio, p_observacion, p_galonaje, p_tanqueo, p_gps, p_estado)//
+
+DROP PROCEDURE IF EXISTS sp_vehiculo_update//
+CREATE PROCEDURE sp_vehiculo_update(p_id INT, p_fecha DATETIME, p_nro VARCHAR(20), p_placa VARCHAR(15), p_mar_id INT,
+  p_mod_id INT, p_chasis VARCHAR(50), p_motor VARCHAR(50), p_anio INT, p_color VARCHAR(50), p_asientos DECIMAL(10,2),
+  p_pax DECIMAL(10,2), p_tiposervicio VARCHAR(50), p_observacion VARCHAR(200), p_galonaje DECIMAL(10,2),
+  p_tanqueo DECIMAL(10,2), p_gps VARCHAR(50), p_estado VARCHAR(20))
+  UPDATE Vehiculos SET vehi_fecha = p_fecha, vehi_nro = p_nro, vehi_placa = p_placa, vehi_mar_id = p_mar_id,
+         vehi_mod_id = p_mod_id, vehi_chasis = p_chasis, vehi_motor = p_motor, vehi_anio = p_anio, vehi_color = p_color,
+         vehi_asientos = p_asientos, vehi_pax = p_pax, vehi_TipoServicio = p_tiposervicio,
+         vehi_observacion = p_observacion, vehi_galonaje = p_galonaje, vehi_tanqueo = p_tanqueo, vehi_gps = p_gps,
+         vehi_estado = p_estado
+  WHERE vehi_id = p_id//
+DELIMITER ;
+
+-- FRMRegistroUnidades' search (filters Codigo, Placa) and its double-click, which reads columns 0-17 in this order.
+CREATE OR REPLACE VIEW V_Vehiculos AS
+SELECT v.vehi_id AS Codigo, v.vehi_fecha AS Fecha, v.vehi_nro AS Nro, v.vehi_placa AS Placa,
+       IFNULL(m.Mar_Nombre, '') AS Marca, IFNULL(b.mod_nombre, '') AS Modelo, v.vehi_chasis AS Chasis,
+       v.vehi_motor AS Motor, v.vehi_anio AS Anio, v.vehi_color AS Color, v.vehi_asientos AS Asientos,
+       v.vehi_pax AS Pax, v.vehi_TipoServicio AS TipoServicio, v.vehi_observacion AS Observacion,
+       v.vehi_galonaje AS Galonaje, v.vehi_tanqueo AS Tanqueo, v.vehi_gps AS GPS, v.vehi_estado AS Estado
+FROM Vehiculos v
+LEFT JOIN Marcas m ON m.mar_id = v.vehi_mar_id
+LEFT JOIN ModeloBus b ON b.mod_id = v.vehi_mod_id;
+
+-- FRMBuscarDocumento "GUIAREMISION": SELECT *, columns 0 guide id, 1 sale id, 2 client id, 5-18 and 20 hidden by
+-- position; the double-click reads the rest by name (in the names' own case, for Mono's grid).
+CREATE OR REPLACE VIEW V_GuiaVenta AS
+SELECT g.Guia_id AS Guia, g.Guia_ven_id AS Venta, v.ven_cli_id AS Cli_id, g.Guia_serie AS Serie, g.Guia_nro AS numDoc,
+       g.Guia_fechatraslado AS FechaT, IFNULL(g.Guia_ptopartida, '') AS dirO, IFNULL(uo.ubigeo_Departamento, '') AS DepaO,
+       IFNULL(uo.ubigeo_Provincia, '') AS ProvO, IFNULL(uo.ubigeo_Distrito, '') AS DistO,
+       IFNULL(g.Guia_ptollegada, '') AS dirD, IFNULL(ud.ubigeo_Departamento, '') AS DepaD,
+       IFNULL(ud.ubigeo_Provincia, '') AS provD, IFNULL(ud.ubigeo_Distrito, '') AS distD,
+       IFNULL(h.vehi_placa, '') AS placa, IFNULL(g.Guia_licencia, '') AS licencia,
+       IFNULL(g.Guia_tipodocventa, '') AS TipoDocumento, IFNULL(m.mot_nombre, '') AS motivo,
+       IFNULL(g.Guia_observacion, '') AS observacion, g.Guia_fechaemision AS FechaE, IFNULL(g.Guia_detalle, '') AS detalle,
+       IFNULL(c.cli_nombre, '') AS cliente, IFNULL(c.cli_doc, '') AS rucCliente, IFNULL(e.est_nombre, '') AS estado,
+       g.Guia_pesototal AS Pesototal, g.Guia_bultos AS Bultos, IFNULL(t.tipoDoc_ncorto, '') AS TipoDocCond,
+       IFNULL(g.Guia_conddoc, '') AS NroDocCond, IFNULL(g.Guia_condnombres, '') AS NombreCond,
+       IFNULL(g.Guia_condapellidos, '') AS ApellidosCond
+FROM GuiaVenta g
+LEFT JOIN Ventas v ON v.ven_id = g.Guia_ven_id
+LEFT JOIN Clientes c ON c.cli_id = v.ven_cli_id
+LEFT JOIN Ubigeo uo ON uo.ubigeo_id = g.Guia_ubigeo_partida
+LEFT JOIN Ubigeo ud ON ud.ubigeo_id = g.Guia_ubigeo_llegada
+LEFT JOIN Vehiculos h ON h.vehi_id = g.Guia_vehi_id
+LEFT JOIN MotivoTraslado m ON m.mot_id = g.Guia_mot_id
+LEFT JOIN Estado e ON e.est_id = g.Guia_est_id
+LEFT JOIN TipodocIdent t ON t.tipodoc_id = g.Guia_tipodoc_id;
+
+-- The guide's driver (FRMGuiaDeRemision.txtnroDocCond): TpDocIdenti goes into cboTipodocCond, whose items and
+-- lookup are TipodocIdent's short names, so it is the name ('DNI'), not the code. Defined here, after TipodocIdent.
+CREATE OR REPLACE VIEW V_Empleados AS
+SELECT e.emp_id, CONCAT_WS(' ', e.emp_nombres, e.emp_appaterno, e.emp_apmaterno) AS EmpDatos,
+       CONCAT_WS(' ', e.emp_nombres, e.emp_appaterno, e.emp_apmaterno) AS Emp_Datos, e.emp_cargo AS Cargo,
+       e.emp_estado AS Estado, t.tipoDoc_ncorto AS TpDocIdenti, e.emp_nrodoc AS NroDoc, e.emp_nombres AS Nombres,
+       e.emp_appaterno AS ApPaterno, e.emp_apmaterno AS ApMaterno, e.emp_catlicencia AS CatLicencia,
+       e.emp_licencia AS NroLicencia
+FROM T_EMPLEADOS e
+LEFT JOIN TipodocIdent t ON t.tipodoc_id = e.emp_tipodoc_id;
