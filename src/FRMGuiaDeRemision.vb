@@ -646,7 +646,8 @@ Public Class FRMGuiaDeRemision
                 Dim respuesta As String = result.ToString().Replace(vbCrLf, "").Replace(Chr(34), "").Replace("(", "").Replace(")", "").Replace("'", "")
                 respuesta = respuesta.Substring(respuesta.IndexOf("enlace") + 7, respuesta.IndexOf("aceptada") - respuesta.IndexOf("enlace") - 9)
                 respuesta = respuesta + ".pdf"
-                Process.Start(Trim(respuesta))
+                ' Mono hands only an existing file to the desktop's opener, so a link goes to xdg-open itself.
+                If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", Trim(respuesta)) Else Process.Start(Trim(respuesta))
                 Return result
             Catch e As WebException
                 Return (New IO.StreamReader(e.Response.GetResponseStream())).ReadToEnd

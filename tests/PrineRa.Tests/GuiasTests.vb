@@ -93,4 +93,39 @@ Public Class GuiasTests
         Assert.Equal($"T001|{numero}|150132|150122|19001|25|3|PRUEBA I19 EDITADA|10|1|1", Leer("Select concat(Guia_serie,'|',Guia_nro,'|',Guia_ubigeo_partida,'|',Guia_ubigeo_llegada,'|',Guia_vehi_id,'|',round(Guia_pesototal),'|',round(Guia_bultos),'|',Guia_observacion,'|',Guia_est_id,'|',Guia_mot_id,'|',Guia_tipodoc_id) From GuiaVenta Where Guia_ven_id=19001"))
     End Sub
 
+    <Fact>
+    Public Sub GuiaEnviadaAbreSuPdf()
+        Datos()
+        Dim desde = New FileInfo(LogEFacturacion).Length
+        Dim textos As New List(Of String)
+        Dim numero As String = Nothing, respuesta As String = Nothing, pdf As String = Nothing
+        ' The link opens in the browser xdg-open is given, here one that saves the PDF.
+        Dim archivo = Path.Combine(Path.GetTempPath(), "prinera-guia-19.pdf")
+        File.Delete(archivo)
+        Environment.SetEnvironmentVariable("BROWSER", "curl -s -o " & archivo & " %s")
+        EnGuia(Sub(g)
+                   LlenarGuia(g, 19002, "I19-001", "MIRAFLORES")
+                   textos.AddRange(Mensajes(Sub() g.btnguardar.PerformClick()))
+                   numero = g.txtnro.Text
+                   EnDialogo(Of PrineRa.FrmEnviarGuias_GRT)(Sub() g.btnenviarSunat.PerformClick(), Sub(envio)
+                                                                                                        envio.btnenviar.PerformClick()
+                                                                                                        respuesta = envio.lblmensaje.Text
+                                                                                                    End Sub)
+                   textos.AddRange(Mensajes(Sub() g.btnObtenerPDF.PerformClick()))
+                   pdf = g.lblmensaje.Text
+               End Sub)
+        Assert.Empty(textos)
+        Assert.Contains("""aceptada_por_sunat"": true", respuesta)
+        Dim log = LogDesde(desde)
+        Assert.Contains($"""operacion"":""generar_guia"",""tipo_de_comprobante"":7,""serie"":""T001"",""numero"":{numero}", log)
+        Assert.Contains($"""operacion"":""consultar_guia"",""tipo_de_comprobante"":7,""serie"":""T001"",""numero"":""{numero}""", log)
+        Assert.Contains($"/pdf/T001-{numero}""", pdf)
+        Dim limite = Date.Now.AddSeconds(10)
+        While Not File.Exists(archivo) AndAlso Date.Now < limite
+            Threading.Thread.Sleep(100)
+        End While
+        Threading.Thread.Sleep(300)
+        Assert.StartsWith("%PDF", File.ReadAllText(archivo))
+    End Sub
+
 End Class
