@@ -414,7 +414,9 @@ Public Class FRMBuscarDocumento
         ' Runs after every case, including COMPRAS and unmatched Xform values.
         FRMRegistroVentas.DataGridView1.ReadOnly = True
 
-        Me.Close()
+        ' Closed once the grid's double-click is over: Mono's grid reads its own position after this
+        ' handler, and Close disposes the form when it was opened with Show.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
     End Sub
 
     Private Sub FRMBuscarDocumento_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -116,6 +116,7 @@ Partial Class FRMRegistroUnidades
         'nudaño
         '
         Me.nudaño.Location = New System.Drawing.Point(82, 225)
+        Me.nudaño.Maximum = New Decimal(New Integer() {2100, 0, 0, 0})
         Me.nudaño.Name = "nudaño"
         Me.nudaño.Size = New System.Drawing.Size(185, 20)
         Me.nudaño.TabIndex = 31
