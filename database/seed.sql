@@ -129,3 +129,8 @@ INSERT INTO MotivoTraslado (mot_id, mot_nombre) VALUES
 INSERT INTO TipodocIdent (tipodoc_id, tipoDoc_ncorto, tipodoc_nombre) VALUES
   (1, 'DNI', 'DOCUMENTO NACIONAL DE IDENTIDAD'), (4, 'CE', 'CARNET DE EXTRANJERIA'),
   (6, 'RUC', 'REGISTRO UNICO DE CONTRIBUYENTES'), (7, 'PAS', 'PASAPORTE');
+
+-- ==== Issue 19: Dispatch guides from a sale, vehicles, start parameters, document search ====
+-- A driver for the remission guide (FRMGuiaDeRemision finds him by his DNI in v_Empleados; the licence has 9 or more characters).
+INSERT INTO T_EMPLEADOS (emp_tipodoc_id, emp_nrodoc, emp_nombres, emp_appaterno, emp_apmaterno, emp_cargo, emp_catlicencia, emp_licencia, emp_estado)
+VALUES (1, '41234567', 'Luis', 'Rojas', 'Salas', 'Conductor', 'A-IIb', 'Q41234567', 'Activo');
