@@ -1,7 +1,7 @@
 # Sourced by test.sh and start.sh: installs the Debian packages that are missing and restores NuGet packages.
 export LANG=es_PE.UTF-8
 need=""
-for p in mono-complete xvfb xauth libgdiplus cups printer-driver-cups-pdf poppler-utils; do dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"; done
+for p in mono-complete xvfb xauth libgdiplus cups printer-driver-cups-pdf poppler-utils xdg-utils curl; do dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"; done
 if [ -n "$need" ]; then
   apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null
 fi
