@@ -2284,6 +2284,8 @@ BEGIN
   INSERT INTO CajaSaldos (cajasal_id, cajasal_caja_id, cajasal_Tipo, cajasal_fecha, cajasal_saldo)
   SELECT IFNULL(MAX(cajasal_id), 0) + 1, p_caja, p_tipo, p_fecha, p_saldo FROM CajaSaldos;
 END//
+DELIMITER ;
+
 -- ==== Issue 16: Quotations from entry to approval, sale and printout ====
 
 -- Every quotation of both models with its names, in the order FRMBuscarDocumento reads (0 id .. 18
@@ -2373,6 +2375,7 @@ BEGIN
   WHERE Doc_id = p_CotizacionID
   ORDER BY dtcoti_id;
 END//
+DELIMITER ;
 
 -- ==== Issue 12: articles, classes, prices, stock control and article search ====
 DELIMITER //
@@ -2406,6 +2409,7 @@ DROP PROCEDURE IF EXISTS spClases_update//
 CREATE PROCEDURE spClases_update(p_clas_id INT, p_clas_nombre VARCHAR(100))
   UPDATE ClasesArt SET clas_nombre = p_clas_nombre WHERE clas_id = p_clas_id//
 DELIMITER ;
+
 -- ==== Issue 19: Dispatch guides from a sale, vehicles, start parameters, document search ====
 
 -- FRMRegistroUnidades: 18 values in Vehiculos' column order, the id given by the program.
