@@ -18,3 +18,4 @@ bash database/start.sh >/dev/null && bash stubs/SqlServer/start.sh >/dev/null ||
 # The electronic-invoicing and RUC-lookup stand-in on 127.0.0.1:8095 (http) and :8096 (https).
 export EFACT_LOG=${EFACT_LOG:-/tmp/efacturacion.log}
 bash stubs/EFacturacion/start.sh >/dev/null || { echo "the e-invoicing stand-in did not start"; exit 1; }
+touch "$EFACT_LOG"   # the tests read its size before the first request
