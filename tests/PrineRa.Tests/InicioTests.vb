@@ -71,7 +71,7 @@ Public Class InicioTests
         Try
             Dim menus = {principal.VentasToolStripMenuItem, principal.AlmacenToolStripMenuItem, principal.CajaToolStripMenuItem, principal.UsuariosToolStripMenuItem}
             Dim opciones = menus.SelectMany(Function(m) m.DropDownItems.Cast(Of ToolStripItem)()).ToList()
-            Assert.Equal(31, opciones.Count)
+            Assert.Equal(32, opciones.Count)
             For Each opcion In opciones
                 AbreUnaPantalla(principal, opcion.Text, Sub() opcion.PerformClick())
             Next
