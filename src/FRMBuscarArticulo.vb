@@ -44,13 +44,17 @@ Public Class FRMBuscarArticulo
                 ' Column indexes follow the column order in the designer: 0 art_id, 2 articulo, 4
                 ' precioventa, 5 precioventamayor, 6 stockreal. Reordering columns changes what is
                 ' copied. This needs a current cell, and an empty grid has none.
-                FrmAsignacionArticulos.Txtart_id.Text = DataGridView1(0, DataGridView1.CurrentCell.RowIndex).Value
-                FrmAsignacionArticulos.TxtArticulo.Text = DataGridView1(2, DataGridView1.CurrentCell.RowIndex).Value
+                ' The pick goes to the transfer screen when it opened the search (ShowDialog(Me)); both
+                ' screens name these boxes alike.
+                Dim destino As Form = If(TypeOf Owner Is FrmTransferencias, Owner, FrmAsignacionArticulos)
+                Dim campo = Function(nombre As String) destino.Controls.Find(nombre, True)(0)
+                campo("Txtart_id").Text = DataGridView1(0, DataGridView1.CurrentCell.RowIndex).Value
+                campo("TxtArticulo").Text = DataGridView1(2, DataGridView1.CurrentCell.RowIndex).Value
                 ' txtcosto takes index 4, the precioventa column, not preciocompra.
-                FrmAsignacionArticulos.txtcosto.Text = DataGridView1(4, DataGridView1.CurrentCell.RowIndex).Value
-                FrmAsignacionArticulos.txtstock.Text = DataGridView1(6, DataGridView1.CurrentCell.RowIndex).Value
+                campo("txtcosto").Text = DataGridView1(4, DataGridView1.CurrentCell.RowIndex).Value
+                campo("txtstock").Text = DataGridView1(6, DataGridView1.CurrentCell.RowIndex).Value
 
-                FrmAsignacionArticulos.TxtCantidad.Focus()
+                campo("TxtCantidad").Focus()
 
             Case "VENTAS"
                 ' When num is True, the row above the current cell is read, so the current row
@@ -114,12 +118,14 @@ Public Class FRMBuscarArticulo
             Select Case xfrom
                 ''ASIGNACION
                 Case "ASIGNA"
-                    FrmAsignacionArticulos.Txtart_id.Text = DataGridView1(0, DataGridView1.CurrentCell.RowIndex).Value
-                    FrmAsignacionArticulos.TxtArticulo.Text = DataGridView1(2, DataGridView1.CurrentCell.RowIndex).Value
-                    FrmAsignacionArticulos.txtcosto.Text = DataGridView1(4, DataGridView1.CurrentCell.RowIndex).Value
-                    FrmAsignacionArticulos.txtstock.Text = DataGridView1(6, DataGridView1.CurrentCell.RowIndex).Value
+                    Dim destino As Form = If(TypeOf Owner Is FrmTransferencias, Owner, FrmAsignacionArticulos)
+                    Dim campo = Function(nombre As String) destino.Controls.Find(nombre, True)(0)
+                    campo("Txtart_id").Text = DataGridView1(0, DataGridView1.CurrentCell.RowIndex).Value
+                    campo("TxtArticulo").Text = DataGridView1(2, DataGridView1.CurrentCell.RowIndex).Value
+                    campo("txtcosto").Text = DataGridView1(4, DataGridView1.CurrentCell.RowIndex).Value
+                    campo("txtstock").Text = DataGridView1(6, DataGridView1.CurrentCell.RowIndex).Value
 
-                    FrmAsignacionArticulos.TxtCantidad.Focus()
+                    campo("TxtCantidad").Focus()
 
                 Case "VENTAS"
                     If num = True Then

@@ -293,12 +293,12 @@ Public Class FrmTransferencias
         If NroMov = 1 Then
             FRMBuscarArticulo.xfrom = "ASIGNA"
             FRMBuscarArticulo.almao = CboalmacenO.Text
-            FRMBuscarArticulo.ShowDialog()
+            FRMBuscarArticulo.ShowDialog(Me)
             FRMBuscarArticulo.Dispose()
         ElseIf NroMov = 2 Then
             FRMBuscarArticulo.xfrom = "ASIGNA"
             FRMBuscarArticulo.almao = CboalmacenO.Text
-            FRMBuscarArticulo.ShowDialog()
+            FRMBuscarArticulo.ShowDialog(Me)
             FRMBuscarArticulo.Dispose()
 
         End If
@@ -364,12 +364,12 @@ Public Class FrmTransferencias
         If NroMov = 1 Then
             FRMBuscarArticulo.xfrom = "ASIGNA"
             FRMBuscarArticulo.almao = CboalmacenO.Text
-            FRMBuscarArticulo.ShowDialog()
+            FRMBuscarArticulo.ShowDialog(Me)
             FRMBuscarArticulo.Dispose()
         ElseIf NroMov = 2 Then
             FRMBuscarArticulo.xfrom = "ASIGNA"
             FRMBuscarArticulo.almao = CboalmacenO.Text
-            FRMBuscarArticulo.ShowDialog()
+            FRMBuscarArticulo.ShowDialog(Me)
             FRMBuscarArticulo.Dispose()
 
         End If
