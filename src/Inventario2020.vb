@@ -101,10 +101,10 @@ Public Class Inventario2020
             End If
             Dim campo As String = DataGridView2.Columns(e.ColumnIndex).DataPropertyName
             Dim dato As String
-            If DataGridView2("id2", DataGridView2.CurrentCell.RowIndex).Value Is DBNull.Value Then
+            If DataGridView2("Id2", DataGridView2.CurrentCell.RowIndex).Value Is DBNull.Value Then
                 Exit Sub
             End If
-            yid = DataGridView2("id2", DataGridView2.CurrentCell.RowIndex).Value
+            yid = DataGridView2("Id2", DataGridView2.CurrentCell.RowIndex).Value
             dato = DataGridView2.CurrentCell.Value
             cadena = "Update InventarioVigente set " & campo & "='" & Replace(dato, "'", "''") & "' Where inv_id=" & CStr(yid)
             ctrl.actualizaDato(cadena)
@@ -134,10 +134,10 @@ Public Class Inventario2020
             End If
             Dim campo As String = DataGridView3.Columns(e.ColumnIndex).DataPropertyName
             Dim dato As String
-            If DataGridView3("id", DataGridView3.CurrentCell.RowIndex).Value Is DBNull.Value Then
+            If DataGridView3("Id", DataGridView3.CurrentCell.RowIndex).Value Is DBNull.Value Then
                 Exit Sub
             End If
-            yid = DataGridView3("id", DataGridView3.CurrentCell.RowIndex).Value
+            yid = DataGridView3("Id", DataGridView3.CurrentCell.RowIndex).Value
             dato = DataGridView3.CurrentCell.Value
             cadena = "Update InventarioVigente set " & campo & "='" & Replace(dato, "'", "''") & "' Where inv_id=" & CStr(yid)
             ctrl.actualizaDato(cadena)

@@ -89,7 +89,107 @@ Public Class InventarioTests
             Cerrar()
         End Try
         Assert.Equal("10|5", Stock())
-        Assert.Equal("13001:2:6|13001:131:4|13002:2:3|13002:131:2", Saldos())
+        Assert.Equal("13001:2:6|13002:2:3|13001:131:4|13002:131:2", Saldos())
+    End Sub
+
+
+    <Fact>
+    Public Sub MovimientosDelDiaSeAbrenYSeBorran()
+        Datos()
+        Ejecutar("Insert Into MovInventario (movinv_fecha,movinv_tipoinv_id,movinv_tipodoc_id,movinv_numdoc,movinv_ot_id,movinv_cc_id,movinv_almO_id,movinv_almD_id) Values (now(),3,13,'PRUEBA I13 M1',0,2,2,2),(now(),3,13,'PRUEBA I13 M2',0,2,2,2)")
+        Dim m1 = CInt(Leer("Select movinv_id From MovInventario Where movinv_numdoc='PRUEBA I13 M1'"))
+        Ejecutar("Insert Into Inventario (inv_fecha,inv_tipoInv_id,inv_Doc_id,inv_art_id,inv_cantidad,inv_precio,inv_alm_id) Values (now(),3,@p0,13001,1,1,2),(now(),3,@p0,13002,2,1,2)", m1)
+        Dim movis = AbrirMovimientos()
+        Try
+            Dim dgv = movis.DgvGuiaSalida
+            Dim fila = Function(nrodoc As String) dgv.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("NumDoc").Value) = nrodoc).Index
+            dgv.CurrentCell = dgv(0, fila("PRUEBA I13 M1"))
+            EnDialogo(Of PrineRa.FrmAsignacionArticulos)(Sub() Evento(dgv, "OnDoubleClick"),
+                Sub(frm)
+                    Assert.Equal("Ingreso por ajuste|AlmacenCentral|Tienda", frm.CboMovimiento.Text & "|" & frm.Cboalmacen.Text & "|" & frm.CboCCostos.Text)
+                    Assert.Equal({"13001|PRUEBA I13 LAPIZ|1", "13002|PRUEBA I13 BORRADOR|2"},
+                                 frm.lstVdetalle.Items.Cast(Of ListViewItem)().Select(Function(i) $"{i.Text}|{i.SubItems(1).Text}|{Val(i.SubItems(3).Text)}"))
+                End Sub)
+            Assert.Equal({"Registro Contiene Articulos " & vbNewLine & " si desea eliminar Ingrese al " & vbNewLine & " Documento y Retire los articulos"},
+                         Mensajes(Sub() movis.BtnEliminar.PerformClick()))
+            dgv.CurrentCell = dgv(0, fila("PRUEBA I13 M2"))
+            Assert.Empty(Mensajes(Sub() movis.BtnEliminar.PerformClick()))
+            movis.btnVermovis.PerformClick()
+            Assert.Equal({"PRUEBA I13 M1"}, Filas(dgv, "NumDoc").Where(Function(n) n IsNot Nothing AndAlso n.StartsWith("PRUEBA I13")))
+        Finally
+            Cerrar()
+        End Try
+        Assert.Equal(1, CInt(Leer("Select count(*) From MovInventario Where movinv_numdoc Like 'PRUEBA I13 M%'")))
+    End Sub
+
+    <Fact>
+    Public Sub PedidoDeTiendaSeSolicitaYSeConfirma()
+        Datos()
+        Dim pedidos = AbrirPedidos()
+        Dim movId As Integer
+        Try
+            pedidos.cboAlmacen.Text = "Tienda Principal"
+            pedidos.btnNuevoPedido.PerformClick()
+            Dim guia = Application.OpenForms.OfType(Of PrineRa.FrmguiaPedido)().Single()
+            Assert.Empty(Mensajes(Sub() guia.btngenerarguia.PerformClick()))
+            movId = CInt(guia.lblpreg_id.Text)
+            guia.ListCat.SelectedItem = "Utiles de Oficina"
+            Dim textos = Mensajes(Sub()
+                                      Pedir(guia, "PRUEBA I13 LAPIZ", "6")
+                                      Pedir(guia, "PRUEBA I13 LAPIZ|13001", "6")
+                                      Pedir(guia, "PRUEBA I13 BORRADOR|13002", "2")
+                                  End Sub)
+            Assert.Equal({"Se selecciono mal el articulo"}, textos)
+            Assert.Equal({"PRUEBA I13 BORRADOR|2", "PRUEBA I13 LAPIZ|6"}, guia.dgvDatos.Rows.Cast(Of DataGridViewRow)().Select(Function(r) $"{r.Cells("nombreprod").Value}|{Val(r.Cells("CantSol").Value)}"))
+            guia.Close()
+            ' The warehouse attends the order (Frmguiasdespacho, tested in DespachoGeneraElTrasladoEImprime).
+            Ejecutar("Update Preguiadespacho Set preg_cantEntregada=preg_cantSolicitado-1, preg_estado='Atendido' Where preg_MovID=@p0", movId)
+            Ejecutar("Update MovInventario Set movinv_almO_id=2, movinv_almD_id=1, movinv_estado='Atendido' Where movinv_id=@p0", movId)
+            pedidos.btnVermovis.PerformClick()
+            Dim dgv = pedidos.DgvGuiaSalida
+            dgv.CurrentCell = dgv(0, dgv.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells("MovID").Value) = movId).Index)
+            Assert.Equal("Pedido|AlmacenCentral|Tienda Principal|Atendido", $"{dgv.CurrentRow.Cells("Motivo").Value}|{dgv.CurrentRow.Cells("AlmacenOrigen").Value}|{dgv.CurrentRow.Cells("AlmacenDestino").Value}|{dgv.CurrentRow.Cells("Estado").Value}")
+            pedidos.btnPedidos.PerformClick()
+            guia = Application.OpenForms.OfType(Of PrineRa.FrmguiaPedido)().Single()
+            Assert.Equal(CStr(movId) & "|Atendido", guia.lblpreg_id.Text & "|" & guia.lblestado.Text)
+            guia.btnsolicitados.PerformClick()
+            Dim confirmar = Si(Sub() guia.btnConfirmar.PerformClick())
+            Assert.Equal("Los Registros se Actualizaron Correctamente", confirmar.Last())
+            Assert.Equal({"El Pedido es Nuevo o ya fue dio conformidad de Atendido"}, Mensajes(Sub() guia.btnConfirmar.PerformClick()))
+        Finally
+            Cerrar()
+        End Try
+        Assert.Equal("AtendidoConforme", Leer("Select movinv_estado From MovInventario Where movinv_id=@p0", movId))
+        Assert.Equal("13001:1:5|13002:1:1|13001:2:10|13002:2:5", Saldos())
+    End Sub
+
+    <Fact>
+    Public Sub StockPorTiendaSeEditaYSeGuarda()
+        Datos()
+        Dim principal = Entrar()
+        Try
+            Opcion(principal, "Stock por Tienda y Almacén").PerformClick()
+            Dim hoja = Application.OpenForms.OfType(Of PrineRa.Inventario2020)().Single()
+            hoja.txtdato1.Text = "PRUEBA I13"
+            Dim dgv = hoja.DataGridView1
+            Assert.Equal({"PRUEBA I13 BORRADOR", "PRUEBA I13 LAPIZ"}, Filas(dgv, "Articulo").OrderBy(Function(n) n))
+            Dim fila = dgv.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Articulo").Value) = "PRUEBA I13 LAPIZ").Index
+            dgv.CurrentCell = dgv("inv_tda01", fila)
+            dgv.CurrentCell.Value = 7
+            dgv.CurrentCell = dgv("inv_tda03", fila)
+            dgv.CurrentCell.Value = 4
+            hoja.TabControl1.SelectedIndex = 1
+            hoja.txtdato2.Text = "PRUEBA I13 LAPIZ"
+            hoja.DataGridView2.CurrentCell = hoja.DataGridView2("inv_of05", 0)
+            hoja.DataGridView2.CurrentCell.Value = 2
+            hoja.TabControl1.SelectedIndex = 2
+            hoja.txtdato3.Text = "PRUEBA I13 LAPIZ"
+            hoja.DataGridView3.CurrentCell = hoja.DataGridView3("inv_alm02", 0)
+            hoja.DataGridView3.CurrentCell.Value = 9
+        Finally
+            Cerrar()
+        End Try
+        Assert.Equal("7|4|2|9|22", Leer("Select concat(round(inv_tda01),'|',round(inv_tda03),'|',round(inv_of05),'|',round(inv_alm02),'|',round(TotGen)) From v_InventarioVigente Where inv_id=13001"))
     End Sub
 
     ' ---- helpers ----
@@ -105,20 +205,47 @@ Public Class InventarioTests
         Ejecutar("Delete From InventarioVigente Where inv_id Between 13000 And 13999")
         Ejecutar("Delete From Articulos Where art_id Between 13000 And 13999")
         Ejecutar("Insert Into Locales (loc_id,Loc_Nombre,loc_TipoArea,loc_estado) Values (131,'PRUEBA I13 ALMACEN','Almacen','Activo') On Duplicate Key Update Loc_Nombre=Values(Loc_Nombre)")
-        Ejecutar("Insert Into Articulos (art_id,art_nombre,art_est_id,art_stock,art_precioCompra,art_precioventa) Values (13001,'PRUEBA I13 LAPIZ',1,10,1,2),(13002,'PRUEBA I13 BORRADOR',1,5,1,2)")
+        Ejecutar("Insert Into Articulos (art_id,art_nombre,art_est_id,art_stock,art_precioCompra,art_precioventa,art_clas_id) Values (13001,'PRUEBA I13 LAPIZ',1,10,1,2,1),(13002,'PRUEBA I13 BORRADOR',1,5,1,2,1)")
         Ejecutar("Insert Into SaldoArticulo (sald_art_id,sald_alm_id,sald_cantidad,sald_costo) Values (13001,2,10,1),(13002,2,5,1)")
         Ejecutar("Insert Into InventarioVigente (inv_id) Values (13001),(13002)")
     End Sub
 
+    Private Shared Function Entrar() As PrineRa.MDIPrincipal
+        Return Arrancar(Sub(login)
+                            LlenarLogin(login, "admin", "admin")
+                            login.btnAceptar.PerformClick()
+                        End Sub)
+    End Function
+
+    ''' <summary>Logs in and opens Almacén, Pedidos y Traslados.</summary>
+    Private Shared Function AbrirPedidos() As PrineRa.frmPedidosyTraslados
+        Opcion(Entrar(), "Pedidos y Traslados").PerformClick()
+        Return Application.OpenForms.OfType(Of PrineRa.frmPedidosyTraslados)().Single()
+    End Function
+
+    ''' <summary>Runs accion answering Yes to every MsgBox; returns their texts.</summary>
+    Private Shared Function Si(accion As Action) As List(Of String)
+        Dim textos As New List(Of String)
+        ConTimer(Function()
+                     For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
+                         textos.Add(CStr(caja.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(caja)))
+                         caja.DialogResult = DialogResult.Yes
+                     Next
+                     Return False
+                 End Function, accion)
+        Return textos
+    End Function
+
+    ''' <summary>Types the article (name|id) and quantity of a store order and adds it.</summary>
+    Private Shared Sub Pedir(guia As PrineRa.FrmguiaPedido, articulo As String, cantidad As String)
+        guia.txtArticulo.Text = articulo
+        guia.TxtCantidad.Text = cantidad
+        guia.BtnAgregar.PerformClick()
+    End Sub
+
     ''' <summary>Logs in and opens the movements as a user does: Almacén, Pedidos y Traslados, Traslados.</summary>
     Private Shared Function AbrirMovimientos() As PrineRa.FrmMovInventario
-        Dim principal = Arrancar(Sub(login)
-                                     LlenarLogin(login, "admin", "admin")
-                                     login.btnAceptar.PerformClick()
-                                 End Sub)
-        Opcion(principal, "Pedidos y Traslados").PerformClick()
-        Dim pedidos = Application.OpenForms.OfType(Of PrineRa.frmPedidosyTraslados)().First()
-        pedidos.btnTraslados.PerformClick()
+        AbrirPedidos().btnTraslados.PerformClick()
         Return Application.OpenForms.OfType(Of PrineRa.FrmMovInventario)().First()
     End Function
 
@@ -159,7 +286,7 @@ Public Class InventarioTests
 
     ''' <summary>Balances per warehouse, article:warehouse:quantity.</summary>
     Private Shared Function Saldos() As String
-        Return Leer("Select group_concat(concat(sald_art_id,':',sald_alm_id,':',round(sald_cantidad)) Order By sald_art_id,sald_alm_id Separator '|') From SaldoArticulo Where sald_art_id In (13001,13002) And sald_cantidad<>0")
+        Return Leer("Select group_concat(concat(sald_art_id,':',sald_alm_id,':',round(sald_cantidad)) Order By sald_alm_id,sald_art_id Separator '|') From SaldoArticulo Where sald_art_id In (13001,13002) And sald_cantidad<>0")
     End Function
 
     Private Shared Function Filas(dgv As DataGridView, columna As String) As List(Of String)
