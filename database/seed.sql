@@ -129,3 +129,8 @@ INSERT INTO MotivoTraslado (mot_id, mot_nombre) VALUES
 INSERT INTO TipodocIdent (tipodoc_id, tipoDoc_ncorto, tipodoc_nombre) VALUES
   (1, 'DNI', 'DOCUMENTO NACIONAL DE IDENTIDAD'), (4, 'CE', 'CARNET DE EXTRANJERIA'),
   (6, 'RUC', 'REGISTRO UNICO DE CONTRIBUYENTES'), (7, 'PAS', 'PASAPORTE');
+
+-- ==== Issue 13: stock entries and exits, transfers, store orders, dispatch and the stock grid ====
+-- A second warehouse, so that a transfer between two warehouses (FrmTransferencias) can be made from the start.
+INSERT INTO Locales (loc_id, Loc_Nombre, loc_TipoArea, loc_estado, loc_codestab)
+VALUES (3, 'Almacen Secundario', 'Almacen', 'Activo', '0000');

@@ -131,7 +131,7 @@ Public Class FrmguiaPedido
         ' Each edited cell is written to Preguiadespacho at once. Val turns text that is not a
         ' number into 0, so the requested quantity becomes 0. Estado changes only in the grid.
         If e.ColumnIndex = dgvDatos.Columns("CantSol").Index Then
-            Dim PregId As Integer = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("Preg_id").Value)
+            Dim PregId As Integer = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("preg_id").Value)
             Dim nuevaCantidad As Double = Val(dgvDatos.Rows(e.RowIndex).Cells("CantSol").Value)
             Dim sql As String
             sql = "UPDATE Preguiadespacho SET preg_CantSolicitado =" & nuevaCantidad & " WHERE preg_id=" & PregId
@@ -142,7 +142,7 @@ Public Class FrmguiaPedido
 
 
         If e.ColumnIndex = dgvDatos.Columns("Observa").Index Then
-            Dim PregId As Integer = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("Preg_id").Value)
+            Dim PregId As Integer = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("preg_id").Value)
             Dim nuevaObserva As String = CStr(dgvDatos.Rows(e.RowIndex).Cells("Observa").Value)
             Dim sql As String
             sql = "UPDATE Preguiadespacho SET preg_obs ='" & Replace(nuevaObserva, "'", "''") & "' WHERE preg_id=" & PregId

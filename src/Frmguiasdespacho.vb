@@ -75,7 +75,7 @@ Public Class Frmguiasdespacho
         ' Each edit of the delivered quantity is written to the database at once and marks the row
         ' 'Programado'; non-numeric text becomes 0 through Val.
         If e.ColumnIndex = dgvDatos.Columns("cantEntregada").Index Then
-            Dim preg_id As Integer = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("Preg_id").Value)
+            Dim preg_id As Integer = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("preg_id").Value)
             Dim cantEntregada As Double = Val(dgvDatos.Rows(e.RowIndex).Cells("cantEntregada").Value)
             ' Actualizar el estado y la cantidad entregada en la base de datos
             Dim sql As String = "UPDATE Preguiadespacho SET preg_estado='Programado', preg_CantEntregada =" & cantEntregada & " WHERE preg_id=" & preg_id
@@ -98,7 +98,7 @@ Public Class Frmguiasdespacho
     End Sub
 
     Private Sub dgvDatos_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgvDatos.CellFormatting
-        If e.ColumnIndex = dgvDatos.Columns("CantEntregada").Index Then
+        If e.ColumnIndex = dgvDatos.Columns("cantEntregada").Index Then
             ' For a floating value, Convert.ToInt32 rounds to even: 0.5 gives 0 and keeps the
             ' default color, while 0.6 gives 1 and turns blue.
             If e.Value IsNot Nothing AndAlso IsNumeric(e.Value) AndAlso Convert.ToInt32(e.Value) > 0 Then

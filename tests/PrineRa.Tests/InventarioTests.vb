@@ -1,3 +1,4 @@
+Imports System.IO
 ' Stock movements from the program's start: entries and exits (FrmMovInventario, FrmAsignacionArticulos), transfers
 ' (FrmTransferencias), store orders and their dispatch (frmPedidosyTraslados, FrmguiaPedido, Frmguiasdespacho) and the
 ' per-store stock sheet (Inventario2020).
@@ -72,18 +73,24 @@ Public Class InventarioTests
         Datos()
         Dim movis = AbrirMovimientos()
         Try
+            Assert.Equal({"Elija un Almacen para generar movimeintos"}, Mensajes(Sub() movis.Btntransferencia.PerformClick()))
             movis.cboAlmacen.Text = "AlmacenCentral"
             Dim textos As List(Of String) = Nothing
             EnDialogo(Of PrineRa.FrmTransferencias)(Sub() movis.Btntransferencia.PerformClick(),
                 Sub(frm)
                     frm.BntNuevo.PerformClick()
-                    frm.cboAlmacenD.Text = "PRUEBA I13 ALMACEN"
+                    frm.cboAlmacenD.Text = "AlmacenCentral"
                     frm.TxtNroDoc.Text = "PRUEBA I13 T1"
-                    Agregar(frm, "PRUEBA I13 LAPIZ", "4")
-                    Agregar(frm, "PRUEBA I13 BORRADOR", "2")
-                    textos = Mensajes(Sub() frm.BtnGuardar.PerformClick())
+                    textos = Mensajes(Sub()
+                                          Agregar(frm, "PRUEBA I13 LAPIZ", "")
+                                          Agregar(frm, "PRUEBA I13 LAPIZ", "4")
+                                          Agregar(frm, "PRUEBA I13 BORRADOR", "2")
+                                          frm.BtnGuardar.PerformClick()
+                                          frm.cboAlmacenD.Text = "PRUEBA I13 ALMACEN"
+                                          frm.BtnGuardar.PerformClick()
+                                      End Sub)
                 End Sub)
-            Assert.Empty(textos)
+            Assert.Equal({"Digite la cantidad", "No puede hacer una trasnferencia entre almacenes del mismo número"}, textos)
             Assert.Contains("PRUEBA I13 T1", Filas(movis.DgvGuiaSalida, "NumDoc"))
         Finally
             Cerrar()
@@ -192,6 +199,51 @@ Public Class InventarioTests
         Assert.Equal("7|4|2|9|22", Leer("Select concat(round(inv_tda01),'|',round(inv_tda03),'|',round(inv_of05),'|',round(inv_alm02),'|',round(TotGen)) From v_InventarioVigente Where inv_id=13001"))
     End Sub
 
+
+    <Fact>
+    Public Sub DespachoGeneraElTrasladoEImprime()
+        Datos()
+        Dim movId = PedidoDeTienda()
+        Dim pedidos = AbrirPedidos()
+        Try
+            pedidos.cboAlmacen.Text = "Tienda Principal"
+            pedidos.btnVermovis.PerformClick()
+            Dim lista = pedidos.DgvGuiaSalida
+            lista.CurrentCell = lista(0, lista.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells("MovID").Value) = movId).Index)
+            pedidos.btnAtenderpedido.PerformClick()
+            Dim despacho = Application.OpenForms.OfType(Of PrineRa.Frmguiasdespacho)().Single()
+            Assert.Equal({"No hay detalles para guardar"}, Mensajes(Sub() despacho.btnGenerarguia.PerformClick()))
+            despacho.btnVerPedido.PerformClick()
+            Dim dgv = despacho.dgvDatos
+            For Each fila As DataGridViewRow In dgv.Rows
+                dgv.CurrentCell = fila.Cells("cantEntregada")
+                dgv.BeginEdit(True)
+                dgv.EditingControl.Text = If(CStr(fila.Cells("nombreprod").Value).EndsWith("LAPIZ"), "4", "2")
+                dgv.EndEdit()
+            Next
+            Assert.Equal({"Los Registros se Actualizaron Correctamente"}, Mensajes(Sub() despacho.btnGenerarguia.PerformClick()))
+            Assert.Equal({"PRUEBA I13 BORRADOR|2|Atendido", "PRUEBA I13 LAPIZ|4|Atendido"}, dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) $"{r.Cells("nombreprod").Value}|{Val(r.Cells("cantEntregada").Value)}|{r.Cells("Estado").Value}"))
+            Dim antes = Pdfs()
+            Dim dialogos As New List(Of String)
+            ConTimer(Function()
+                         Dim dlg = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Namespace = "System.Windows.Forms" AndAlso f.AcceptButton IsNot Nothing)
+                         If dlg Is Nothing Then Return False
+                         dialogos.Add(dlg.GetType().Name & "|" & dlg.Text)
+                         dlg.AcceptButton.PerformClick()
+                         Return True
+                     End Function, Sub() despacho.btnImprimir.PerformClick())
+            Assert.Single(dialogos)
+            Dim texto = TextoDelPdf(antes)
+            Assert.Contains("Producto", texto)
+            Assert.Contains("PRUEBA I13 LAPIZ", texto)
+            Assert.Contains("PRUEBA I13 BORRADOR", texto)
+        Finally
+            Cerrar()
+        End Try
+        Assert.Equal("Atendido", Leer("Select movinv_estado From MovInventario Where movinv_id=@p0", movId))
+        Assert.Equal("13001:2:6|13002:2:3", Saldos())
+    End Sub
+
     ' ---- helpers ----
 
     ''' <summary>Two articles at AlmacenCentral (LAPIZ 10, BORRADOR 5), a second warehouse, and no movements of this issue.</summary>
@@ -221,6 +273,37 @@ Public Class InventarioTests
     Private Shared Function AbrirPedidos() As PrineRa.frmPedidosyTraslados
         Opcion(Entrar(), "Pedidos y Traslados").PerformClick()
         Return Application.OpenForms.OfType(Of PrineRa.frmPedidosyTraslados)().Single()
+    End Function
+
+    ''' <summary>A store order of Tienda Principal for today: LAPIZ 6 and BORRADOR 3; returns its movinv_id.</summary>
+    Private Shared Function PedidoDeTienda() As Integer
+        Ejecutar("Insert Into MovInventario (movinv_fecha,movinv_tipoinv_id,movinv_tipodoc_id,movinv_numdoc,movinv_ot_id,movinv_almO_id,movinv_almD_id,movinv_estado,movinv_observa) Values (now(),5,13,'PRUEBA I13 P1',0,1,1,'Activo','Pedido a Almacen Central')")
+        Dim movId = CInt(Leer("Select movinv_id From MovInventario Where movinv_numdoc='PRUEBA I13 P1'"))
+        Ejecutar("Insert Into Preguiadespacho (preg_MovID,preg_fecha,preg_loc_id,preg_art_id,preg_cantSolicitado) Values (@p0,curdate(),1,13001,6),(@p0,curdate(),1,13002,3)", movId)
+        Return movId
+    End Function
+
+    ''' <summary>The PDFs cups-pdf has written: its spool and the user's PDF folder (Out ${HOME}/PDF).</summary>
+    Private Shared Function Pdfs() As List(Of String)
+        Return {"/var/spool/cups-pdf", Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")} _
+            .Where(Function(d) Directory.Exists(d)).SelectMany(Function(d) Directory.GetFiles(d, "*.pdf", SearchOption.AllDirectories)).ToList()
+    End Function
+
+    ''' <summary>Waits for a PDF that was not in antes and returns its text (pdftotext).</summary>
+    Private Shared Function TextoDelPdf(antes As List(Of String)) As String
+        For i = 1 To 60
+            Dim nuevo = Pdfs().Except(antes).FirstOrDefault()
+            If nuevo IsNot Nothing Then
+                Threading.Thread.Sleep(1000)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", $"""{nuevo}"" -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim texto = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                Console.WriteLine("Hoja de pedido: " & nuevo)
+                Return texto
+            End If
+            Threading.Thread.Sleep(500)
+        Next
+        Return ""
     End Function
 
     ''' <summary>Runs accion answering Yes to every MsgBox; returns their texts.</summary>
