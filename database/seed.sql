@@ -39,7 +39,7 @@ INSERT INTO FormaPago (fpago_id, fpago_nombre) VALUES
 
 INSERT INTO TipoInventario (TipoInv_id, TipoInv_Nombre, TipoInv_Mov, tipoinv_codSunat, agrupacion) VALUES
   (1, 'Compras', 1, '02', NULL), (2, 'Ventas', 2, '01', NULL),
-  (3, 'Ingreso por ajuste', 1, '10', NULL), (4, 'Salida por ajuste', 2, '10', NULL),
+  (3, 'Ingreso por ajuste', 1, '28', NULL), (4, 'Salida por ajuste', 2, '28', NULL),
   (5, 'Pedido', 1, '11', NULL), (6, 'Transferencia', 2, '11', 'Transferencia');
 
 INSERT INTO Clientes (cli_id, cli_nombre, cli_doc, cli_direccion, Cli_contacto, cli_telefono, cli_correo, cli_estado) VALUES

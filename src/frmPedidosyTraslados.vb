@@ -46,7 +46,7 @@ Public Class frmPedidosyTraslados
     Private Sub btnPedidos_Click(sender As Object, e As EventArgs) Handles btnPedidos.Click
         Dim estado As String
         Dim _movID As Long
-        FrmguiaPedido.cbolocal.Text = cboAlmacen.Text
+        FrmguiaPedido.almacen = cboAlmacen.Text
         If Me.DgvGuiaSalida.Rows.Count > 0 Then
             ' The row is read by column name, so these hidden columns must stay in the grid.
             _movID = Me.DgvGuiaSalida.Item("MovID", DgvGuiaSalida.CurrentCell.RowIndex).Value

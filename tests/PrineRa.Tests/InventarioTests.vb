@@ -158,10 +158,10 @@ Public Class InventarioTests
             Assert.Equal("Pedido|AlmacenCentral|Tienda Principal|Atendido", $"{dgv.CurrentRow.Cells("Motivo").Value}|{dgv.CurrentRow.Cells("AlmacenOrigen").Value}|{dgv.CurrentRow.Cells("AlmacenDestino").Value}|{dgv.CurrentRow.Cells("Estado").Value}")
             pedidos.btnPedidos.PerformClick()
             guia = Application.OpenForms.OfType(Of PrineRa.FrmguiaPedido)().Single()
-            Assert.Equal(CStr(movId) & "|Atendido", guia.lblpreg_id.Text & "|" & guia.lblestado.Text)
+            Assert.Equal(CStr(movId) & "|Atendido|Tienda Principal", guia.lblpreg_id.Text & "|" & guia.lblestado.Text & "|" & guia.cbolocal.Text)
             guia.btnsolicitados.PerformClick()
-            Dim confirmar = Si(Sub() guia.btnConfirmar.PerformClick())
-            Assert.Equal("Los Registros se Actualizaron Correctamente", confirmar.Last())
+            Assert.Equal({"Esta seguro de dar conformidad al pedido?" & vbCr & "Solo se registra en inventario los productos atendidos", "Los Registros se Actualizaron Correctamente"},
+                         Si(Sub() guia.btnConfirmar.PerformClick()))
             Assert.Equal({"El Pedido es Nuevo o ya fue dio conformidad de Atendido"}, Mensajes(Sub() guia.btnConfirmar.PerformClick()))
         Finally
             Cerrar()
@@ -233,10 +233,10 @@ Public Class InventarioTests
                          Return True
                      End Function, Sub() despacho.btnImprimir.PerformClick())
             Assert.Single(dialogos)
-            Dim texto = TextoDelPdf(antes)
-            Assert.Contains("Producto", texto)
-            Assert.Contains("PRUEBA I13 LAPIZ", texto)
+            Dim texto = TextoDelPdf(antes, "PRUEBA I13 LAPIZ")
+            Assert.Contains("Almacen :", texto)
             Assert.Contains("PRUEBA I13 BORRADOR", texto)
+            Assert.Contains("Nro. Items :", texto)
         Finally
             Cerrar()
         End Try
@@ -249,6 +249,7 @@ Public Class InventarioTests
     ''' <summary>Two articles at AlmacenCentral (LAPIZ 10, BORRADOR 5), a second warehouse, and no movements of this issue.</summary>
     Private Shared Sub Datos()
         Preparar()
+        Ejecutar("Delete From MovInventario Where movinv_id In (Select preg_MovID From Preguiadespacho Where preg_art_id Between 13000 And 13999)")
         Ejecutar("Delete From Inventario Where inv_art_id Between 13000 And 13999")
         Ejecutar("Delete From Inventario Where inv_Doc_id In (Select movinv_id From MovInventario Where movinv_numdoc Like 'PRUEBA I13%' Or movinv_observa Like '%PRUEBA I13%')")
         Ejecutar("Delete From Preguiadespacho Where preg_art_id Between 13000 And 13999")
@@ -289,18 +290,20 @@ Public Class InventarioTests
             .Where(Function(d) Directory.Exists(d)).SelectMany(Function(d) Directory.GetFiles(d, "*.pdf", SearchOption.AllDirectories)).ToList()
     End Function
 
-    ''' <summary>Waits for a PDF that was not in antes and returns its text (pdftotext).</summary>
-    Private Shared Function TextoDelPdf(antes As List(Of String)) As String
+    ''' <summary>Waits for a PDF that was not in antes and whose text (pdftotext) holds texto; returns that text.</summary>
+    Private Shared Function TextoDelPdf(antes As List(Of String), texto As String) As String
         For i = 1 To 60
-            Dim nuevo = Pdfs().Except(antes).FirstOrDefault()
-            If nuevo IsNot Nothing Then
-                Threading.Thread.Sleep(1000)
+            For Each nuevo In Pdfs().Except(antes)
+                Threading.Thread.Sleep(500)
                 Dim p = Process.Start(New ProcessStartInfo("pdftotext", $"""{nuevo}"" -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim texto = p.StandardOutput.ReadToEnd()
+                Dim leido = p.StandardOutput.ReadToEnd()
                 p.WaitForExit()
-                Console.WriteLine("Hoja de pedido: " & nuevo)
-                Return texto
-            End If
+                If leido.Contains(texto) Then
+                    Console.WriteLine("Hoja de pedido: " & nuevo)
+                    Return leido
+                End If
+                If leido.Length > 0 Then antes.Add(nuevo)
+            Next
             Threading.Thread.Sleep(500)
         Next
         Return ""
@@ -349,7 +352,8 @@ Public Class InventarioTests
         frm.BntNuevo.PerformClick()
         frm.Cboalmacen.Text = "AlmacenCentral"
         frm.CboCCostos.Text = "Tienda"
-        frm.CboMovimiento.Text = movimiento
+        frm.CboMovimiento.SelectedItem = movimiento
+        Assert.Equal(movimiento, frm.CboMovimiento.Text)
         frm.TxtNroDoc.Text = nrodoc
     End Sub
 
