@@ -86,7 +86,7 @@ Public Class InventarioTests
                                           Agregar(frm, "PRUEBA I13 LAPIZ", "4")
                                           Agregar(frm, "PRUEBA I13 BORRADOR", "2")
                                           frm.BtnGuardar.PerformClick()
-                                          frm.cboAlmacenD.Text = "PRUEBA I13 ALMACEN"
+                                          frm.cboAlmacenD.Text = "Almacen Secundario"
                                           frm.BtnGuardar.PerformClick()
                                       End Sub)
                 End Sub)
@@ -96,7 +96,7 @@ Public Class InventarioTests
             Cerrar()
         End Try
         Assert.Equal("10|5", Stock())
-        Assert.Equal("13001:2:6|13002:2:3|13001:131:4|13002:131:2", Saldos())
+        Assert.Equal("13001:2:6|13002:2:3|13001:3:4|13002:3:2", Saldos())
     End Sub
 
 
@@ -246,18 +246,17 @@ Public Class InventarioTests
 
     ' ---- helpers ----
 
-    ''' <summary>Two articles at AlmacenCentral (LAPIZ 10, BORRADOR 5), a second warehouse, and no movements of this issue.</summary>
+    ''' <summary>Two articles at AlmacenCentral (LAPIZ 10, BORRADOR 5) and no movements of this issue.</summary>
     Private Shared Sub Datos()
         Preparar()
         Ejecutar("Delete From MovInventario Where movinv_id In (Select preg_MovID From Preguiadespacho Where preg_art_id Between 13000 And 13999)")
         Ejecutar("Delete From Inventario Where inv_art_id Between 13000 And 13999")
         Ejecutar("Delete From Inventario Where inv_Doc_id In (Select movinv_id From MovInventario Where movinv_numdoc Like 'PRUEBA I13%' Or movinv_observa Like '%PRUEBA I13%')")
         Ejecutar("Delete From Preguiadespacho Where preg_art_id Between 13000 And 13999")
-        Ejecutar("Delete From MovInventario Where movinv_numdoc Like 'PRUEBA I13%' Or movinv_observa Like '%PRUEBA I13%' Or movinv_almD_id=131")
+        Ejecutar("Delete From MovInventario Where movinv_numdoc Like 'PRUEBA I13%' Or movinv_observa Like '%PRUEBA I13%'")
         Ejecutar("Delete From SaldoArticulo Where sald_art_id Between 13000 And 13999")
         Ejecutar("Delete From InventarioVigente Where inv_id Between 13000 And 13999")
         Ejecutar("Delete From Articulos Where art_id Between 13000 And 13999")
-        Ejecutar("Insert Into Locales (loc_id,Loc_Nombre,loc_TipoArea,loc_estado) Values (131,'PRUEBA I13 ALMACEN','Almacen','Activo') On Duplicate Key Update Loc_Nombre=Values(Loc_Nombre)")
         Ejecutar("Insert Into Articulos (art_id,art_nombre,art_est_id,art_stock,art_precioCompra,art_precioventa,art_clas_id) Values (13001,'PRUEBA I13 LAPIZ',1,10,1,2,1),(13002,'PRUEBA I13 BORRADOR',1,5,1,2,1)")
         Ejecutar("Insert Into SaldoArticulo (sald_art_id,sald_alm_id,sald_cantidad,sald_costo) Values (13001,2,10,1),(13002,2,5,1)")
         Ejecutar("Insert Into InventarioVigente (inv_id) Values (13001),(13002)")
