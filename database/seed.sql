@@ -39,7 +39,7 @@ INSERT INTO FormaPago (fpago_id, fpago_nombre) VALUES
 
 INSERT INTO TipoInventario (TipoInv_id, TipoInv_Nombre, TipoInv_Mov, tipoinv_codSunat, agrupacion) VALUES
   (1, 'Compras', 1, '02', NULL), (2, 'Ventas', 2, '01', NULL),
-  (3, 'Ingreso por ajuste', 1, '10', NULL), (4, 'Salida por ajuste', 2, '10', NULL),
+  (3, 'Ingreso por ajuste', 1, '28', NULL), (4, 'Salida por ajuste', 2, '28', NULL),
   (5, 'Pedido', 1, '11', NULL), (6, 'Transferencia', 2, '11', 'Transferencia');
 
 INSERT INTO Clientes (cli_id, cli_nombre, cli_doc, cli_direccion, Cli_contacto, cli_telefono, cli_correo, cli_estado) VALUES
@@ -134,3 +134,7 @@ INSERT INTO TipodocIdent (tipodoc_id, tipoDoc_ncorto, tipodoc_nombre) VALUES
 -- A driver for the remission guide (FRMGuiaDeRemision finds him by his DNI in v_Empleados; the licence has 9 or more characters).
 INSERT INTO T_EMPLEADOS (emp_tipodoc_id, emp_nrodoc, emp_nombres, emp_appaterno, emp_apmaterno, emp_cargo, emp_catlicencia, emp_licencia, emp_estado)
 VALUES (1, '41234567', 'Luis', 'Rojas', 'Salas', 'Conductor', 'A-IIb', 'Q41234567', 'Activo');
+-- ==== Issue 13: stock entries and exits, transfers, store orders, dispatch and the stock grid ====
+-- A second warehouse, so that a transfer between two warehouses (FrmTransferencias) can be made from the start.
+INSERT INTO Locales (loc_id, Loc_Nombre, loc_TipoArea, loc_estado, loc_codestab)
+VALUES (3, 'Almacen Secundario', 'Almacen', 'Activo', '0000');
