@@ -8,7 +8,7 @@ Public Class GuiasTests
     ''' <summary>Client, vehicle, driver and the confirmed sales 19001-19002 (with two lines each) afresh, without guides.</summary>
     Private Shared Sub Datos()
         Preparar()
-        For Each orden In {"Delete From GuiaVenta Where Guia_ven_id Between 19000 And 19999", "Delete From Inventario Where inv_id Between 19000 And 19999",
+        For Each orden In {"Delete From GuiaVenta Where Guia_ven_id Between 19000 And 19999", "Delete From Inventario Where inv_id In (19011,19012,19021,19022)",
                            "Delete From Ventas Where ven_id Between 19000 And 19999", "Delete From ClienteSede Where clised_id Between 19000 And 19999",
                            "Delete From Clientes Where cli_id Between 19000 And 19999", "Delete From Vehiculos Where vehi_id Between 19000 And 19999 Or vehi_placa Like 'I19-%'",
                            "Delete From T_EMPLEADOS Where emp_id Between 19000 And 19999", "Delete From Marcas Where mar_id Between 19000 And 19999",
