@@ -2180,3 +2180,66 @@ CREATE PROCEDURE spKardexAuditoria(p_Art_id INT, p_alm_id INT)
   WHERE i.inv_art_id = p_Art_id AND i.inv_alm_id = p_alm_id
   ORDER BY i.inv_fecha, i.inv_id//
 DELIMITER ;
+
+-- ==== Issue 14: customer branches, suppliers and their accounts, users, a customer's sales, the day's liquidation ====
+
+-- Each district with its 'Departamento-Provincia-Distrito' key, the text FrmProveedor builds from its three combos.
+CREATE OR REPLACE VIEW V_Ubigeo AS
+SELECT ubigeo_id, CONCAT(ubigeo_Departamento, '-', ubigeo_Provincia, '-', ubigeo_Distrito) AS Ubigeo,
+       ubigeo_Departamento AS Departamento, ubigeo_Provincia AS Provincia, ubigeo_Distrito AS Distrito
+FROM Ubigeo;
+
+-- Suppliers with their place; columns in the order FrmProveedor's grid reads them by position.
+CREATE OR REPLACE VIEW V_Proveedor AS
+SELECT p.prov_id AS Prov_id, p.prov_doc AS nROrUC, p.prov_nombre AS Proveedor, IFNULL(p.prov_contacto, '') AS Contacto,
+       IFNULL(p.prov_direccion, '') AS Direccion, IFNULL(p.prov_telefono, '') AS Telefono,
+       IFNULL(p.prov_correo, '') AS Correo, p.prov_estado AS Estado, IFNULL(u.ubigeo_Departamento, '') AS Departamento,
+       IFNULL(u.ubigeo_Provincia, '') AS Provincia, IFNULL(u.ubigeo_Distrito, '') AS Distrito
+FROM Proveedores p
+LEFT JOIN Ubigeo u ON u.ubigeo_id = p.prov_ubigeo_id;
+
+-- A customer's sales, as frmConsultaVentasCliente lists them.
+CREATE OR REPLACE VIEW V_Ventas AS
+SELECT v.ven_id AS ID, v.ven_fecha AS FECHA, IFNULL(c.cli_doc, '') AS RUC, IFNULL(c.cli_nombre, '') AS CLIENTE,
+       v.ven_serie AS Serie, v.ven_numdoc AS NumDoc, v.Ven_monto AS Monto, IFNULL(e.est_nombre, '') AS Estado
+FROM Ventas v
+LEFT JOIN Clientes c ON c.cli_id = v.ven_cli_id
+LEFT JOIN Estado e ON e.est_id = v.ven_est_id;
+
+DELIMITER //
+-- The supplier's id is the next one (FrmProveedor reads max(prov_id) but does not pass it).
+DROP PROCEDURE IF EXISTS sp_Provee_insert//
+CREATE PROCEDURE sp_Provee_insert(p_nombre VARCHAR(150), p_ruc VARCHAR(15), p_contacto VARCHAR(100), p_ubigeo_id INT,
+  p_direccion VARCHAR(200), p_telefono VARCHAR(30), p_correo VARCHAR(100), p_estado VARCHAR(20))
+  INSERT INTO Proveedores (prov_id, prov_nombre, prov_doc, prov_contacto, prov_ubigeo_id, prov_direccion, prov_telefono,
+                           prov_correo, prov_estado)
+  SELECT IFNULL(MAX(prov_id), 0) + 1, p_nombre, p_ruc, p_contacto, p_ubigeo_id, p_direccion, p_telefono, p_correo, p_estado
+  FROM Proveedores//
+
+DROP PROCEDURE IF EXISTS sp_Provee_update//
+CREATE PROCEDURE sp_Provee_update(p_prov_id INT, p_nombre VARCHAR(150), p_ruc VARCHAR(15), p_contacto VARCHAR(100),
+  p_ubigeo_id INT, p_direccion VARCHAR(200), p_telefono VARCHAR(30), p_correo VARCHAR(100), p_estado VARCHAR(20))
+  UPDATE Proveedores SET prov_nombre = p_nombre, prov_doc = p_ruc, prov_contacto = p_contacto, prov_ubigeo_id = p_ubigeo_id,
+         prov_direccion = p_direccion, prov_telefono = p_telefono, prov_correo = p_correo, prov_estado = p_estado
+  WHERE prov_id = p_prov_id//
+
+-- us_id 0 adds the user with the next id (cash box and role take their defaults); any other id updates that user.
+DROP PROCEDURE IF EXISTS spUsuario_insert//
+CREATE PROCEDURE spUsuario_insert(p_us_id INT, p_emp_id INT, p_usuario VARCHAR(30), p_clave VARCHAR(50),
+  p_clave2 VARCHAR(50), p_area VARCHAR(30), p_coperaciones VARCHAR(30), p_nivel TINYINT UNSIGNED, p_loc_id INT,
+  p_estado VARCHAR(20))
+BEGIN
+  IF p_us_id = 0 THEN
+    INSERT INTO Usuarios (us_id, us_emp_id, us_usuario, us_clave, us_clave2, us_area, us_coperaciones, us_nivel,
+                          us_loc_id, us_estado)
+    SELECT IFNULL(MAX(us_id), 0) + 1, p_emp_id, p_usuario, p_clave, p_clave2, p_area, p_coperaciones, p_nivel,
+           p_loc_id, p_estado
+    FROM Usuarios;
+  ELSE
+    UPDATE Usuarios SET us_emp_id = p_emp_id, us_usuario = p_usuario, us_clave = p_clave, us_clave2 = p_clave2,
+           us_area = p_area, us_coperaciones = p_coperaciones, us_nivel = p_nivel, us_loc_id = p_loc_id,
+           us_estado = p_estado
+    WHERE us_id = p_us_id;
+  END IF;
+END//
+DELIMITER ;

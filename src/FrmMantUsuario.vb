@@ -46,7 +46,7 @@ Public Class FrmMantUsuario
     Private Sub btnEditar_Click(sender As Object, e As EventArgs) Handles btnEditar.Click
         If DataGridView1.CurrentCell Is Nothing Then Exit Sub
 
-        FrmEditarUsuario.lbl_id.Text = "" & DataGridView1.Item("us_id", DataGridView1.CurrentCell.RowIndex).Value
+        FrmEditarUsuario.lbl_id.Text = "" & DataGridView1.Item("Us_Id", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.cboEmpleado.Text = "" & DataGridView1.Item("Empleado", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.txtUsuario.Text = "" & DataGridView1.Item("Usuario", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.txtclaveA.Text = DataGridView1.Item("Clave", DataGridView1.CurrentCell.RowIndex).Value
@@ -56,7 +56,7 @@ Public Class FrmMantUsuario
         FrmEditarUsuario.cboArea.Text = "" & DataGridView1.Item("Area", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.cbocoperacion.Text = "" & DataGridView1.Item("Coperaciones", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.cboNivel.Text = "" & DataGridView1.Item("Nivel", DataGridView1.CurrentCell.RowIndex).Value
-        FrmEditarUsuario.cbolocal.Text = "" & DataGridView1.Item("Nlocal", DataGridView1.CurrentCell.RowIndex).Value
+        FrmEditarUsuario.cbolocal.Text = "" & DataGridView1.Item("NLocal", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.cboEstado.Text = "" & DataGridView1.Item("Estado", DataGridView1.CurrentCell.RowIndex).Value
 
         FrmEditarUsuario.cboEmpleado.Enabled = False

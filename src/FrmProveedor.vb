@@ -172,14 +172,14 @@ Public Class FrmProveedor
             ' Prefixing "" turns an empty cell into an empty box.
             txtcontacto.Text = "" & DataGridView1.Item(3, DataGridView1.CurrentCell.RowIndex).Value
 
-            txtdireccion.Text = "" & DataGridView1.Item(4, DataGridView1.CurrentCell.RowIndex).Value
+            txtdireccion.Text = "" & DataGridView1.Item(5, DataGridView1.CurrentCell.RowIndex).Value
 
-            txttelefono.Text = "" & DataGridView1.Item(5, DataGridView1.CurrentCell.RowIndex).Value
+            txttelefono.Text = "" & DataGridView1.Item(4, DataGridView1.CurrentCell.RowIndex).Value
             txtcorreo.Text = "" & DataGridView1.Item(6, DataGridView1.CurrentCell.RowIndex).Value
-            cboestado.Text = "" & DataGridView1.Item(7, DataGridView1.CurrentCell.RowIndex).Value
-            cbodepa.Text = "" & DataGridView1.Item(8, DataGridView1.CurrentCell.RowIndex).Value
-            cboprov.Text = "" & DataGridView1.Item(9, DataGridView1.CurrentCell.RowIndex).Value
-            cbodistrito.Text = "" & DataGridView1.Item(10, DataGridView1.CurrentCell.RowIndex).Value
+            cboestado.Text = "" & DataGridView1.Item(8, DataGridView1.CurrentCell.RowIndex).Value
+            cbodepa.Text = "" & DataGridView1.Item(9, DataGridView1.CurrentCell.RowIndex).Value
+            cboprov.Text = "" & DataGridView1.Item(10, DataGridView1.CurrentCell.RowIndex).Value
+            cbodistrito.Text = "" & DataGridView1.Item(11, DataGridView1.CurrentCell.RowIndex).Value
 
         Catch ex As Exception
         End Try

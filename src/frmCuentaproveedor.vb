@@ -136,6 +136,7 @@ Public Class frmCuentaproveedor
     End Sub
 
     Private Sub dgvdatos_SelectionChanged(sender As Object, e As EventArgs) Handles dgvdatos.SelectionChanged
+        If dgvdatos.CurrentCell Is Nothing Then Exit Sub
         Try
             lbCp_id.Text = dgvdatos(0, dgvdatos.CurrentCell.RowIndex).Value
             cbobanco.Text = dgvdatos(1, dgvdatos.CurrentCell.RowIndex).Value
