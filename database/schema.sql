@@ -2198,9 +2198,9 @@ SELECT p.prov_id AS Prov_id, p.prov_doc AS nROrUC, p.prov_nombre AS Proveedor, I
 FROM Proveedores p
 LEFT JOIN Ubigeo u ON u.ubigeo_id = p.prov_ubigeo_id;
 
--- A customer's sales, as frmConsultaVentasCliente lists them.
+-- A customer's sales, as frmConsultaVentasCliente lists them; FECHA is the day, which the screen's bounds include.
 CREATE OR REPLACE VIEW V_Ventas AS
-SELECT v.ven_id AS ID, v.ven_fecha AS FECHA, IFNULL(c.cli_doc, '') AS RUC, IFNULL(c.cli_nombre, '') AS CLIENTE,
+SELECT v.ven_id AS ID, CAST(v.ven_fecha AS DATE) AS FECHA, IFNULL(c.cli_doc, '') AS RUC, IFNULL(c.cli_nombre, '') AS CLIENTE,
        v.ven_serie AS Serie, v.ven_numdoc AS NumDoc, v.Ven_monto AS Monto, IFNULL(e.est_nombre, '') AS Estado
 FROM Ventas v
 LEFT JOIN Clientes c ON c.cli_id = v.ven_cli_id

@@ -77,7 +77,7 @@ Public Class MDIPrincipal
         AgregarPantalla(VentasToolStripMenuItem, "Control de Notas de Crédito", Sub() AbrirFormulario(FrmControlNC))
         AgregarPantalla(VentasToolStripMenuItem, "Anulación de Documentos", Sub() Abrir(FrmFacturacionSUNAT))
         AgregarPantalla(VentasToolStripMenuItem, "Consulta de Ventas por Cliente", Sub() Abrir(frmConsultaVentasCliente))
-        AgregarPantalla(VentasToolStripMenuItem, "Sucursales por Cliente", Sub() Abrir(frmClisede))
+        AgregarPantalla(VentasToolStripMenuItem, "Sucursales por Cliente", Sub() Abrir(frmClientes))
         AgregarPantalla(VentasToolStripMenuItem, "Separar Cotización", Sub() Abrir(FrmCotizacionSepararcotizacion))
         AgregarPantalla(VentasToolStripMenuItem, "Parámetros de Inicio", Sub() Abrir(FRMInicio))
         AgregarPantalla(VentasToolStripMenuItem, "Cotización de Productos", Sub() Abrir(frmCotizacion))
