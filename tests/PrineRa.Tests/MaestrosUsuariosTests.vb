@@ -54,8 +54,8 @@ Public Class MaestrosUsuariosTests
         Finally
             frm.Dispose()
         End Try
-        Assert.Equal("PRUEBA I14 PROVEEDOR A|20140000011|014140000|SAN JUAN DE LURIGANCHO;PRUEBA I14 PROVEEDOR B|20140000012||AREQUIPA",
-                     Leer("Select group_concat(concat(Proveedor,'|',nROrUC,'|',Telefono,'|',Distrito) order by Prov_id separator ';') From V_Proveedor Where Proveedor like 'PRUEBA I14%'"))
+        Assert.Equal("PRUEBA I14 PROVEEDOR A|20140000011|Av. 20140000011|014140000|Activo|SAN JUAN DE LURIGANCHO;PRUEBA I14 PROVEEDOR B|20140000012|Av. 20140000012||Activo|AREQUIPA",
+                     Leer("Select group_concat(concat(Proveedor,'|',nROrUC,'|',Direccion,'|',Telefono,'|',Estado,'|',Distrito) order by Prov_id separator ';') From V_Proveedor Where Proveedor like 'PRUEBA I14%'"))
     End Sub
 
     <Fact>
@@ -141,8 +141,9 @@ Public Class MaestrosUsuariosTests
         Dim frm As New PrineRa.frmConsultaVentasCliente
         Try
             frm.Show()
-            frm.dtFecha1.Value = #1/1/2014#
-            frm.dtFecha2.Value = #1/31/2014#
+            ' Both bounds are the sales' day.
+            frm.dtFecha1.Value = #1/14/2014#
+            frm.dtFecha2.Value = #1/14/2014#
             frm.cboCliente.Text = "PRUEBA I14 CLIENTE"
             Assert.Empty(Mensajes(Sub() frm.btnConsultar.PerformClick()))
             Dim dt = DirectCast(frm.dgvDatos.DataSource, DataTable)
@@ -216,6 +217,7 @@ Public Class MaestrosUsuariosTests
         frm.btnnuevo.PerformClick()
         frm.txtNombre.Text = nombre
         frm.txtdoc.Text = ruc
+        frm.txtdireccion.Text = "Av. " & ruc
         frm.cboestado.Text = "Activo"
         frm.cbodepa.SelectedItem = depa
         frm.cboprov.SelectedItem = prov
