@@ -2481,6 +2481,7 @@ SELECT e.emp_id, CONCAT_WS(' ', e.emp_nombres, e.emp_appaterno, e.emp_apmaterno)
        e.emp_licencia AS NroLicencia
 FROM T_EMPLEADOS e
 LEFT JOIN TipodocIdent t ON t.tipodoc_id = e.emp_tipodoc_id;
+
 -- ==== Issue 14: customer branches, suppliers and their accounts, users, a customer's sales, the day's liquidation ====
 
 -- Each district with its 'Departamento-Provincia-Distrito' key, the text FrmProveedor builds from its three combos.
