@@ -181,7 +181,7 @@ Public Class FrmRegPagos
         xclase = cls.buscarCodigo(cad)
         ' Rubros are limited to the chosen class, active entries with access level 4, excluding
         ' 'Por Rendir'.
-        cad = "Select tpegr_Nombre from TIPOEGRESO where tpegr_clasegr_id=" & xclase & " and tpegr_estado='Activo' And tpegr_Nombre<>'Por Rendir' And tpegr_nivelacceso like '%4%' Order by 1"
+        cad = "Select tpegr_Nombre from TIPOEGRESO where tpegr_clasegr_id=" & xclase & "and tpegr_estado='Activo' And tpegr_Nombre<>'Por Rendir' And tpegr_nivelacceso like '%4%' Order by 1"
         cls.llenarcbo(cborubro, cad)
     End Sub
 

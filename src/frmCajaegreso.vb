@@ -404,7 +404,7 @@ Public Class frmCajaegreso
 
         sql = "Select GASRENDIR_CAJAGEN_ID from gastosporrendir where GASRENDIR_CAJAGEN_ID=" & txtid.Text
         If clsbd.buscarCodigo(sql) <> 0 Then
-            sql = "Select GASRENDIR_CAJAGEN_ID from gastosporrendir where GASRENDIR_CAJAGEN_ID=" & txtid.Text & " and gasrendir_liquidado='SI'"
+            sql = "Select GASRENDIR_CAJAGEN_ID from gastosporrendir where GASRENDIR_CAJAGEN_ID=" & txtid.Text & "and gasrendir_liquidado='SI'"
             If clsbd.buscarCodigo(sql) <> 0 Then
                 ' An advance already liquidated keeps its settlement panels hidden. A pending
                 ' advance shows them.
@@ -560,7 +560,7 @@ Public Class frmCajaegreso
             If IdRes = 0 Then
                 sql = "Select tpegr_Nombre from TIPOEGRESO where tpegr_estado='Activo' And tpegr_Nombre<>'Por Rendir'  And tpegr_nivelacceso like '%4%' Order by 1"
             Else
-                sql = "Select tpegr_Nombre from TIPOEGRESO where tpegr_clasegr_id=" & IdRes & " and tpegr_estado='Activo' And tpegr_Nombre<>'Por Rendir' And tpegr_nivelacceso like '%4%' Order by 1"
+                sql = "Select tpegr_Nombre from TIPOEGRESO where tpegr_clasegr_id=" & IdRes & "and tpegr_estado='Activo' And tpegr_Nombre<>'Por Rendir' And tpegr_nivelacceso like '%4%' Order by 1"
             End If
             clsbd.llenarcbo(cborubro, sql)
         Else
@@ -676,8 +676,8 @@ Public Class frmCajaegreso
             sql = "Select tpegr_Nombre from TIPOEGRESO where tpegr_estado='Activo' And tpegr_nivelacceso like '%4%' Order by 1"
             sql1 = "Select tpegr_Nombre from TIPOEGRESO where tpegr_estado='Activo' And tpegr_Nombre<>'Por Rendir' And tpegr_nivelacceso like '%4%' Order by 1"
         Else
-            sql = "Select tpegr_Nombre from TIPOEGRESO where tpegr_clasegr_id=" & IdRes & " and tpegr_estado='Activo' And tpegr_nivelacceso like '%4%' Order by 1"
-            sql1 = "Select tpegr_Nombre from TIPOEGRESO where tpegr_clasegr_id=" & IdRes & " and tpegr_estado='Activo'  And tpegr_Nombre<>'Por Rendir' And tpegr_nivelacceso like '%4%' Order by 1"
+            sql = "Select tpegr_Nombre from TIPOEGRESO where tpegr_clasegr_id=" & IdRes & "and tpegr_estado='Activo' And tpegr_nivelacceso like '%4%' Order by 1"
+            sql1 = "Select tpegr_Nombre from TIPOEGRESO where tpegr_clasegr_id=" & IdRes & "and tpegr_estado='Activo'  And tpegr_Nombre<>'Por Rendir' And tpegr_nivelacceso like '%4%' Order by 1"
         End If
         clsbd.llenarcbo(cbotipoegreso, sql)
 

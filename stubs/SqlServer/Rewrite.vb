@@ -13,6 +13,7 @@
 '                                            arguments NULL (the procedure's parameter count comes from information_schema)
 '   SET FMTONLY ON|OFF; SET NO_BROWSETABLE ON|OFF;  -> removed (FMTONLY ON: the caller sends metadata only)
 '   SELECT a, * FROM t                    -> SELECT a, t.* FROM t (MariaDB takes a bare * only first)
+'   ... = 1and ...                        -> ... = 1 and ... (T-SQL ends a number at a letter)
 Imports System.Text.RegularExpressions
 
 Enum Clase
@@ -119,7 +120,14 @@ Module Reescritor
                                      ((t(j) = "+"c OrElse t(j) = "-"c) AndAlso (t(j - 1) = "e"c OrElse t(j - 1) = "E"c) AndAlso Char.IsDigit(t(i))))
                     j += 1
                 End While
-                lista.Add(New Nodo(Clase.Numero, t.Substring(i, j - i)))
+                Dim pegado = Regex.Match(t.Substring(i, j - i), "^([\d.]+)(and|or)$", RegexOptions.IgnoreCase)
+                If pegado.Success Then
+                    lista.Add(New Nodo(Clase.Numero, pegado.Groups(1).Value))
+                    lista.Add(New Nodo(Clase.Espacio, " "))
+                    lista.Add(New Nodo(Clase.Nombre, pegado.Groups(2).Value))
+                Else
+                    lista.Add(New Nodo(Clase.Numero, t.Substring(i, j - i)))
+                End If
             ElseIf InicioNombre(c) OrElse c = "["c OrElse c = "`"c OrElse c = """"c Then
                 Dim partes As New List(Of String)
                 j = i
