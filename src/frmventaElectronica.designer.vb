@@ -804,7 +804,7 @@ Partial Class FrmventaElectronica
         Me.dgsunat.Name = "dgsunat"
         Me.dgsunat.ReadOnly = True
         Me.dgsunat.RowHeadersWidth = 51
-        Me.dgsunat.Size = New System.Drawing.Size(13, 176)
+        Me.dgsunat.Size = New System.Drawing.Size(80, 176)
         Me.dgsunat.TabIndex = 26
         '
         'btnpdf
@@ -854,7 +854,7 @@ Partial Class FrmventaElectronica
         Me.dgsunatitems.Margin = New System.Windows.Forms.Padding(4)
         Me.dgsunatitems.Name = "dgsunatitems"
         Me.dgsunatitems.RowHeadersWidth = 51
-        Me.dgsunatitems.Size = New System.Drawing.Size(36, 185)
+        Me.dgsunatitems.Size = New System.Drawing.Size(80, 185)
         Me.dgsunatitems.TabIndex = 31
         '
         'FrameSaldos

@@ -216,7 +216,7 @@ Public Class FrmventaElectronica
     Private Sub DataGridView2_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView2.SelectionChanged
         Dim xfilas As String
         xfilas = DataGridView2.Rows.Count
-        If xfilas = 0 Then
+        If xfilas = 0 OrElse DataGridView2.CurrentCell Is Nothing Then
             Exit Sub
         End If
 
@@ -642,7 +642,7 @@ Public Class FrmventaElectronica
 
 #Disable Warning BC42105 ' La función no devuelve un valor en todas las vías de acceso del código
 #Disable Warning BC42109 ' La función no devuelve un valor en todas las vías de acceso al código
-    Private Sub btnBolFactura_Click(sender As Object, e As EventArgs) Handles btnBolFactura.Click
+    Private Sub btnBolFactura_Click(sender As Object, e As EventArgs)
         'Boleta y Factura precio sin IGV 
 
         Dim TipoPago As String
@@ -874,7 +874,7 @@ Public Class FrmventaElectronica
                     'pagado en efectivo creando ya el voucher.
                     consulta = "'" & fecha & "'," & ven_id & "," & Monto & "," & epag_id & ",'" & TipoPago & "','1','" & xus_id & "'"
                     ctrl.actualizaDatos("sp_cobranza_nuevo " & consulta)
-
+                    FacturaNubefact()
                     enviadoSunat = FacturarSunat()
 
 
@@ -914,10 +914,6 @@ Public Class FrmventaElectronica
                         'traer el enlace del PDF
                         Url = My.Settings.OseBackendRuta & "getPdfURL"
                         lblPDF.Text = ctrl.urlPDF(Usuario, Contraseña, Url, tipo_comprobante, serie, numdoc)
-                        'pagado en efectivo creando ya el voucher.
-                        consulta = "'" & fecha & "'," & ven_id & "," & Monto & "," & epag_id & ",'" & TipoPago & "','1','" & xus_id & "'"
-
-                        ctrl.actualizaDatos("sp_cobranza_nuevo " & consulta)
 
                         lbmensaje.Text = "VENTA COBRADA"
                     End If

@@ -1,0 +1,112 @@
+Imports System.IO
+Imports System.Reflection
+
+' The e-invoicing screens' jobs (issue 18): selling with a boleta or factura electrónica (frmventaElectronica),
+' credit notes (FrmNotaCredito, FrmControlNC), voids (FrmFacturacionSUNAT) and their control (FrmControlfacturasvb).
+Public Class FacturacionFlujoTests
+
+    Private Const CliFactura As Integer = 18001, CliBoleta As Integer = 18002
+
+    ''' <summary>Logs in as the program starts; clients and articles PRUEBA I18, their earlier sales removed.</summary>
+    Private Shared Function Entrar() As PrineRa.MDIPrincipal
+        Preparar()
+        Dim ventas = "(Select ven_id From Ventas Where ven_cli_id In (18001,18002))"
+        For Each orden In {"Delete From Cobranza Where cob_ven_id In " & ventas, "Delete From Inventario Where inv_tipoInv_id=2 And inv_Doc_id In " & ventas,
+                         "Delete From NUBEFACT Where Estado In " & ventas, "Delete From NUBEFACT_ITEMS Where Estado In " & ventas,
+                         "Delete From TSunat Where Estado In " & ventas, "Delete From NotaCredito Where nc_ven_id In " & ventas,
+                         "Delete From Ventas Where ven_cli_id In (18001,18002)", "Delete From Clientes Where cli_id In (18001,18002)",
+                         "Delete From SaldoArticulo Where sald_art_id In (18001,18002)", "Delete From Articulos Where art_id In (18001,18002)"}
+            Ejecutar(orden)
+        Next
+        Ejecutar("Insert Into Clientes (cli_id,cli_nombre,cli_doc,cli_direccion,Cli_contacto,cli_telefono,cli_correo,cli_estado) Values " &
+                 "(18001,'PRUEBA I18 FACTURAS SAC','20180001801','Av. Prueba 18','','','','Activo'),(18002,'PRUEBA I18 JUAN BOLETA','18000180','Jr. Prueba 18','','','','Activo')")
+        Ejecutar("Insert Into Articulos (art_id,art_codigo,art_nombre,art_clas_id,art_mar_id,art_um_id,art_uni_id,art_pres_id,art_est_id,art_tipo,art_precioCompra,art_precioventa,art_precioventamayor,art_precioDistribuidor,art_stock,art_stockminimo,art_alerta) Values " &
+                 "(18001,'I18-0001','PRUEBA I18 CUADERNO',1,1,1,1,1,1,'PR',5,11.8,10,9,500,1,0),(18002,'I18-0002','PRUEBA I18 PLUMON',1,1,1,1,1,1,'PR',2,5.9,5,4,500,1,0)")
+        Ejecutar("Insert Into SaldoArticulo (sald_art_id,sald_alm_id,sald_cantidad,sald_costo) Values (18001,1,500,5),(18002,1,500,2)")
+        Dim principal As PrineRa.MDIPrincipal = Nothing
+        Dim textos = Mensajes(Sub() principal = Arrancar(Sub(login)
+                                                            LlenarLogin(login, "admin", "admin")
+                                                            login.btnAceptar.PerformClick()
+                                                        End Sub))
+        Assert.Empty(textos)
+        Return principal
+    End Function
+
+    Private Shared Sub Tecla(control As Control, tecla As Char)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New KeyPressEventArgs(tecla)})
+    End Sub
+
+    Private Shared Sub TeclaAbajo(control As Control, tecla As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New KeyEventArgs(tecla)})
+    End Sub
+
+    ''' <summary>frmventaElectronica as frmcontrolVentas opens it, with a new sale to ruc of the lines (code, quantity).</summary>
+    Private Shared Function VentaElectronica(ruc As String, ParamArray lineas As String()) As PrineRa.FrmventaElectronica
+        Dim control As PrineRa.frmcontrolVentas = PrineRa.My.MyProject.Forms.frmcontrolVentas
+        control.Show()
+        control.btnventaelectronica.PerformClick()
+        Dim frm = Application.OpenForms.OfType(Of PrineRa.FrmventaElectronica)().Single()
+        frm.btnfactura.PerformClick()
+        frm.txtruc.Text = ruc
+        Tecla(frm.txtruc, ChrW(13))
+        Tecla(frm.txtcliente, ChrW(13))
+        ' The user's own sale is picked in the list of pending sales (other sales of the user may be newer).
+        Dim ven_id = CInt(Leer("Select max(ven_id) From Ventas v Join Clientes c On c.cli_id=v.ven_cli_id Where c.cli_doc=@p0", ruc))
+        frm.DataGridView2.CurrentCell = frm.DataGridView2.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells(0).Value) = ven_id).Cells(0)
+        For i = 0 To lineas.Length - 1 Step 2
+            frm.TxtCodigo.Text = lineas(i)
+            TeclaAbajo(frm.TxtCodigo, Keys.Enter)
+            frm.txtcantidad.Text = lineas(i + 1)
+            Tecla(frm.txtcantidad, ChrW(13))
+        Next
+        Return frm
+    End Function
+
+    ''' <summary>The text of the newest PDF printed after desde (a time) that contains texto, waiting for CUPS.</summary>
+    Private Shared Function Impreso(desde As Date, texto As String) As String
+        For intento = 1 To 50
+            For Each pdf In New DirectoryInfo("/root/PDF").GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= desde).OrderByDescending(Function(f) f.LastWriteTime)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim salida = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                If salida.Contains(texto) Then Return salida
+            Next
+            Threading.Thread.Sleep(200)
+        Next
+        Return ""
+    End Function
+
+    <Fact>
+    Public Sub VentaConBoletaYFacturaElectronica()
+        Dim principal = Entrar()
+        Try
+            For Each caso In {New With {.Ruc = "18000180", .Serie = "B001", .Tipo = "03", .Titulo = "BOLETA ELECTRONICA"},
+                              New With {.Ruc = "20180001801", .Serie = "F001", .Tipo = "01", .Titulo = "FACTURA ELECTRONICA"}}
+                Dim desde = New FileInfo(LogEFacturacion).Length
+                Dim hora = Date.Now.AddSeconds(-1)
+                Dim frm = VentaElectronica(caso.Ruc, "I18-0001", "2", "I18-0002", "1")
+                Dim ven_id = CInt(frm.txtven_id.Text)
+                Assert.Equal({"FACTURA GUARDADA EN TSUNAT"}, Mensajes(Sub() frm.btnBolFactura.PerformClick()))
+                ' One sale: numbered, charged, sent to the PSE and to the OSE parser once.
+                Dim numero = CStr(Leer("Select ven_numdoc From Ventas Where ven_id=@p0 And ven_serie=@p1 And ven_est_id=14", ven_id, caso.Serie))
+                Assert.Equal(1L, CLng(Leer("Select count(*) From Cobranza Where cob_ven_id=@p0 And cob_monto=29.5", ven_id)))
+                Assert.StartsWith("20000000001|" & caso.Tipo & "|" & caso.Serie & "|" & numero & "|4.50|29.50|", CStr(Leer("Select cob_estadoFact From Cobranza Where cob_ven_id=@p0", ven_id)))
+                Dim log = LogDesde(desde)
+                Assert.Single(Text.RegularExpressions.Regex.Matches(log, "operacion\|generar_comprobante\|"))
+                Assert.Contains("serie|" & caso.Serie & "|" & vbLf & "numero|" & numero & "|", log)
+                Assert.Single(Text.RegularExpressions.Regex.Matches(log, """fileName"": ""20000000001-" & caso.Tipo & "-" & caso.Serie & "-" & Right("0000000" & numero, 8) & ".json"""))
+                Assert.Contains("""pdfURL"": ""http://127.0.0.1:8095/pdf/" & caso.Serie & "-" & numero & ".pdf""", log)
+                Assert.Equal("VENTA COBRADA", frm.lbmensaje.Text)
+                Dim ticket = Impreso(hora, "SERIE : " & caso.Serie & "-" & numero)
+                Assert.Contains(caso.Titulo, ticket)
+                Assert.Contains("PRUEBA I18 CUADERNO", ticket)
+                Assert.Contains("http://127.0.0.1:8095/pdf/" & caso.Serie & "-" & numero & ".pdf", ticket)
+                Assert.Contains("Hash : " & frm.lblhash.Text, ticket)
+                frm.Close()
+            Next
+        Finally
+            principal.Dispose()
+        End Try
+    End Sub
+
+End Class
