@@ -148,6 +148,7 @@ Public Class FrmNotaCredito
 
             ' The ID and the flag go in unquoted because they are numbers. Every text value goes
             ' through LiteralSql.
+            txtfile = RucEmp & "-07-" & TipoComp
             CadenaItems = NC_id & "," & pruebas & "," & LiteralSql(TipoComp) & "," & LiteralSql(NumeroFE) & "," & LiteralSql(FechaEmi) & "," & LiteralSql(ruccli) & "," & LiteralSql(montoletras)
             Ctrl.actualizaDatos("spGeneraNotaCredito " & CadenaItems)
 

@@ -109,4 +109,75 @@ Public Class FacturacionFlujoTests
         End Try
     End Sub
 
+    ''' <summary>A sale to ruc sold and sent through frmventaElectronica; its ven_id.</summary>
+    Private Shared Function Vender(ruc As String) As Integer
+        Dim frm = VentaElectronica(ruc, "I18-0001", "2", "I18-0002", "1")
+        Dim ven_id = CInt(frm.txtven_id.Text)
+        Mensajes(Sub() frm.btnBolFactura.PerformClick())
+        frm.Close()
+        Return ven_id
+    End Function
+
+    ''' <summary>FrmNotaCredito as frmcontrolVentas opens it for the sale ven_id, listing it.</summary>
+    Private Shared Function NotaCreditoDe(ven_id As Integer) As PrineRa.FrmNotaCredito
+        Dim control As PrineRa.frmcontrolVentas = PrineRa.My.MyProject.Forms.frmcontrolVentas
+        control.Show()
+        control.DtFEcha.Value = Date.Today
+        control.btnverventas.PerformClick()
+        control.DataGridView1.CurrentCell = control.DataGridView1.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells(0).Value) = ven_id).Cells(0)
+        control.BtnNotaCredito.PerformClick()
+        Dim nc = Application.OpenForms.OfType(Of PrineRa.FrmNotaCredito)().Single()
+        nc.btnconsultar.PerformClick()
+        Return nc
+    End Function
+
+    ''' <summary>Picks the note of the sale ven_id in the notes' list.</summary>
+    Private Shared Function ElegirNota(nc As PrineRa.FrmNotaCredito, ven_id As Integer) As DataGridViewRow
+        Dim fila = nc.GridAnulados.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells("NroVenta").Value) = ven_id)
+        nc.GridAnulados.CurrentCell = fila.Cells(0)
+        Return fila
+    End Function
+
+    <Fact>
+    Public Sub NotaDeCreditoDeFacturaYBoletaEnviadaAlOseYAlPse()
+        Dim principal = Entrar()
+        Try
+            For Each caso In {New With {.Ruc = "20180001801", .Serie = "FP01", .Opcion = "F"}, New With {.Ruc = "18000180", .Serie = "BP01", .Opcion = "B"}}
+                Dim ven_id = Vender(caso.Ruc)
+                Dim nc = NotaCreditoDe(ven_id)
+                Assert.Equal(ven_id, CInt(nc.GridDocs(0, 0).Value))
+                nc.GridDocs.CurrentCell = nc.GridDocs(0, 0)
+                If caso.Opcion = "B" Then nc.optbol.Checked = True
+                Assert.Equal({"FACTURA GUARDADA EN TSUNAT"}, Mensajes(Sub() nc.btnCrearNotaCredito.PerformClick()))
+                Assert.Equal("ANULADO X NC", Leer("Select est_nombre From Ventas Join Estado On est_id=ven_est_id Where ven_id=@p0", ven_id))
+                Dim fila = ElegirNota(nc, ven_id)
+                Dim numero = CStr(fila.Cells("NumNC").Value)
+                Assert.Equal(caso.Serie, fila.Cells("SerieNC").Value)
+
+                ' The TXT of the note to the OSE parser.
+                Dim desde = New FileInfo(LogEFacturacion).Length
+                Assert.Empty(Mensajes(Sub() nc.btnenviarsunat.PerformClick()))
+                Dim log = LogDesde(desde)
+                Assert.Contains("""fileName"": ""20100000001-07-" & caso.Serie & "-" & numero & ".json""", log)
+                Assert.Contains("ha sido aceptado", log)
+
+                ' The JSON of the note to the PSE; the note is marked sent.
+                desde = New FileInfo(LogEFacturacion).Length
+                Assert.Empty(Mensajes(Sub() nc.btnenvionubefact.PerformClick()))
+                log = LogDesde(desde)
+                Assert.Contains("""serie"": """ & caso.Serie & """", log)
+                Assert.Contains("Nota de Credito numero " & caso.Serie & "-" & CInt(numero) & ", ha sido aceptada", log)
+                Assert.Contains("aceptada", nc.lblmensaje.Text)
+                Assert.Equal("ENVIADO", Leer("Select nc_estado From NotaCredito Where nc_ven_id=@p0", ven_id))
+                ' BtnVerNC lists it as sent; sending it again is refused.
+                nc.BtnVerNC.PerformClick()
+                Assert.Equal("ENVIADO", ElegirNota(nc, ven_id).Cells("EstadoDoc").Value)
+                Assert.Equal({"La Nota de Credito ya fue enviada a SUNAT"}, Mensajes(Sub() nc.btnenvionubefact.PerformClick()))
+                nc.Close()
+            Next
+        Finally
+            principal.Dispose()
+        End Try
+    End Sub
+
 End Class
