@@ -475,6 +475,7 @@ Public Class FrmControlNC
 
     Private Sub BtnNuevo_Click(sender As Object, e As EventArgs) Handles BtnNuevo.Click
         Me.LblMensaje.Text = ""
+        FrmNotaCredito.Show()
     End Sub
 
 

@@ -111,7 +111,6 @@ Partial Class FrmFacturacionSUNAT
         Me.btndardebaja.TabIndex = 7
         Me.btndardebaja.Text = "Dar de baja"
         Me.btndardebaja.UseVisualStyleBackColor = True
-        Me.btndardebaja.Visible = False
         '
         'btnconsultar
         '

@@ -45,7 +45,7 @@ Public Class FrmFacturacionSUNAT
     End Sub
 
     Private Sub btndardebaja_Click(sender As Object, e As EventArgs) Handles btndardebaja.Click
-        If GridDocs.Rows.Count < -1 Then
+        If GridDocs.Rows.Count < 1 Then
             Exit Sub
         End If
         Dim iNumVenta As Long

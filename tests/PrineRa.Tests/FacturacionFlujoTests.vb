@@ -180,4 +180,102 @@ Public Class FacturacionFlujoTests
         End Try
     End Sub
 
+    ''' <summary>Runs accion answering each MsgBox with respuesta; returns their texts.</summary>
+    Private Shared Function Contestando(respuesta As DialogResult, accion As Action) As List(Of String)
+        Dim textos As New List(Of String)
+        ConTimer(Function()
+                     For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
+                         textos.Add(CStr(caja.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(caja)))
+                         caja.DialogResult = respuesta
+                     Next
+                     Return False
+                 End Function, accion)
+        Application.DoEvents()
+        Return textos
+    End Function
+
+    ''' <summary>Opens an option of the main window's Ventas menu.</summary>
+    Private Shared Sub Menu(principal As PrineRa.MDIPrincipal, texto As String)
+        principal.VentasToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = texto).PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub ControlDeNotasCreaEnviaYGuardaLaRespuesta()
+        Dim principal = Entrar()
+        Try
+            Menu(principal, "Control de Notas de Crédito")
+            Dim control = principal.PanelContenedor.Controls.OfType(Of PrineRa.FrmControlNC)().Single()
+            For Each ruc In {"20180001801", "18000180"}
+                Dim ven_id = Vender(ruc)
+                Dim documento = Leer("Select concat(ven_serie,'-',ven_numdoc) From Ventas Where ven_id=@p0", ven_id)
+                ' Nuevo opens the credit-note screen, where the note of the sale is made.
+                control.BtnNuevo.PerformClick()
+                Dim nc = Application.OpenForms.OfType(Of PrineRa.FrmNotaCredito)().Single()
+                nc.txtven_id.Text = CStr(ven_id)
+                nc.btnconsultar.PerformClick()
+                nc.GridDocs.CurrentCell = nc.GridDocs(0, 0)
+                Mensajes(Sub() nc.btnCrearNotaCredito.PerformClick())
+                nc.Close()
+                Dim nc_id = CInt(Leer("Select nc_id From NotaCredito Where nc_ven_id=@p0", ven_id))
+                ' Listed by its document and state, then sent.
+                control.txtNroDocumento.Text = documento
+                control.cboEstadoNC.SelectedItem = "Registrada"
+                control.btnBuscar.PerformClick()
+                Assert.Equal({nc_id}, control.dgvNotasCredito.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells("NC_Id").Value)))
+                control.dgvNotasCredito.CurrentCell = control.dgvNotasCredito.Rows(0).Cells("Cliente")
+                Dim desde = New FileInfo(LogEFacturacion).Length
+                Dim textos = Contestando(DialogResult.Yes, Sub() control.BtnEnviarNubefact.PerformClick())
+                Assert.Single(textos)
+                Assert.StartsWith("¿Desea enviar la Nota de Crédito", textos(0))
+                Assert.Contains("""operacion"": ""generar_comprobante""", LogDesde(desde))
+                Assert.Contains("ha sido aceptada", control.LblMensaje.Text)
+                Assert.Equal("ENVIADO|ACEPTADO|/pdf/", Leer("Select concat(nc_estado,'|',nc_estadoSunat,'|',substr(nc_enlacePDF,22,5)) From NotaCredito Where nc_id=@p0", nc_id))
+                ' Now it is Aceptada, not Registrada.
+                control.btnBuscar.PerformClick()
+                Assert.Equal(0, control.dgvNotasCredito.Rows.Count)
+                control.cboEstadoNC.SelectedItem = "Aceptada"
+                control.btnBuscar.PerformClick()
+                Assert.Equal("ENVIADO", control.dgvNotasCredito.Rows(0).Cells("Estado").Value)
+            Next
+        Finally
+            principal.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnulacionDeFacturaYBoletaConComunicacionDeBaja()
+        Dim principal = Entrar()
+        Try
+            Menu(principal, "Anulación de Documentos")
+            Dim baja = Application.OpenForms.OfType(Of PrineRa.FrmFacturacionSUNAT)().Single()
+            ' No document chosen: the day lists none of this type yet.
+            baja.optNC.Checked = True
+            baja.btnconsultar.PerformClick()
+            Assert.Empty(Mensajes(Sub() baja.btndardebaja.PerformClick()))
+            For Each caso In {New With {.Ruc = "20180001801", .Opcion = baja.optfact}, New With {.Ruc = "18000180", .Opcion = baja.optbol}}
+                Dim ven_id = Vender(caso.Ruc)
+                Dim documento = CStr(Leer("Select concat(ven_serie,'-',ven_numdoc) From Ventas Where ven_id=@p0", ven_id))
+                baja.Dtfecha1.Value = Date.Today
+                baja.Dtfecha2.Value = Date.Today
+                caso.Opcion.Checked = True
+                baja.btnconsultar.PerformClick()
+                baja.GridDocs.CurrentCell = baja.GridDocs.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells(0).Value) = ven_id).Cells(0)
+                Dim desde = New FileInfo(LogEFacturacion).Length
+                Assert.Equal({"Esta seguro de eliminar la venta nro: " & ven_id, "Venta Anulada Correctamente"}, Contestando(DialogResult.Yes, Sub() baja.btndardebaja.PerformClick()))
+                Dim log = LogDesde(desde)
+                Assert.Contains("""operacion"": ""generar_anulacion""", log)
+                Assert.Contains("La Comunicacion de baja del documento " & documento & ", ha sido aceptada", log)
+                Assert.Equal("Anulado|ENVIADO", Leer("Select concat(est_nombre,'|',ven_estadoSUNAT) From Ventas Join Estado On est_id=ven_est_id Where ven_id=@p0", ven_id))
+                ' The voids' list shows it sent; sending it again is refused.
+                Dim fila = baja.GridAnulados.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells("IdVenta").Value) = ven_id)
+                Assert.Equal("ENVIADO", fila.Cells("EstadoSunat").Value)
+                baja.GridAnulados.CurrentCell = fila.Cells(0)
+                Assert.Equal({"La Nota de Credito ya fue enviada a SUNAT"}, Mensajes(Sub() baja.btnenviarsunat.PerformClick()))
+            Next
+            baja.Close()
+        Finally
+            principal.Dispose()
+        End Try
+    End Sub
+
 End Class
