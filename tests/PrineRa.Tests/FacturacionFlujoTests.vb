@@ -278,4 +278,58 @@ Public Class FacturacionFlujoTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ControlDeFacturasPorEstadoAnuladasCorrelativoExportarYReenviar()
+        Dim principal = Entrar()
+        Dim carpeta = Path.Combine(Path.GetTempPath(), "prinera-i18-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("PRINERA_EXPORTS", carpeta)
+        Try
+            Dim factura = Vender("20180001801")
+            Dim boleta = Vender("18000180")
+            Dim numero = CStr(Leer("Select ven_numdoc From Ventas Where ven_id=@p0", factura))
+            ' The factura's send got no answer (left in TXT); the boleta was voided.
+            Ejecutar("Update Cobranza Set cob_estadoFact='TXT' Where cob_ven_id=@p0", factura)
+            Ejecutar("Update Ventas Set ven_est_id=5 Where ven_id=@p0", boleta)
+            Menu(principal, "Control de Facturas Electrónicas")
+            Dim control = Application.OpenForms.OfType(Of PrineRa.FrmControlfacturasvb)().Single()
+            control.btnConsultar.PerformClick()
+            Dim fila = control.DataGridView1.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells("NroVenta").Value) = factura)
+            Assert.Equal("TXT", fila.Cells("EstadoFact").Value)
+            Assert.DoesNotContain(control.DataGridView1.Rows.Cast(Of DataGridViewRow)(), Function(r) CInt(r.Cells("NroVenta").Value) = boleta)
+
+            ' Corregir Enviar sends it again to the PSE and stores the answer.
+            control.DataGridView1.CurrentCell = fila.Cells(0)
+            Dim desde = New FileInfo(LogEFacturacion).Length
+            EnDialogo(Of PrineRa.FrmEnvioDocsSunat)(Sub() control.BtnCorregir.PerformClick(),
+                                                    Sub(envio)
+                                                        Assert.Equal("F001", envio.txtserie.Text)
+                                                        Assert.Equal(numero, envio.txtNumero.Text)
+                                                        envio.btnenviar.PerformClick()
+                                                        Assert.Equal("ENVIADO", envio.lblmensaje.Text)
+                                                    End Sub)
+            Assert.Contains("serie|F001|" & vbLf & "numero|" & numero & "|", LogDesde(desde))
+            Assert.StartsWith("20000000001|01|F001|" & numero & "|", CStr(Leer("Select cob_estadoFact From Cobranza Where cob_ven_id=@p0", factura)))
+
+            ' The annulled ones registered from today up to tomorrow's start (the bounds are compared with the time), of every series.
+            control.dtfecha2.Value = Date.Today.AddDays(1)
+            control.chkSerie.Checked = True
+            control.btnAnulados.PerformClick()
+            Assert.Contains(control.DataGridView1.Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells("Serie").Value) = "B001" AndAlso r.Cells("Estado").Value = "Anulado")
+            Assert.DoesNotContain(control.DataGridView1.Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells("Serie").Value) = "F001" AndAlso CStr(r.Cells("Correlativo").Value) = numero)
+
+            ' By correlative in F001, exported to Excel.
+            control.cboserie.Text = "F001"
+            control.Button1.PerformClick()
+            Assert.Contains(control.DataGridView1.Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells("Correlativo").Value) = numero)
+            Assert.Empty(Mensajes(Sub() control.btnexportar.PerformClick()))
+            Dim csv = File.ReadAllLines(File.ReadAllLines(Path.Combine(carpeta, "excel.log")).Last())
+            Assert.Equal("NroControl,FechaPago,Coperaciones,Serie,Correlativo,Monto,TipoDocCliente,NroRuc_Dni,Estado,EstadoFact", csv(0))
+            Assert.Contains(csv, Function(l) l.Contains(",F001," & numero & ",29.5") AndAlso l.Contains(",RUC,20180001801,Cancelado Total,20000000001|01|F001|"))
+            control.Close()
+        Finally
+            Environment.SetEnvironmentVariable("PRINERA_EXPORTS", Nothing)
+            principal.Dispose()
+        End Try
+    End Sub
+
 End Class
