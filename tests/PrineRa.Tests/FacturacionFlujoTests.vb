@@ -10,11 +10,12 @@ Public Class FacturacionFlujoTests
     ''' <summary>Logs in as the program starts; clients and articles PRUEBA I18, their earlier sales removed.</summary>
     Private Shared Function Entrar() As PrineRa.MDIPrincipal
         Preparar()
-        Dim ventas = "(Select ven_id From Ventas Where ven_cli_id In (18001,18002))"
+        Dim clientes = "(Select cli_id From Clientes Where cli_id In (18001,18002) Or cli_doc='20481739021')"
+        Dim ventas = "(Select ven_id From Ventas Where ven_cli_id In " & clientes & ")"
         For Each orden In {"Delete From Cobranza Where cob_ven_id In " & ventas, "Delete From Inventario Where inv_tipoInv_id=2 And inv_Doc_id In " & ventas,
                          "Delete From NUBEFACT Where Estado In " & ventas, "Delete From NUBEFACT_ITEMS Where Estado In " & ventas,
                          "Delete From TSunat Where Estado In " & ventas, "Delete From NotaCredito Where nc_ven_id In " & ventas,
-                         "Delete From Ventas Where ven_cli_id In (18001,18002)", "Delete From Clientes Where cli_id In (18001,18002)",
+                         "Delete From Ventas Where ven_cli_id In " & clientes, "Delete From Clientes Where cli_id In (18001,18002) Or cli_doc='20481739021'",
                          "Delete From SaldoArticulo Where sald_art_id In (18001,18002)", "Delete From Articulos Where art_id In (18001,18002)"}
             Ejecutar(orden)
         Next
@@ -97,11 +98,11 @@ Public Class FacturacionFlujoTests
                 Assert.Single(Text.RegularExpressions.Regex.Matches(log, """fileName"": ""20000000001-" & caso.Tipo & "-" & caso.Serie & "-" & Right("0000000" & numero, 8) & ".json"""))
                 Assert.Contains("""pdfURL"": ""http://127.0.0.1:8095/pdf/" & caso.Serie & "-" & numero & ".pdf""", log)
                 Assert.Equal("VENTA COBRADA", frm.lbmensaje.Text)
-                Dim ticket = Impreso(hora, "SERIE : " & caso.Serie & "-" & numero)
+                Dim ticket = Impreso(hora, "Hash : " & frm.lblhash.Text)
+                Assert.Contains("SERIE : " & caso.Serie & "-" & numero, ticket)
                 Assert.Contains(caso.Titulo, ticket)
                 Assert.Contains("PRUEBA I18 CUADERNO", ticket)
                 Assert.Contains("http://127.0.0.1:8095/pdf/" & caso.Serie & "-" & numero & ".pdf", ticket)
-                Assert.Contains("Hash : " & frm.lblhash.Text, ticket)
                 frm.Close()
             Next
         Finally
@@ -328,6 +329,59 @@ Public Class FacturacionFlujoTests
             control.Close()
         Finally
             Environment.SetEnvironmentVariable("PRINERA_EXPORTS", Nothing)
+            principal.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ClienteNuevoSeRegistraConsultandoSuRuc()
+        Dim principal = Entrar()
+        Try
+            Dim control As PrineRa.frmcontrolVentas = PrineRa.My.MyProject.Forms.frmcontrolVentas
+            control.Show()
+            control.btnventaelectronica.PerformClick()
+            Dim frm = Application.OpenForms.OfType(Of PrineRa.FrmventaElectronica)().Single()
+            frm.btnfactura.PerformClick()
+            frm.txtruc.Text = "20481739021"
+            Dim dialogo As Form = Nothing
+            EnDialogo(Of PrineRa.FRMRegistroCliente)(Sub() Tecla(frm.txtruc, ChrW(13)),
+                                                    Sub(registro)
+                                                        dialogo = registro
+                                                        Assert.Equal("AGROINDUSTRIAS VALLE NORTE S.A.C.", registro.txtnombre.Text)
+                                                        Assert.Equal("CAL. LAS GARDENIAS NRO. 118 LA LIBERTAD - TRUJILLO - TRUJILLO", registro.txtdireccion.Text)
+                                                        ' A RUC of the wrong length is not found.
+                                                        registro.txtruc.Text = "2048173902"
+                                                        Assert.Equal({"No se encontro el RUC 2048173902"}, Mensajes(Sub() registro.btnConsultar.PerformClick()))
+                                                        registro.txtruc.Text = "20481739021"
+                                                        registro.btnGuardar.PerformClick()
+                                                    End Sub)
+            ' Enter again finds the new client.
+            Tecla(frm.txtruc, ChrW(13))
+            Assert.Equal("AGROINDUSTRIAS VALLE NORTE S.A.C.", frm.txtcliente.Text)
+            Assert.Equal("F001", frm.lblserie.Text)
+            ' The dialog, only hidden, goes with its owner now rather than in the finalizer.
+            dialogo.Dispose()
+            frm.Close()
+        Finally
+            principal.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BotonPdfConsultaUnRuc()
+        Dim principal = Entrar()
+        Try
+            Dim control As PrineRa.frmcontrolVentas = PrineRa.My.MyProject.Forms.frmcontrolVentas
+            control.Show()
+            control.btnventaelectronica.PerformClick()
+            Dim frm = Application.OpenForms.OfType(Of PrineRa.FrmventaElectronica)().Single()
+            Dim desde = New FileInfo(LogEFacturacion).Length
+            frm.btnpdf.PerformClick()
+            Assert.Contains("""ruc"":""10000001""", LogDesde(desde).Replace(" ", ""))
+            Assert.Equal("MENDOZA RAMOS CARLOS ALBERTO", frm.DataGridView3.Rows(0).Cells("razon").Value)
+            Assert.Equal("330", frm.DataGridView3.Rows(0).Cells("numero").Value)
+            frm.Close()
+        Finally
             principal.Dispose()
         End Try
     End Sub
