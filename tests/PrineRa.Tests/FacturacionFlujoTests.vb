@@ -206,6 +206,10 @@ Public Class FacturacionFlujoTests
         Try
             Menu(principal, "Control de Notas de Crédito")
             Dim control = principal.PanelContenedor.Controls.OfType(Of PrineRa.FrmControlNC)().Single()
+            ' No note chosen: the filter lists none.
+            control.txtNroDocumento.Text = "X000-NINGUNO"
+            control.btnBuscar.PerformClick()
+            Assert.Equal({"Debe seleccionar una Nota de Crédito."}, Mensajes(Sub() control.BtnEnviarNubefact.PerformClick()))
             For Each ruc In {"20180001801", "18000180"}
                 Dim ven_id = Vender(ruc)
                 Dim documento = Leer("Select concat(ven_serie,'-',ven_numdoc) From Ventas Where ven_id=@p0", ven_id)
