@@ -5,8 +5,6 @@ Imports System.Reflection
 ' credit notes (FrmNotaCredito, FrmControlNC), voids (FrmFacturacionSUNAT) and their control (FrmControlfacturasvb).
 Public Class FacturacionFlujoTests
 
-    Private Const CliFactura As Integer = 18001, CliBoleta As Integer = 18002
-
     ''' <summary>Logs in as the program starts; clients and articles PRUEBA I18, their earlier sales removed.</summary>
     Private Shared Function Entrar() As PrineRa.MDIPrincipal
         Preparar()
