@@ -2180,3 +2180,71 @@ CREATE PROCEDURE spKardexAuditoria(p_Art_id INT, p_alm_id INT)
   WHERE i.inv_art_id = p_Art_id AND i.inv_alm_id = p_alm_id
   ORDER BY i.inv_fecha, i.inv_id//
 DELIMITER ;
+
+-- ==== Issue 17: sales, quick-sale tickets, payments and the day's settlement ====
+-- Frmparametros: the series and printer of each document of a local, listed as 'SERIE|PRINTER'.
+CREATE TABLE IF NOT EXISTS ImpresoraSerie (
+  imps_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  imps_local VARCHAR(50) NOT NULL,
+  imps_documento VARCHAR(50) NOT NULL,
+  imps_serie VARCHAR(10) NOT NULL,
+  imps_impresora VARCHAR(100) NOT NULL
+);
+
+DELIMITER //
+
+DROP PROCEDURE IF EXISTS spImpresoraSerie//
+CREATE PROCEDURE spImpresoraSerie(p_local VARCHAR(50), p_documento VARCHAR(50))
+  SELECT CONCAT(imps_serie, '|', imps_impresora) AS impresora
+  FROM ImpresoraSerie WHERE imps_local = p_local AND imps_documento = p_documento
+  ORDER BY imps_id//
+
+-- FRMRegistroVentas: the sale header with the id the screen gives. Arguments by position: id, date (the
+-- screen's culture text dd/MM/yyyy, or ISO), O/C, quotation, document, series, number, client, amount, user,
+-- store, payment term, payment state, state, IGV included 1/0, guide, due date yyyyMMdd ('19000101' = none),
+-- comment, credit flag ('false', 'true' = detracción, 'Retencion').
+DROP PROCEDURE IF EXISTS sp_venta_insert//
+CREATE PROCEDURE sp_venta_insert(p_id INT, p_fecha VARCHAR(30), p_oc VARCHAR(50), p_coti_id INT, p_doc_id INT,
+  p_serie VARCHAR(10), p_numdoc VARCHAR(20), p_cli_id INT, p_monto DECIMAL(18,2), p_us_id INT, p_loc_id INT,
+  p_cpag_id INT, p_epag_id INT, p_est_id INT, p_incigv INT, p_guia VARCHAR(30), p_fechavcto VARCHAR(10),
+  p_comentario VARCHAR(500), p_credito VARCHAR(20))
+  INSERT INTO Ventas (ven_id, ven_fecha, ven_oc, ven_coti_id, ven_doc_id, ven_serie, ven_numdoc, ven_cli_id, Ven_monto,
+         ven_us_id, ven_loc_id, ven_cpago_id, ven_epag_id, ven_est_id, ven_incigv, ven_NroGuia, ven_FechaVcto,
+         ven_observa, ven_credito)
+  VALUES (p_id, IFNULL(STR_TO_DATE(p_fecha, IF(p_fecha LIKE '__/__/____%', '%d/%m/%Y', '%Y-%m-%d')), NOW()), p_oc,
+          p_coti_id, p_doc_id, p_serie, p_numdoc, p_cli_id, p_monto, p_us_id, p_loc_id, p_cpag_id, p_epag_id, p_est_id,
+          p_incigv, p_guia, IF(p_fechavcto = '19000101', NULL, STR_TO_DATE(p_fechavcto, '%Y%m%d')), p_comentario,
+          p_credito)//
+
+DROP PROCEDURE IF EXISTS sp_venta_update//
+CREATE PROCEDURE sp_venta_update(p_id INT, p_fecha VARCHAR(30), p_oc VARCHAR(50), p_coti_id INT, p_doc_id INT,
+  p_serie VARCHAR(10), p_numdoc VARCHAR(20), p_cli_id INT, p_monto DECIMAL(18,2), p_us_id INT, p_loc_id INT,
+  p_cpag_id INT, p_epag_id INT, p_est_id INT, p_incigv INT, p_guia VARCHAR(30), p_fechavcto VARCHAR(10),
+  p_comentario VARCHAR(500), p_credito VARCHAR(20))
+  UPDATE Ventas SET ven_fecha = IFNULL(STR_TO_DATE(p_fecha, IF(p_fecha LIKE '__/__/____%', '%d/%m/%Y', '%Y-%m-%d')), ven_fecha),
+         ven_oc = p_oc, ven_coti_id = p_coti_id, ven_doc_id = p_doc_id, ven_serie = p_serie, ven_numdoc = p_numdoc,
+         ven_cli_id = p_cli_id, Ven_monto = p_monto, ven_us_id = p_us_id, ven_loc_id = p_loc_id,
+         ven_cpago_id = p_cpag_id, ven_epag_id = p_epag_id, ven_est_id = p_est_id, ven_incigv = p_incigv,
+         ven_NroGuia = p_guia, ven_FechaVcto = IF(p_fechavcto = '19000101', NULL, STR_TO_DATE(p_fechavcto, '%Y%m%d')),
+         ven_observa = p_comentario, ven_credito = p_credito
+  WHERE ven_id = p_id//
+
+-- FRMRegistroVentas: the sale's amount from its lines, written and returned.
+DROP PROCEDURE IF EXISTS spVenta_updatemonto//
+CREATE PROCEDURE spVenta_updatemonto(p_ven_id INT)
+BEGIN
+  UPDATE Ventas SET Ven_monto = (SELECT IFNULL(SUM(inv_precio * inv_cantidad), 0) FROM Inventario
+                                 WHERE inv_tipoInv_id = 2 AND inv_Doc_id = p_ven_id)
+  WHERE ven_id = p_ven_id;
+  SELECT Ven_monto FROM Ventas WHERE ven_id = p_ven_id;
+END//
+
+-- REPRegVentas: the sale's lines for INFRegVentas.rdlc; p_igv 1 = prices with IGV, 0 = without.
+DROP PROCEDURE IF EXISTS sp_inventario_verdatos//
+CREATE PROCEDURE sp_inventario_verdatos(p_ven_id INT, p_igv INT)
+  SELECT Cantidad, Presentacion, Articulo, ROUND(IF(p_igv = 1, Precio, PreciosinIgv), 2) AS Precio,
+         ROUND(IF(p_igv = 1, Importe, subtotal), 2) AS Importe
+  FROM V_Inventario WHERE Doc_id = p_ven_id AND TipoInventario = 'Ventas'
+  ORDER BY inv_id//
+
+DELIMITER ;

@@ -129,3 +129,11 @@ INSERT INTO MotivoTraslado (mot_id, mot_nombre) VALUES
 INSERT INTO TipodocIdent (tipodoc_id, tipoDoc_ncorto, tipodoc_nombre) VALUES
   (1, 'DNI', 'DOCUMENTO NACIONAL DE IDENTIDAD'), (4, 'CE', 'CARNET DE EXTRANJERIA'),
   (6, 'RUC', 'REGISTRO UNICO DE CONTRIBUYENTES'), (7, 'PAS', 'PASAPORTE');
+
+-- ==== Issue 17: sales, quick-sale tickets, payments and the day's settlement ====
+-- Frmparametros' series and printers (the proforma series must be 999; the order ticket goes to the default printer).
+INSERT INTO ImpresoraSerie (imps_local, imps_documento, imps_serie, imps_impresora) VALUES
+  ('AlmacenCentral', 'Factura de Venta', 'F001', 'IMP-FACTURAS'),
+  ('AlmacenCentral', 'Boleta de Venta', 'B001', 'IMP-FACTURAS'),
+  ('AlmacenCentral', 'Guia de Remision', 'T001', 'IMP-FACTURAS'),
+  ('AlmacenCentral', 'Proforma', '999', 'PDF');

@@ -267,7 +267,7 @@ Public Class FRMGeneracionTiket
 
         cantid = DataGridView2.Rows.Count
 
-        If cantid = 0 Then Exit Sub
+        If cantid = 0 Or DataGridView2.CurrentCell Is Nothing Then Exit Sub
 
         Try
 
@@ -908,6 +908,10 @@ Public Class FRMGeneracionTiket
 
         fecha = Format(Now, "yyyyMMdd HH:mm:ss")
 
+        While serieprof = ""
+            Frmparametros.ShowDialog()
+        End While
+
         ' The proforma series must be exactly "999", or nothing is charged.
         If serieprof <> "999" Then
             MsgBox("La serie de Proforma no es valida")
@@ -948,10 +952,6 @@ Public Class FRMGeneracionTiket
 
         ven_id = Val(txtven_id.Text)
         TipoDoc = "VENTA LIBRE"
-
-        While serieprof = ""
-            Frmparametros.ShowDialog()
-        End While
 
         Dim strNumDocActual As String = "Select max(cast(ven_numdoc as int)) from Ventas where ven_serie='" & Replace(serieprof, "'", "''") & "'"
         numdoc = Val(clasegen.buscarCodigo(strNumDocActual)) + 1 'Generamos el número de documento igual que en la opción "Generación de Ventas"
