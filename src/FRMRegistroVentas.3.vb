@@ -421,7 +421,7 @@ Partial Public Class FRMRegistroVentas
             cadsql = nuevoid & ",'" & FESerie & "'," & nuevoNum
             ctrl.actualizaDatos("sp_NuevaFE_Update " & cadsql)
             xnew = False
-            FacturarSunat("False", "False")
+            FacturarSunat(xOBS, xDET)
             cboestnombre.Text = "Facturado"
             cbodocnombre.Text = "FacturaElectronica"
 
@@ -435,7 +435,7 @@ Partial Public Class FRMRegistroVentas
             cadsql = nuevoid & ",'" & BESerie & "'," & nuevoNum
             ctrl.actualizaDatos("sp_NuevaFE_Update " & cadsql)
             xnew = False
-            FacturarSunat("False", "False")
+            FacturarSunat(xOBS, xDET)
             cboestnombre.Text = "Facturado"
             cbodocnombre.Text = "BoletaElectronica"
 

@@ -276,4 +276,44 @@ Partial Public Class FRMRegistroVentas
 
     End Sub
 
+    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
+
+    End Sub
+
+    Private Sub txtart_id_TextChanged(sender As Object, e As EventArgs) Handles txtart_id.TextChanged
+
+    End Sub
+
+    Private Sub txtartnombre_TextChanged(sender As Object, e As EventArgs) Handles txtartnombre.TextChanged
+
+    End Sub
+
+    ''' <summary>Facturar with the retención flag: txtcomentario's credit text goes in the observations.</summary>
+    Private Sub btnFacturarOBS_Click(sender As Object, e As EventArgs) Handles btnFacturarOBS.Click
+        xOBS = "True"
+        btnfacturar_Click(sender, e)
+        xOBS = "False"
+    End Sub
+
+    ''' <summary>Facturar with the detracción flag.</summary>
+    Private Sub btnfacturaDet_Click(sender As Object, e As EventArgs) Handles btnfacturaDet.Click
+        xDET = "True"
+        btnfacturar_Click(sender, e)
+        xDET = "False"
+    End Sub
+
+    ''' <summary>The dispatch guide of this sale, opened as frmcontrolVentas opens it.</summary>
+    Private Sub btngenerarguia_Click(sender As Object, e As EventArgs) Handles btngenerarguia.Click
+        FRMGuiaDeRemision.txtguia_ven_id.Text = Val(txtven_id.Text)
+        FRMGuiaDeRemision.ShowDialog()
+        FRMGuiaDeRemision.Dispose()
+    End Sub
+
+    ''' <summary>Opens the invoice's PDF link, asked of the OSE back end as FrmventaElectronica asks it.</summary>
+    Private Sub btn_Click(sender As Object, e As EventArgs) Handles btn.Click
+        Dim tipo_comprobante As String = If(UCase(Strings.Left(txtserie.Text, 1)) = "F", "01", "03")
+        lblmensaje.Text = ctrl.urlPDF("<USUARIO_OSE>", "<CLAVE_OSE>", My.Settings.OseBackendRuta & "getPdfURL", tipo_comprobante, txtserie.Text, Val(txtnumdoc.Text))
+        Process.Start(lblmensaje.Text)
+    End Sub
+
 End Class

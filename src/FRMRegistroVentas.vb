@@ -86,4 +86,7 @@ Partial Public Class FRMRegistroVentas
     ''' Like ruta, this is an untyped Object. Members called on it are resolved only at run time.
     ''' </summary>
     Dim token = My.Settings.PseToken
+
+    ''' <summary>The retención and detracción flags btnfacturar passes to FacturarSunat ("True"/"False").</summary>
+    Dim xOBS As String = "False", xDET As String = "False"
 End Class

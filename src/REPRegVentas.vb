@@ -34,6 +34,8 @@ Public Class REPRegVentas
         parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Guia", FRMRegistroVentas.txtGuia.Text))
         parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Oc", FRMRegistroVentas.txtoc.Text))
 
+        sp_inventario_verdatosBindingSource.DataSource = (New claseBD).LlenarDT("sp_inventario_verdatos " & Val(ven_id) & "," & igv)
+
         ' Parameters have to be set before RefreshReport renders the report.
         Me.ReportViewer1.LocalReport.SetParameters(parameters)
         ReportViewer1.RefreshReport()

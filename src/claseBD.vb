@@ -54,7 +54,7 @@ Public Class claseBD
             codigo = "0000001"
         Else
             codigo = CInt(codigo) + 1
-            codigo = codigo.ToString("0000000")
+            codigo = CInt(codigo).ToString("0000000")
         End If
         Return codigo
     End Function

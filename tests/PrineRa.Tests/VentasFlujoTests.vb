@@ -103,4 +103,70 @@ Public Class VentasFlujoTests
         Assert.Contains("85.00", ticket)
     End Sub
 
+    Private Shared Sub Clientes()
+        Ejecutar("Delete From Clientes Where cli_id In (17001,17002)")
+        Ejecutar("Insert Into Clientes (cli_id,cli_nombre,cli_doc,cli_direccion) Values (17001,'PRUEBA I17 COMERCIAL SAC','20617000001','Av. Prueba 170'),(17002,'PRUEBA I17 ANA TORRES','41700017','Jr. Prueba 17')")
+    End Sub
+
+    ''' <summary>Runs accion answering Yes to each MsgBox; returns their texts.</summary>
+    Private Shared Function ConSi(accion As Action) As List(Of String)
+        Dim textos As New List(Of String)
+        ConTimer(Function()
+                     For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
+                         textos.Add(CStr(caja.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(caja)))
+                         caja.DialogResult = DialogResult.Yes
+                     Next
+                     Return False
+                 End Function, accion)
+        Return textos
+    End Function
+
+    ''' <summary>From the program's start, CONTROL DE VENTAS' "Ventas" door opens FRMRegistroVentas; accion runs in it.</summary>
+    Private Shared Function EnRegistroVentas(accion As Action(Of PrineRa.FRMRegistroVentas)) As List(Of String)
+        Dim principal = Entrar()
+        Try
+            principal.FtnControlVentas.PerformClick()
+            Dim control = Application.OpenForms.OfType(Of PrineRa.frmcontrolVentas)().Single()
+            Return ConSi(Sub() EnDialogo(Of PrineRa.FRMRegistroVentas)(Sub() control.btnventas.PerformClick(), accion))
+        Finally
+            Application.OpenForms.OfType(Of PrineRa.frmcontrolVentas)().ToList().ForEach(Sub(f) f.Dispose())
+            principal.Dispose()
+        End Try
+    End Function
+
+    ''' <summary>A new sale of cliente by documento and condicion, with two lines (2 x 12.50 + 3 x 20.00 = 85.00), saved; returns its id.</summary>
+    Private Shared Function NuevaVentaRegistro(rv As PrineRa.FRMRegistroVentas, cliente As String, documento As String, condicion As String) As Integer
+        rv.btnnuevo.PerformClick()
+        rv.cboclinombre.SelectedItem = cliente
+        rv.cbodocnombre.SelectedItem = documento
+        rv.cbocpagnombre.SelectedItem = condicion
+        rv.btnguardar.PerformClick()
+        For Each linea In {({"17001", "PRUEBA I17 TINTA NEGRA", "12.5", "2"}), ({"17002", "PRUEBA I17 PAPEL BOND", "20", "3"})}
+            rv.txtart_id.Text = linea(0) : rv.txtartnombre.Text = linea(1) : rv.txtartprecioventa.Text = linea(2)
+            rv.txtvencant.Text = linea(3)
+            rv.btnagregar.PerformClick()
+        Next
+        Return CInt(rv.txtven_id.Text)
+    End Function
+
+    <Fact>
+    Public Sub RegistroVentasGuardaConLineasYFactura()
+        Articulos() : Clientes()
+        Dim ven_id As Integer
+        Dim desde = New FileInfo(LogEFacturacion).Length
+        Dim textos = EnRegistroVentas(Sub(rv)
+                                          ven_id = NuevaVentaRegistro(rv, "PRUEBA I17 COMERCIAL SAC", "FacturaElectronica", "Contado")
+                                          Assert.Equal("85.00", rv.txtvenmonto.Text)
+                                          Assert.Equal(2, rv.DataGridView1.Rows.Count)
+                                          rv.btnfacturar.PerformClick()
+                                          Assert.Equal("OK", rv.lblmensaje.Text)
+                                      End Sub)
+        Assert.Equal({"FACTURA GUARDADA EN TSUNAT"}, textos)
+        Assert.Equal(85D, CDec(Leer("Select Ven_monto From Ventas Where ven_id=@p0", ven_id)))
+        Assert.Equal("F001", Leer("Select ven_serie From Ventas Where ven_id=@p0", ven_id))
+        Assert.Equal(17001, CInt(Leer("Select ven_cli_id From Ventas Where ven_id=@p0", ven_id)))
+        Dim numero = Strings.Right("00000000" & CStr(Leer("Select ven_numdoc From Ventas Where ven_id=@p0", ven_id)), 8)
+        Assert.Contains("El comprobante 20000000001-01-F001-" & numero & " ha sido aceptado (4 lineas)", LogDesde(desde))
+    End Sub
+
 End Class
