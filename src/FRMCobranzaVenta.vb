@@ -108,7 +108,7 @@ Public Class FRMCobranzaVenta
         ' The leading "0" lets an empty box parse as 0, and "25" becomes "025", which is 25. An
         ' amount above the sale total clears the box.
         valor = Double.Parse("0" & txtmonto.Text)
-        montom = Double.Parse(txtvenmonto.Text)
+        montom = Double.Parse("0" & txtvenmonto.Text)
         If valor > montom Then
             txtmonto.Clear()
         End If

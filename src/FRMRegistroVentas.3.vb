@@ -212,9 +212,11 @@ Partial Public Class FRMRegistroVentas
         txtven_coti_id.Clear()
         txtclidoc.Clear()
         cboclinombre.Text = ""
+        cboclinombre.SelectedIndex = -1
         txtclidireccion.Clear()
         txtoc.Clear()
         cbocpagnombre.Text = ""
+        cbocpagnombre.SelectedIndex = -1
     End Sub
 
 

@@ -35,9 +35,12 @@ Public Class VentasFlujoTests
         If tecla = Keys.Enter Then GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New KeyPressEventArgs(ChrW(13))})
     End Sub
 
-    ''' <summary>Frmparametros as its user fills it: the four documents checked, their first series, Guardar.</summary>
+    ''' <summary>Frmparametros as its user fills it: the four documents checked, the first series of each picked, Guardar.</summary>
     Private Shared Sub Parametros(p As PrineRa.Frmparametros)
         p.chkfactura.Checked = True : p.chkboleta.Checked = True : p.chkguia.Checked = True : p.chkproforma.Checked = True
+        For Each combo In {p.cboimpFact, p.cboimpBoleta, p.cboimpguia, p.cboimpprof}
+            combo.SelectedIndex = -1 : combo.SelectedIndex = 0
+        Next
         p.cmdguardar.PerformClick()
     End Sub
 
@@ -89,7 +92,7 @@ Public Class VentasFlujoTests
                     EnDialogo(Of PrineRa.Frmparametros)(Sub() pos.btnPedidos.PerformClick(), AddressOf Parametros)
                     Assert.Equal("VENTA COBRADA", pos.lbmensaje.Text)
                 End Sub))
-            Assert.True(textos.Count = 0, String.Join(" // ", textos))
+            Assert.Empty(textos.Except({"Archivo creado correctamente"}))
         Finally
             principal.Dispose()
         End Try
@@ -104,6 +107,7 @@ Public Class VentasFlujoTests
     End Sub
 
     Private Shared Sub Clientes()
+        Ejecutar("Delete From Ventas Where ven_cli_id In (17001,17002)")
         Ejecutar("Delete From Clientes Where cli_id In (17001,17002)")
         Ejecutar("Insert Into Clientes (cli_id,cli_nombre,cli_doc,cli_direccion) Values (17001,'PRUEBA I17 COMERCIAL SAC','20617000001','Av. Prueba 170'),(17002,'PRUEBA I17 ANA TORRES','41700017','Jr. Prueba 17')")
     End Sub
@@ -121,17 +125,22 @@ Public Class VentasFlujoTests
         Return textos
     End Function
 
-    ''' <summary>From the program's start, CONTROL DE VENTAS' "Ventas" door opens FRMRegistroVentas; accion runs in it.</summary>
-    Private Shared Function EnRegistroVentas(accion As Action(Of PrineRa.FRMRegistroVentas)) As List(Of String)
+    ''' <summary>From the program's start, opens CONTROL DE VENTAS and runs accion there, answering Yes to each MsgBox; returns their texts.</summary>
+    Private Shared Function EnControl(accion As Action(Of PrineRa.frmcontrolVentas)) As List(Of String)
         Dim principal = Entrar()
         Try
             principal.FtnControlVentas.PerformClick()
             Dim control = Application.OpenForms.OfType(Of PrineRa.frmcontrolVentas)().Single()
-            Return ConSi(Sub() EnDialogo(Of PrineRa.FRMRegistroVentas)(Sub() control.btnventas.PerformClick(), accion))
+            Return ConSi(Sub() accion(control))
         Finally
             Application.OpenForms.OfType(Of PrineRa.frmcontrolVentas)().ToList().ForEach(Sub(f) f.Dispose())
             principal.Dispose()
         End Try
+    End Function
+
+    ''' <summary>CONTROL DE VENTAS' "Ventas" door opens FRMRegistroVentas; accion runs in it.</summary>
+    Private Shared Function EnRegistroVentas(accion As Action(Of PrineRa.FRMRegistroVentas)) As List(Of String)
+        Return EnControl(Sub(control) EnDialogo(Of PrineRa.FRMRegistroVentas)(Sub() control.btnventas.PerformClick(), accion))
     End Function
 
     ''' <summary>A new sale of cliente by documento and condicion, with two lines (2 x 12.50 + 3 x 20.00 = 85.00), saved; returns its id.</summary>
@@ -167,6 +176,130 @@ Public Class VentasFlujoTests
         Assert.Equal(17001, CInt(Leer("Select ven_cli_id From Ventas Where ven_id=@p0", ven_id)))
         Dim numero = Strings.Right("00000000" & CStr(Leer("Select ven_numdoc From Ventas Where ven_id=@p0", ven_id)), 8)
         Assert.Contains("El comprobante 20000000001-01-F001-" & numero & " ha sido aceptado (4 lineas)", LogDesde(desde))
+    End Sub
+
+    ''' <summary>The sale's number as the e-invoice names it, padded to 8 digits.</summary>
+    Private Shared Function Numero(ven_id As Integer) As String
+        Return Strings.Right("00000000" & CStr(Leer("Select ven_numdoc From Ventas Where ven_id=@p0", ven_id)), 8)
+    End Function
+
+    <Fact>
+    Public Sub RegistroVentasFacturaConRetencionConDetraccionYBoleta()
+        Articulos() : Clientes()
+        Dim retencion, detraccion, boleta As Integer
+        Dim desde = New FileInfo(LogEFacturacion).Length
+        Dim textos = EnRegistroVentas(Sub(rv)
+                             retencion = NuevaVentaRegistro(rv, "PRUEBA I17 COMERCIAL SAC", "FacturaElectronica", "Credito 30 dias")
+                             rv.optcreditoCR.Checked = True
+                             Assert.Contains("RETENCION ..(3%) S/.: 2.55", rv.txtcomentario.Text)
+                             rv.btnFacturarOBS.PerformClick()
+                             Assert.Equal("OK", rv.lblmensaje.Text)
+                             detraccion = NuevaVentaRegistro(rv, "PRUEBA I17 COMERCIAL SAC", "FacturaElectronica", "Credito 30 dias")
+                             rv.optCreditoCD.Checked = True
+                             rv.btnfacturaDet.PerformClick()
+                             Assert.Equal("OK", rv.lblmensaje.Text)
+                             boleta = NuevaVentaRegistro(rv, "PRUEBA I17 ANA TORRES", "BoletaElectronica", "Contado")
+                             rv.btnfacturar.PerformClick()
+                             Assert.Equal("OK", rv.lblmensaje.Text)
+                         End Sub)
+        Assert.Equal({"FACTURA GUARDADA EN TSUNAT", "FACTURA GUARDADA EN TSUNAT", "FACTURA GUARDADA EN TSUNAT"}, textos)
+        Dim log = LogDesde(desde)
+        Assert.Contains("20000000001-01-F001-" & Numero(retencion) & " ha sido aceptado (5 lineas)", log)
+        Assert.Contains("20000000001-01-F001-" & Numero(detraccion) & " ha sido aceptado (5 lineas)", log)
+        Assert.Contains("20000000001-03-B001-" & Numero(boleta) & " ha sido aceptado (4 lineas)", log)
+        Assert.Equal(1, CInt(Leer("Select count(*) From TSunat Where Estado=@p0 And C0='2000'", retencion)))
+        Assert.Equal(1, CInt(Leer("Select count(*) From TSunat Where Estado=@p0 And C0='2006'", detraccion)))
+        Assert.Equal(30, CInt(Leer("Select DateDiff(ven_FechaVcto, ven_fecha) From Ventas Where ven_id=@p0", retencion)))
+    End Sub
+
+    <Fact>
+    Public Sub RegistroVentasRevisaDocumentoYCantidad()
+        Articulos() : Clientes()
+        Dim textos = EnRegistroVentas(Sub(rv)
+                                          rv.btnnuevo.PerformClick()
+                                          rv.cboclinombre.SelectedItem = "PRUEBA I17 ANA TORRES"
+                                          rv.cbodocnombre.SelectedItem = "FacturaElectronica"
+                                          rv.cbocpagnombre.SelectedItem = "Contado"
+                                          rv.btnguardar.PerformClick()
+                                          Assert.True(rv.btnguardar.Enabled)
+                                          rv.cboclinombre.SelectedItem = "PRUEBA I17 COMERCIAL SAC"
+                                          rv.btnguardar.PerformClick()
+                                          rv.txtart_id.Text = "17001" : rv.txtartprecioventa.Text = "12.5"
+                                          rv.txtvencant.Text = "0"
+                                          Assert.False(rv.btnagregar.Enabled)
+                                      End Sub)
+        Assert.Equal({"El numero de documento no es correcto"}, textos)
+        Assert.Equal(0, CInt(Leer("Select count(*) From Ventas Where ven_cli_id=17002")))
+        Assert.Equal(0, CInt(Leer("Select count(*) From Inventario Where inv_art_id=17001")))
+    End Sub
+
+    <Fact>
+    Public Sub CobranzaDaSerieYNumeroYCobra()
+        Articulos() : Clientes()
+        Dim ven_id As Integer
+        Dim textos = EnControl(Sub(control)
+                                   EnDialogo(Of PrineRa.FRMRegistroVentas)(Sub() control.btnventas.PerformClick(),
+                                       Sub(rv) ven_id = NuevaVentaRegistro(rv, "PRUEBA I17 COMERCIAL SAC", "Factura", "Contado"))
+                                   EnDialogo(Of PrineRa.FRMCobranzaVenta)(Sub() control.btncobrar.PerformClick(),
+                                       Sub(cob)
+                                           cob.txtven_id.Text = CStr(ven_id)
+                                           Tecla(cob.txtven_id, Keys.Enter)
+                                           Assert.Equal(85D, CDec(cob.txtvenmonto.Text))
+                                           EnDialogo(Of PrineRa.Frmparametros)(Sub() cob.btnconfirmar.PerformClick(), AddressOf Parametros)
+                                           Assert.Equal("F001", cob.txtserie.Text)
+                                           cob.cbofpagonombre.SelectedItem = "EFECTIVO"
+                                           cob.btncobro.PerformClick()
+                                           Assert.Equal("Cancelado Total", cob.txtestadopago.Text)
+                                       End Sub)
+                               End Sub)
+        Assert.Equal({"Esta seguro de generar la cobranza del documento?"}, textos.Except({"Archivo creado correctamente"}))
+        Assert.Equal("F001", Leer("Select ven_serie From Ventas Where ven_id=@p0", ven_id))
+        Assert.Equal(6, CInt(Leer("Select ven_est_id From Ventas Where ven_id=@p0", ven_id)))
+        Assert.Equal(85D, CDec(Leer("Select cob_monto From Cobranza Where cob_ven_id=@p0", ven_id)))
+        Assert.Equal(1, CInt(Leer("Select cob_fpago_id From Cobranza Where cob_ven_id=@p0", ven_id)))
+    End Sub
+
+    <Fact>
+    Public Sub RegistroVentasImprimeSusLineas()
+        Articulos() : Clientes()
+        Dim hoja As String = ""
+        EnRegistroVentas(Sub(rv)
+                             NuevaVentaRegistro(rv, "PRUEBA I17 COMERCIAL SAC", "Factura", "Contado")
+                             rv.btnimprimir.PerformClick()
+                             Dim rep = Application.OpenForms.OfType(Of PrineRa.REPRegVentas)().Single()
+                             hoja = rep.ReportViewer1.Controls.OfType(Of TextBox)().Single().Text
+                             rep.Dispose()
+                         End Sub)
+        Assert.Contains("PRUEBA I17 COMERCIAL SAC", hoja)
+        Assert.Contains("PRUEBA I17 TINTA NEGRA", hoja)
+        Assert.Contains("PRUEBA I17 PAPEL BOND", hoja)
+        Assert.Contains("85.00", hoja)
+    End Sub
+
+    <Fact>
+    Public Sub RegistroVentasPdfGuiaYCamposDeArticulo()
+        Articulos() : Clientes()
+        Dim ven_id As Integer
+        Dim desde = New FileInfo(LogEFacturacion).Length
+        Dim textos = EnRegistroVentas(Sub(rv)
+                                          ven_id = NuevaVentaRegistro(rv, "PRUEBA I17 COMERCIAL SAC", "FacturaElectronica", "Contado")
+                                          ' The lines' cell clicks and the article boxes' changes leave the sale as it is.
+                                          GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(rv.DataGridView1, {New DataGridViewCellEventArgs(1, 0)})
+                                          rv.txtart_id.Text = "17002" : rv.txtartnombre.Text = "PRUEBA I17 PAPEL BOND"
+                                          Assert.Equal(2, rv.DataGridView1.Rows.Count)
+                                          rv.btnfacturar.PerformClick()
+                                          Try
+                                              rv.btn.PerformClick()
+                                          Catch ex As ComponentModel.Win32Exception
+                                              ' No URL opener on this machine; the link is already on the screen.
+                                          End Try
+                                          Assert.StartsWith("http", rv.lblmensaje.Text)
+                                          EnDialogo(Of PrineRa.FRMGuiaDeRemision)(Sub() rv.btngenerarguia.PerformClick(),
+                                                                                  Sub(guia) Assert.Equal(CStr(ven_id), guia.txtguia_ven_id.Text))
+                                      End Sub)
+        Assert.Contains("getPdfURL", LogDesde(desde))
+        Assert.Contains("F001", LogDesde(desde))
+        Assert.Equal(85D, CDec(Leer("Select Ven_monto From Ventas Where ven_id=@p0", ven_id)))
     End Sub
 
 End Class
