@@ -373,6 +373,7 @@ Partial Public Class FrmRegistroVentaNew
                         MessageBoxIcon.Information)
             EstadoActual = EstadoFormulario.Consulta
             ActualizarEstadoFormulario()
+            CargarVenta(Ven_id)
 
         Catch ex As Exception
 

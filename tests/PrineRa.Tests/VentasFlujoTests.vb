@@ -12,6 +12,8 @@ Public Class VentasFlujoTests
     Private Shared Sub Articulos()
         For Each orden In {"Delete From Cobranza Where cob_ven_id In (Select inv_Doc_id From Inventario Where inv_tipoInv_id=2 And inv_art_id In (17001,17002))",
                          "Delete From Ventas Where ven_id In (Select inv_Doc_id From Inventario Where inv_tipoInv_id=2 And inv_art_id In (17001,17002))",
+                         "Delete From Ventas Where ven_id In (Select dtven_ven_id From DTVentas Where dtven_art_id In (17001,17002))",
+                         "Delete From DTVentas Where dtven_art_id In (17001,17002)",
                          "Delete From Inventario Where inv_art_id In (17001,17002)",
                          "Delete From SaldoArticulo Where sald_art_id In (17001,17002)",
                          "Delete From Articulos Where art_id In (17001,17002)"}
@@ -300,6 +302,83 @@ Public Class VentasFlujoTests
         Assert.Contains("getPdfURL", LogDesde(desde))
         Assert.Contains("F001", LogDesde(desde))
         Assert.Equal(85D, CDec(Leer("Select Ven_monto From Ventas Where ven_id=@p0", ven_id)))
+    End Sub
+
+    ''' <summary>From the program's start, the corporate list's "Nuevo" opens FrmRegistroVentaNew; accion runs in it, answering Yes to each MsgBox.</summary>
+    Private Shared Function EnVentaCorporativa(accion As Action(Of PrineRa.FrmRegistroVentaNew)) As List(Of String)
+        Dim principal = Entrar()
+        Try
+            principal.Fbtnventacoorp.PerformClick()
+            Dim lista = principal.PanelContenedor.Controls.OfType(Of PrineRa.FrmVentaCorporativa)().Single()
+            Return ConSi(Sub()
+                             lista.btnNuevo.PerformClick()
+                             accion(Application.OpenForms.OfType(Of PrineRa.FrmRegistroVentaNew)().Single())
+                         End Sub)
+        Finally
+            Application.OpenForms.OfType(Of PrineRa.FrmRegistroVentaNew)().ToList().ForEach(Sub(f) f.Dispose())
+            principal.Dispose()
+        End Try
+    End Function
+
+    ''' <summary>A corporate sale of cliente by factura electrónica, Contado, store 1, with two lines (2 x 12.50 + 3 x 20.00), saved; returns its id.</summary>
+    Private Shared Function NuevaVentaCorporativa(v As PrineRa.FrmRegistroVentaNew, cliente As String) As Integer
+        v.btnnuevo.PerformClick()
+        v.TxtCliente.Text = cliente
+        Evento(v.TxtCliente, "OnValidated")
+        v.CboTipoDocumento.SelectedValue = 5
+        v.CboCondicionPago.SelectedValue = 1
+        v.CboAlmacen.SelectedValue = 1
+        For Each linea In {({"17001", "PRUEBA I17 TINTA NEGRA", "12.5", "2"}), ({"17002", "PRUEBA I17 PAPEL BOND", "20", "3"})}
+            v.txtart_id.Text = linea(0) : v.txtartnombre.Text = linea(1) : v.txtartprecioventa.Text = linea(2) : v.txtcosto.Text = "5"
+            v.TxtCantidad.Text = linea(3)
+            v.btnagregar.PerformClick()
+        Next
+        v.btnguardar.PerformClick()
+        Return CInt(v.txtVentaID.Text)
+    End Function
+
+    <Fact>
+    Public Sub VentaCorporativaGuardaConfirmaFacturaYElimina()
+        Articulos() : Clientes()
+        Dim facturada, eliminada As Integer
+        Dim textos = EnVentaCorporativa(Sub(v)
+                                            facturada = NuevaVentaCorporativa(v, "PRUEBA I17 COMERCIAL SAC")
+                                            Assert.Equal("85.00", v.TxtTotal.Text)
+                                            v.btnconfirmar.PerformClick()
+                                            Assert.Equal("CONFIRMADO", v.TxtEstadoVenta.Text)
+                                            v.CboTipoDocumento.SelectedValue = 5
+                                            v.btnFacturar.PerformClick()
+                                            Assert.Equal("F001", v.txtserie.Text)
+                                            eliminada = NuevaVentaCorporativa(v, "PRUEBA I17 COMERCIAL SAC")
+                                            v.btneliminar.PerformClick()
+                                        End Sub)
+        Assert.Equal({"La venta fue registrada correctamente.", "¿Desea confirmar la venta Nº " & facturada & "?", "La venta fue confirmada correctamente.",
+                      "¿Desea facturar esta venta?", "La venta fue facturada correctamente.", "La venta fue facturada correctamente.",
+                      "La venta fue registrada correctamente.", "¿Desea eliminar la venta Nº " & eliminada & "?", "La venta fue eliminada correctamente."}, textos)
+        Assert.Equal("Facturado", Leer("Select e.est_nombre From Ventas v Join Estado e On e.est_id=v.ven_est_id Where v.ven_id=@p0", facturada))
+        Assert.Equal("F001", Leer("Select ven_serie From Ventas Where ven_id=@p0", facturada))
+        Assert.Equal(2, CInt(Leer("Select count(*) From DTVentas Where dtven_ven_id=@p0", facturada)))
+        Assert.Equal(85D, CDec(Leer("Select Ven_monto From Ventas Where ven_id=@p0", facturada)))
+        Assert.Equal(0, CInt(Leer("Select count(*) From Ventas Where ven_id=@p0", eliminada)))
+    End Sub
+
+    <Fact>
+    Public Sub VentaCorporativaPideClienteYLineas()
+        Articulos() : Clientes()
+        Dim textos = EnVentaCorporativa(Sub(v)
+                                            v.btnnuevo.PerformClick()
+                                            v.CboCondicionPago.SelectedValue = 1
+                                            v.CboAlmacen.SelectedValue = 1
+                                            v.btnguardar.PerformClick()
+                                            v.TxtCliente.Text = "PRUEBA I17 COMERCIAL SAC"
+                                            Evento(v.TxtCliente, "OnValidated")
+                                            v.btnguardar.PerformClick()
+                                            v.txtart_id.Text = "17001" : v.txtartprecioventa.Text = "12.5" : v.txtcosto.Text = "5"
+                                            v.TxtCantidad.Text = "0"
+                                            Assert.False(v.btnagregar.Enabled)
+                                        End Sub)
+        Assert.Equal({"Seleccione un cliente.", "Debe agregar al menos un artículo."}, textos)
+        Assert.Equal(0, CInt(Leer("Select count(*) From Ventas Where ven_cli_id=17001")))
     End Sub
 
 End Class
