@@ -505,8 +505,8 @@ Public Class FRMGeneracionTiket
         End If
 
 
-        cantidad = txtcantidad.Text
-        importe = Double.Parse(txtimporte.Text)
+        cantidad = "0" & txtcantidad.Text
+        importe = Double.Parse("0" & txtimporte.Text)
 
         Montoventa = Montoventa + importe
 

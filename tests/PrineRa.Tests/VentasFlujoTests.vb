@@ -381,4 +381,45 @@ Public Class VentasFlujoTests
         Assert.Equal(0, CInt(Leer("Select count(*) From Ventas Where ven_cli_id=17001")))
     End Sub
 
+    <Fact>
+    Public Sub VentaRapidaRevisaCantidadYLineas()
+        Articulos()
+        Dim principal = Entrar()
+        Try
+            Dim textos = Mensajes(Sub() EnDialogo(Of PrineRa.FRMGeneracionTiket)(Sub() principal.FbtnVentarapida.PerformClick(),
+                Sub(pos)
+                    pos.btnnuevo.PerformClick()
+                    Tecla(pos.txtcliente, Keys.Enter)
+                    PrineRa.modgen.serieprof = "999"
+                    pos.txtmonto.Text = "1"
+                    pos.btnPedidos.PerformClick()
+                    pos.TxtCodigo.Text = "I17-001"
+                    Tecla(pos.TxtCodigo, Keys.Enter)
+                    pos.txtcantidad.Text = "0"
+                    Tecla(pos.txtcantidad, Keys.Enter)
+                    pos.TxtCodigo.Text = "NOEXISTE"
+                    Tecla(pos.TxtCodigo, Keys.Enter)
+                End Sub))
+            Assert.Equal({"No se detectan detalles para la Venta, consulte con sistemas", "La cantidad o Importe no es valido", "El codigo ingresado no existe en la BD"}, textos)
+        Finally
+            principal.Dispose()
+        End Try
+        Assert.Equal(0, CInt(Leer("Select count(*) From Inventario Where inv_art_id=17001")))
+    End Sub
+
+    <Fact>
+    Public Sub ControlVentasListaLasVentasDelDia()
+        Articulos() : Clientes()
+        Dim ven_id As Integer
+        EnControl(Sub(control)
+                      EnDialogo(Of PrineRa.FRMRegistroVentas)(Sub() control.btnventas.PerformClick(),
+                          Sub(rv) ven_id = NuevaVentaRegistro(rv, "PRUEBA I17 ANA TORRES", "Factura", "Contado"))
+                      control.DtFEcha.Value = Date.Today
+                      control.btnverventas.PerformClick()
+                      Dim fila = control.DataGridView1.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells(0).Value) = ven_id)
+                      Assert.Equal("PRUEBA I17 ANA TORRES", fila.Cells("Cliente").Value)
+                      Assert.Equal(85D, CDec(fila.Cells("Monto").Value))
+                  End Sub)
+    End Sub
+
 End Class
