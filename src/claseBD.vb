@@ -54,6 +54,7 @@ Public Class claseBD
             codigo = "0000001"
         Else
             codigo = CInt(codigo) + 1
+            ' Early-bound: Mono's late binder reads codigo.ToString("0000000") as a character of ToString().
             codigo = CInt(codigo).ToString("0000000")
         End If
         Return codigo

@@ -385,11 +385,13 @@ Public Class VentasFlujoTests
     Public Sub VentaRapidaRevisaCantidadYLineas()
         Articulos()
         Dim principal = Entrar()
+        Dim ven_id As Integer
         Try
             Dim textos = Mensajes(Sub() EnDialogo(Of PrineRa.FRMGeneracionTiket)(Sub() principal.FbtnVentarapida.PerformClick(),
                 Sub(pos)
                     pos.btnnuevo.PerformClick()
                     Tecla(pos.txtcliente, Keys.Enter)
+                    ven_id = CInt(pos.txtven_id.Text)
                     PrineRa.modgen.serieprof = "999"
                     pos.txtmonto.Text = "1"
                     pos.btnPedidos.PerformClick()
@@ -404,7 +406,8 @@ Public Class VentasFlujoTests
         Finally
             principal.Dispose()
         End Try
-        Assert.Equal(0, CInt(Leer("Select count(*) From Inventario Where inv_art_id=17001")))
+        Assert.Equal(0, CInt(Leer("Select count(*) From Inventario Where inv_tipoInv_id=2 And inv_Doc_id=@p0", ven_id)))
+        Ejecutar("Delete From Ventas Where ven_id=@p0", ven_id)
     End Sub
 
     <Fact>
