@@ -422,6 +422,8 @@ Public Class VentasFlujoTests
                       Dim fila = control.DataGridView1.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells(0).Value) = ven_id)
                       Assert.Equal("PRUEBA I17 ANA TORRES", fila.Cells("Cliente").Value)
                       Assert.Equal(85D, CDec(fila.Cells("Monto").Value))
+                      EnDialogo(Of PrineRa.FRMGeneracionTiket)(Sub() control.btnventascaja.PerformClick(),
+                                                               Sub(pos) Assert.Equal("NUEVA PROFORMA", pos.lbmensaje.Text))
                   End Sub)
     End Sub
 
