@@ -138,3 +138,10 @@ VALUES (1, '41234567', 'Luis', 'Rojas', 'Salas', 'Conductor', 'A-IIb', 'Q4123456
 -- A second warehouse, so that a transfer between two warehouses (FrmTransferencias) can be made from the start.
 INSERT INTO Locales (loc_id, Loc_Nombre, loc_TipoArea, loc_estado, loc_codestab)
 VALUES (3, 'Almacen Secundario', 'Almacen', 'Activo', '0000');
+-- ==== Issue 17: sales, quick-sale tickets, payments and the day's settlement ====
+-- Frmparametros' series and printers (the proforma series must be 999; the order ticket goes to the default printer).
+INSERT INTO ImpresoraSerie (imps_local, imps_documento, imps_serie, imps_impresora) VALUES
+  ('AlmacenCentral', 'Factura de Venta', 'F001', 'IMP-FACTURAS'),
+  ('AlmacenCentral', 'Boleta de Venta', 'B001', 'IMP-FACTURAS'),
+  ('AlmacenCentral', 'Guia de Remision', 'T001', 'IMP-FACTURAS'),
+  ('AlmacenCentral', 'Proforma', '999', 'PDF');

@@ -212,9 +212,11 @@ Partial Public Class FRMRegistroVentas
         txtven_coti_id.Clear()
         txtclidoc.Clear()
         cboclinombre.Text = ""
+        cboclinombre.SelectedIndex = -1
         txtclidireccion.Clear()
         txtoc.Clear()
         cbocpagnombre.Text = ""
+        cbocpagnombre.SelectedIndex = -1
     End Sub
 
 
@@ -421,7 +423,7 @@ Partial Public Class FRMRegistroVentas
             cadsql = nuevoid & ",'" & FESerie & "'," & nuevoNum
             ctrl.actualizaDatos("sp_NuevaFE_Update " & cadsql)
             xnew = False
-            FacturarSunat("False", "False")
+            FacturarSunat(xOBS, xDET)
             cboestnombre.Text = "Facturado"
             cbodocnombre.Text = "FacturaElectronica"
 
@@ -435,7 +437,7 @@ Partial Public Class FRMRegistroVentas
             cadsql = nuevoid & ",'" & BESerie & "'," & nuevoNum
             ctrl.actualizaDatos("sp_NuevaFE_Update " & cadsql)
             xnew = False
-            FacturarSunat("False", "False")
+            FacturarSunat(xOBS, xDET)
             cboestnombre.Text = "Facturado"
             cbodocnombre.Text = "BoletaElectronica"
 
