@@ -2543,6 +2543,8 @@ BEGIN
     WHERE us_id = p_us_id;
   END IF;
 END//
+DELIMITER ;
+
 -- ==== Issue 17: sales, quick-sale tickets, payments and the day's settlement ====
 -- Frmparametros: the series and printer of each document of a local, listed as 'SERIE|PRINTER'.
 CREATE TABLE IF NOT EXISTS ImpresoraSerie (
