@@ -34,7 +34,12 @@ Public Class REPRegVentas
         parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Guia", FRMRegistroVentas.txtGuia.Text))
         parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Oc", FRMRegistroVentas.txtoc.Text))
 
-        sp_inventario_verdatosBindingSource.DataSource = (New claseBD).LlenarDT("sp_inventario_verdatos " & Val(ven_id) & "," & igv)
+        Dim cmd As New SqlClient.SqlCommand("sp_inventario_verdatos", New SqlClient.SqlConnection(cadenasql)) With {.CommandType = CommandType.StoredProcedure}
+        cmd.Parameters.AddWithValue("@ven_id", Val(ven_id))
+        cmd.Parameters.AddWithValue("@igv", igv)
+        Dim lineas As New DataTable
+        Call New SqlClient.SqlDataAdapter(cmd).Fill(lineas)
+        sp_inventario_verdatosBindingSource.DataSource = lineas
 
         ' Parameters have to be set before RefreshReport renders the report.
         Me.ReportViewer1.LocalReport.SetParameters(parameters)
