@@ -8,7 +8,8 @@ fi
 dotnet restore PrineRa.slnx -v q >/dev/null
 # Printers (a device): CUPS with cups-pdf. "IMP-FACTURAS" (the tickets) and the default "PDF" print to PDF files
 # in the printing user's ~/PDF.
-pgrep -x cupsd >/dev/null || { /usr/sbin/cupsd; sleep 1; }
+pgrep -x cupsd >/dev/null || /usr/sbin/cupsd
+for i in $(seq 1 20); do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
 for impresora in IMP-FACTURAS PDF; do
   lpstat -p "$impresora" >/dev/null 2>&1 || lpadmin -p "$impresora" -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
 done
