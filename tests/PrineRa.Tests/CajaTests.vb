@@ -29,10 +29,7 @@ Public Class CajaTests
     ''' <summary>Starts the program, logs in as admin and opens a screen from the "Caja y Proveedores" menu.</summary>
     Private Shared Function DesdeElMenu(Of T As Form)(opcion As String, ByRef principal As PrineRa.MDIPrincipal) As T
         Dim p As PrineRa.MDIPrincipal = Nothing
-        Assert.Empty(Mensajes(Sub() p = Arrancar(Sub(login)
-                                                     LlenarLogin(login, "admin", "admin")
-                                                     login.btnAceptar.PerformClick()
-                                                 End Sub)))
+        Assert.Empty(Mensajes(Sub() p = Entrar()))
         principal = p
         principal.CajaToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = opcion).PerformClick()
         Return Application.OpenForms.OfType(Of T)().Single()

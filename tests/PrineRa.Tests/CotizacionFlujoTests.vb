@@ -56,14 +56,14 @@ Public Class CotizacionFlujoTests
         Dim coti = Legado(ClienteA)
         Try
             Dim id = CInt(coti.txtven_id.Text)
-            Dim textos = Responder(Sub() coti.btngeneraventa.PerformClick())
+            Dim textos = Contestando(DialogResult.Yes, Sub() coti.btngeneraventa.PerformClick())
             Dim venta = CInt(Leer("Select ven_id From Ventas Where ven_coti_id=@p0", id))
             Assert.Equal({"Esta seguro de generar el registro de ventas para esta Cotización?", "La cotizacion generó el Nº de Venta: " & venta}, textos)
             Assert.Equal("PRUEBA I16 DISTRIBUIDORA ESTE SAC 15.50 Registrado", String.Join(" ", Filas("Select Cliente,Monto,Estado From V_VentasNew Where id=@p0", venta)))
             Assert.Equal({"16001 3.00 2.5000", "16002 2.00 4.0000"}, Filas("Select inv_art_id,inv_cantidad,inv_precio From Inventario Where inv_tipoInv_id=2 And inv_Doc_id=@p0 Order By inv_art_id", venta))
             Assert.Equal("Venta Registrada", Leer("Select Estado From V_Cotizacion Where id=@p0", id))
             ' The same quotation a second time is refused by the screen.
-            Assert.Equal("La Cotizacion Nº :" & id & " Ya se encuentra registrado en el módulo de Ventas o Esta Anulada", Responder(Sub() coti.btngeneraventa.PerformClick()).Last())
+            Assert.Equal("La Cotizacion Nº :" & id & " Ya se encuentra registrado en el módulo de Ventas o Esta Anulada", Contestando(DialogResult.Yes, Sub() coti.btngeneraventa.PerformClick()).Last())
         Finally
             coti.Dispose()
         End Try
@@ -94,7 +94,7 @@ Public Class CotizacionFlujoTests
             coti.cboclinombre.SelectedIndex = coti.cboclinombre.Items.IndexOf(ClienteA)
             Assert.Equal({"El Almacen no fue seleccionado"}, Mensajes(Sub() coti.btnguardar.PerformClick()))
             Assert.Equal(0, CInt(Leer("Select Count(*) From Cotizacion Where ven_cli_id=16001")))
-            Assert.Equal("No existe una cotización válida para su Registro en Venta ", Responder(Sub() coti.btngeneraventa.PerformClick()).Last())
+            Assert.Equal("No existe una cotización válida para su Registro en Venta ", Contestando(DialogResult.Yes, Sub() coti.btngeneraventa.PerformClick()).Last())
         Finally
             coti.Dispose()
         End Try
@@ -181,10 +181,10 @@ Public Class CotizacionFlujoTests
     Public Sub CotizacionV2SeApruebaDesapruebaYVuelveAAprobar()
         Dim frm = CotizarV2(ClienteA)
         Try
-            Assert.Equal({"¿Desea aprobar esta cotización?", "La cotización fue aprobada correctamente."}, Responder(Sub() frm.btnAprobar.PerformClick()))
+            Assert.Equal({"¿Desea aprobar esta cotización?", "La cotización fue aprobada correctamente."}, Contestando(DialogResult.Yes, Sub() frm.btnAprobar.PerformClick()))
             Assert.Equal({"4", "APROBADA", "Desaprobar"}, {CStr(Leer("Select ven_estcoti_id From Cotizacion Where ven_id=@p0", frm.CotiId)), frm.LbEstado.Text, frm.btnAprobar.Text})
             Assert.True(frm.btnGenerarVenta.Enabled)
-            Responder(Sub() frm.btnAprobar.PerformClick())
+            Contestando(DialogResult.Yes, Sub() frm.btnAprobar.PerformClick())
             Assert.Equal({"3", "COTIZACIÓN", "Aprobar"}, {CStr(Leer("Select ven_estcoti_id From Cotizacion Where ven_id=@p0", frm.CotiId)), frm.LbEstado.Text, frm.btnAprobar.Text})
             Assert.False(frm.btnGenerarVenta.Enabled)
         Finally
@@ -196,7 +196,7 @@ Public Class CotizacionFlujoTests
     Public Sub CotizacionV2SeRechaza()
         Dim frm = CotizarV2(ClienteB)
         Try
-            Assert.Equal({"¿Desea rechazar esta cotización?", "La cotización fue rechazada correctamente."}, Responder(Sub() frm.btnRechazar.PerformClick()))
+            Assert.Equal({"¿Desea rechazar esta cotización?", "La cotización fue rechazada correctamente."}, Contestando(DialogResult.Yes, Sub() frm.btnRechazar.PerformClick()))
             Assert.Equal({"7", "RECHAZADA"}, {CStr(Leer("Select ven_estcoti_id From Cotizacion Where ven_id=@p0", frm.CotiId)), frm.LbEstado.Text})
             Assert.False(frm.btnAprobar.Enabled)
         Finally
@@ -208,10 +208,10 @@ Public Class CotizacionFlujoTests
     Public Sub CotizacionV2AnuladaNoSeAprueba()
         Dim frm = CotizarV2(ClienteA)
         Try
-            Assert.Equal({"¿Desea anular esta cotización?", "La cotización fue anulada correctamente."}, Responder(Sub() frm.btnAnular.PerformClick()))
+            Assert.Equal({"¿Desea anular esta cotización?", "La cotización fue anulada correctamente."}, Contestando(DialogResult.Yes, Sub() frm.btnAnular.PerformClick()))
             Assert.Equal({"6", "ANULADA"}, {CStr(Leer("Select ven_estcoti_id From Cotizacion Where ven_id=@p0", frm.CotiId)), frm.LbEstado.Text})
             Assert.False(frm.btnAprobar.Enabled)
-            Assert.Empty(Responder(Sub() frm.btnAprobar.PerformClick()))
+            Assert.Empty(Contestando(DialogResult.Yes, Sub() frm.btnAprobar.PerformClick()))
             Assert.Equal(6, CInt(Leer("Select ven_estcoti_id From Cotizacion Where ven_id=@p0", frm.CotiId)))
         Finally
             frm.Dispose()
@@ -222,8 +222,8 @@ Public Class CotizacionFlujoTests
     Public Sub CotizacionV2GeneraSuVentaQueSeAbreEnVentas()
         Dim frm = CotizarV2(ClienteA)
         Try
-            Responder(Sub() frm.btnAprobar.PerformClick())
-            Dim textos = Responder(Sub() frm.btnGenerarVenta.PerformClick())
+            Contestando(DialogResult.Yes, Sub() frm.btnAprobar.PerformClick())
+            Dim textos = Contestando(DialogResult.Yes, Sub() frm.btnGenerarVenta.PerformClick())
             Dim venta = CInt(Leer("Select ven_id From Ventas Where ven_coti_id=@p0", frm.CotiId))
             Assert.Equal("La Cotización fue convertida correctamente." & vbCrLf & vbCrLf & "Venta Generada Nº : " & venta, textos.Last())
             Assert.Equal({"2", "VENTA REGISTRADA"}, {CStr(Leer("Select ven_estcoti_id From Cotizacion Where ven_id=@p0", frm.CotiId)), frm.LbEstado.Text})
@@ -273,7 +273,7 @@ Public Class CotizacionFlujoTests
         ' Buscar is enabled in Consulta, where an approval leaves the screen.
         Dim frm = CotizarV2(ClienteA)
         Try
-            Responder(Sub() frm.btnAprobar.PerformClick())
+            Contestando(DialogResult.Yes, Sub() frm.btnAprobar.PerformClick())
             Dim buscar = Sub() ConTimer(Function()
                                             Dim dlg = Application.OpenForms.OfType(Of PrineRa.FrmCotizacioncorporativa)().FirstOrDefault(Function(f) f.Visible)
                                             If dlg Is Nothing Then Return False
@@ -289,7 +289,7 @@ Public Class CotizacionFlujoTests
             Assert.Equal({"La cotización fue actualizada correctamente."}, Mensajes(Sub() frm.btnguardar.PerformClick()))
             Assert.Equal("1 PRUEBA I16 entrega en sede", String.Join(" ", Filas("Select Count(*),Max(Ven_Observa) From Cotizacion Where ven_cli_id=16002")))
             buscar()
-            Responder(Sub() frm.btnAnular.PerformClick())
+            Contestando(DialogResult.Yes, Sub() frm.btnAnular.PerformClick())
             Assert.Equal(6, CInt(Leer("Select ven_estcoti_id From Cotizacion Where ven_id=@p0", id)))
         Finally
             frm.Dispose()
@@ -396,19 +396,6 @@ Public Class CotizacionFlujoTests
         frm.txtcantidad.Text = cantidad
         Assert.Empty(Mensajes(Sub() frm.btnagregar.PerformClick()))
     End Sub
-
-    ''' <summary>Runs accion answering Yes to every MsgBox; returns their texts.</summary>
-    Private Function Responder(accion As Action) As List(Of String)
-        Dim textos As New List(Of String)
-        ConTimer(Function()
-                     For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
-                         textos.Add(CStr(caja.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(caja)))
-                         caja.DialogResult = DialogResult.Yes
-                     Next
-                     Return False
-                 End Function, accion)
-        Return textos
-    End Function
 
     Private Sub Tecla(control As Control, tecla As Keys)
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New KeyEventArgs(tecla)})

@@ -23,10 +23,7 @@ Public Class FacturacionFlujoTests
                  "(18001,'I18-0001','PRUEBA I18 CUADERNO',1,1,1,1,1,1,'PR',5,11.8,10,9,500,1,0),(18002,'I18-0002','PRUEBA I18 PLUMON',1,1,1,1,1,1,'PR',2,5.9,5,4,500,1,0)")
         Ejecutar("Insert Into SaldoArticulo (sald_art_id,sald_alm_id,sald_cantidad,sald_costo) Values (18001,1,500,5),(18002,1,500,2)")
         Dim principal As PrineRa.MDIPrincipal = Nothing
-        Dim textos = Mensajes(Sub() principal = Arrancar(Sub(login)
-                                                            LlenarLogin(login, "admin", "admin")
-                                                            login.btnAceptar.PerformClick()
-                                                        End Sub))
+        Dim textos = Mensajes(Sub() principal = Programa.Entrar())
         Assert.Empty(textos)
         Return principal
     End Function
@@ -59,20 +56,6 @@ Public Class FacturacionFlujoTests
             Tecla(frm.txtcantidad, ChrW(13))
         Next
         Return frm
-    End Function
-
-    ''' <summary>The text of the newest PDF printed after desde (a time) that contains texto, waiting for CUPS.</summary>
-    Private Shared Function Impreso(desde As Date, texto As String) As String
-        For intento = 1 To 50
-            For Each pdf In New DirectoryInfo("/root/PDF").GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= desde).OrderByDescending(Function(f) f.LastWriteTime)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim salida = p.StandardOutput.ReadToEnd()
-                p.WaitForExit()
-                If salida.Contains(texto) Then Return salida
-            Next
-            Threading.Thread.Sleep(200)
-        Next
-        Return ""
     End Function
 
     <Fact>
@@ -178,20 +161,6 @@ Public Class FacturacionFlujoTests
             principal.Dispose()
         End Try
     End Sub
-
-    ''' <summary>Runs accion answering each MsgBox with respuesta; returns their texts.</summary>
-    Private Shared Function Contestando(respuesta As DialogResult, accion As Action) As List(Of String)
-        Dim textos As New List(Of String)
-        ConTimer(Function()
-                     For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
-                         textos.Add(CStr(caja.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(caja)))
-                         caja.DialogResult = respuesta
-                     Next
-                     Return False
-                 End Function, accion)
-        Application.DoEvents()
-        Return textos
-    End Function
 
     ''' <summary>Opens an option of the main window's Ventas menu.</summary>
     Private Shared Sub Menu(principal As PrineRa.MDIPrincipal, texto As String)

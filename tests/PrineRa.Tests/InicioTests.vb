@@ -14,10 +14,7 @@ Public Class InicioTests
     Public Sub UsuarioValidoEntraConLosParametrosTributarios()
         Dim textos As List(Of String) = Nothing
         Dim principal As PrineRa.MDIPrincipal = Nothing
-        textos = Mensajes(Sub() principal = Arrancar(Sub(login)
-                                                        LlenarLogin(login, "admin", "admin")
-                                                        login.btnAceptar.PerformClick()
-                                                    End Sub))
+        textos = Mensajes(Sub() principal = Entrar())
         Try
             Assert.Empty(textos)
             Assert.True(principal.Visible)
@@ -101,13 +98,6 @@ Public Class InicioTests
             principal.Dispose()
         End Try
     End Sub
-
-    Private Function Entrar() As PrineRa.MDIPrincipal
-        Return Arrancar(Sub(login)
-                            LlenarLogin(login, "admin", "admin")
-                            login.btnAceptar.PerformClick()
-                        End Sub)
-    End Function
 
     ''' <summary>Clicks and returns the screen that opened, as a window or inside PanelContenedor, with no MsgBox.</summary>
     Private Function AbreUnaPantalla(principal As PrineRa.MDIPrincipal, nombre As String, clic As Action) As Form

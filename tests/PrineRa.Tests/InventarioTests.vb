@@ -161,7 +161,7 @@ Public Class InventarioTests
             Assert.Equal(CStr(movId) & "|Atendido|Tienda Principal", guia.lblpreg_id.Text & "|" & guia.lblestado.Text & "|" & guia.cbolocal.Text)
             guia.btnsolicitados.PerformClick()
             Assert.Equal({"Esta seguro de dar conformidad al pedido?" & vbCr & "Solo se registra en inventario los productos atendidos", "Los Registros se Actualizaron Correctamente"},
-                         Si(Sub() guia.btnConfirmar.PerformClick()))
+                         Contestando(DialogResult.Yes, Sub() guia.btnConfirmar.PerformClick()))
             Assert.Equal({"El Pedido es Nuevo o ya fue dio conformidad de Atendido"}, Mensajes(Sub() guia.btnConfirmar.PerformClick()))
         Finally
             Cerrar()
@@ -223,7 +223,7 @@ Public Class InventarioTests
             Next
             Assert.Equal({"Los Registros se Actualizaron Correctamente"}, Mensajes(Sub() despacho.btnGenerarguia.PerformClick()))
             Assert.Equal({"PRUEBA I13 BORRADOR|2|Atendido", "PRUEBA I13 LAPIZ|4|Atendido"}, dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) $"{r.Cells("nombreprod").Value}|{Val(r.Cells("cantEntregada").Value)}|{r.Cells("Estado").Value}"))
-            Dim antes = Pdfs()
+            Dim desde = Date.Now
             Dim dialogos As New List(Of String)
             ConTimer(Function()
                          Dim dlg = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Namespace = "System.Windows.Forms" AndAlso f.AcceptButton IsNot Nothing)
@@ -233,7 +233,7 @@ Public Class InventarioTests
                          Return True
                      End Function, Sub() despacho.btnImprimir.PerformClick())
             Assert.Single(dialogos)
-            Dim texto = TextoDelPdf(antes, "PRUEBA I13 LAPIZ")
+            Dim texto = Impreso(desde, "PRUEBA I13 LAPIZ")
             Assert.Contains("Almacen :", texto)
             Assert.Contains("PRUEBA I13 BORRADOR", texto)
             Assert.Contains("Nro. Items :", texto)
@@ -262,13 +262,6 @@ Public Class InventarioTests
         Ejecutar("Insert Into InventarioVigente (inv_id) Values (13001),(13002)")
     End Sub
 
-    Private Shared Function Entrar() As PrineRa.MDIPrincipal
-        Return Arrancar(Sub(login)
-                            LlenarLogin(login, "admin", "admin")
-                            login.btnAceptar.PerformClick()
-                        End Sub)
-    End Function
-
     ''' <summary>Logs in and opens Almacén, Pedidos y Traslados.</summary>
     Private Shared Function AbrirPedidos() As PrineRa.frmPedidosyTraslados
         Opcion(Entrar(), "Pedidos y Traslados").PerformClick()
@@ -281,44 +274,6 @@ Public Class InventarioTests
         Dim movId = CInt(Leer("Select movinv_id From MovInventario Where movinv_numdoc='PRUEBA I13 P1'"))
         Ejecutar("Insert Into Preguiadespacho (preg_MovID,preg_fecha,preg_loc_id,preg_art_id,preg_cantSolicitado) Values (@p0,curdate(),1,13001,6),(@p0,curdate(),1,13002,3)", movId)
         Return movId
-    End Function
-
-    ''' <summary>The PDFs cups-pdf has written: its spool and the user's PDF folder (Out ${HOME}/PDF).</summary>
-    Private Shared Function Pdfs() As List(Of String)
-        Return {"/var/spool/cups-pdf", Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")} _
-            .Where(Function(d) Directory.Exists(d)).SelectMany(Function(d) Directory.GetFiles(d, "*.pdf", SearchOption.AllDirectories)).ToList()
-    End Function
-
-    ''' <summary>Waits for a PDF that was not in antes and whose text (pdftotext) holds texto; returns that text.</summary>
-    Private Shared Function TextoDelPdf(antes As List(Of String), texto As String) As String
-        For i = 1 To 60
-            For Each nuevo In Pdfs().Except(antes)
-                Threading.Thread.Sleep(500)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", $"""{nuevo}"" -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim leido = p.StandardOutput.ReadToEnd()
-                p.WaitForExit()
-                If leido.Contains(texto) Then
-                    Console.WriteLine("Hoja de pedido: " & nuevo)
-                    Return leido
-                End If
-                If leido.Length > 0 Then antes.Add(nuevo)
-            Next
-            Threading.Thread.Sleep(500)
-        Next
-        Return ""
-    End Function
-
-    ''' <summary>Runs accion answering Yes to every MsgBox; returns their texts.</summary>
-    Private Shared Function Si(accion As Action) As List(Of String)
-        Dim textos As New List(Of String)
-        ConTimer(Function()
-                     For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
-                         textos.Add(CStr(caja.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(caja)))
-                         caja.DialogResult = DialogResult.Yes
-                     Next
-                     Return False
-                 End Function, accion)
-        Return textos
     End Function
 
     ''' <summary>Types the article (name|id) and quantity of a store order and adds it.</summary>

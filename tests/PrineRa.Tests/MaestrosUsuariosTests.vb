@@ -82,7 +82,7 @@ Public Class MaestrosUsuariosTests
                     cta.txttitular.Text = "PRUEBA I14 TITULAR"
                     cta.txtprincipal.Text = "1"
                     ' Yes makes this account the principal one instead.
-                    textos.AddRange(Responder(Sub() cta.btnguardar.PerformClick(), DialogResult.Yes))
+                    textos.AddRange(Contestando(DialogResult.Yes, Sub() cta.btnguardar.PerformClick()))
                 End Sub)
         Finally
             frm.Dispose()
@@ -234,19 +234,6 @@ Public Class MaestrosUsuariosTests
         frm.cboestado.Text = "Activo"
         frm.btnguardar.PerformClick()
     End Sub
-
-    ''' <summary>Runs accion, answers each MsgBox it shows with the button of respuesta and returns their texts.</summary>
-    Private Shared Function Responder(accion As Action, respuesta As DialogResult) As List(Of String)
-        Dim textos As New List(Of String)
-        ConTimer(Function()
-                     Dim caja = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
-                     If caja Is Nothing Then Return False
-                     textos.Add(CStr(caja.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(caja)))
-                     caja.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = respuesta.ToString()).PerformClick()
-                     Return False
-                 End Function, accion)
-        Return textos
-    End Function
 
     ''' <summary>No "prueba14..." user; employee 14000 to give them.</summary>
     Private Shared Sub Usuarios()

@@ -121,6 +121,35 @@ Friend Module Programa
         Return textos
     End Function
 
+    ''' <summary>Runs accion answering each MsgBox with respuesta; returns their texts.</summary>
+    Function Contestando(respuesta As DialogResult, accion As Action) As List(Of String)
+        Dim textos As New List(Of String)
+        ConTimer(Function()
+                     For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
+                         textos.Add(CStr(caja.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(caja)))
+                         caja.DialogResult = respuesta
+                     Next
+                     Return False
+                 End Function, accion)
+        Application.DoEvents()
+        Return textos
+    End Function
+
+    ''' <summary>The text (pdftotext -layout) of a PDF that cups-pdf wrote in ~/PDF after desde and that holds texto, waiting for CUPS.</summary>
+    Function Impreso(desde As Date, texto As String) As String
+        Dim carpeta = New DirectoryInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF"))
+        For intento = 1 To 60
+            For Each pdf In If(carpeta.Exists, carpeta.GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= desde).OrderBy(Function(f) f.LastWriteTime), Enumerable.Empty(Of FileInfo)())
+                Dim p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-layout """ & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim leido = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                If leido.Contains(texto) Then Return leido
+            Next
+            Threading.Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+
     ''' <summary>Fills the login as a user does: "Local", user, password and the first store.</summary>
     Sub LlenarLogin(login As PrineRa.FrmLogin, usuario As String, clave As String)
         login.optlocal.Checked = True
@@ -145,5 +174,13 @@ Friend Module Programa
         ' The program ends here; the test run goes on, so the closed login is disposed now.
         login?.Dispose()
         Return principal
+    End Function
+
+    ''' <summary>Starts the program and logs in as admin.</summary>
+    Function Entrar() As PrineRa.MDIPrincipal
+        Return Arrancar(Sub(login)
+                            LlenarLogin(login, "admin", "admin")
+                            login.btnAceptar.PerformClick()
+                        End Sub)
     End Function
 End Module

@@ -6,8 +6,6 @@ Imports System.Reflection
 ' seven joined handlers), the corporate sale (FrmRegistroVentaNew) and the day's control (frmcontrolVentas).
 Public Class VentasFlujoTests
 
-    Private Const Carpeta As String = "/root/PDF"
-
     ''' <summary>Two articles of issue 17 with stock, and none of their earlier sales.</summary>
     Private Shared Sub Articulos()
         For Each orden In {"Delete From Cobranza Where cob_ven_id In (Select inv_Doc_id From Inventario Where inv_tipoInv_id=2 And inv_art_id In (17001,17002))",
@@ -26,10 +24,7 @@ Public Class VentasFlujoTests
 
     Private Shared Function Entrar() As PrineRa.MDIPrincipal
         PrineRa.modgen.seriefact = "" : PrineRa.modgen.seriebol = "" : PrineRa.modgen.serieprof = ""
-        Return Arrancar(Sub(login)
-                            LlenarLogin(login, "admin", "admin")
-                            login.btnAceptar.PerformClick()
-                        End Sub)
+        Return Programa.Entrar()
     End Function
 
     Private Shared Sub Tecla(control As Control, tecla As Keys)
@@ -45,25 +40,6 @@ Public Class VentasFlujoTests
         Next
         p.cmdguardar.PerformClick()
     End Sub
-
-    ''' <summary>The text of the first PDF printed after desde that contains marca.</summary>
-    Private Shared Function Impreso(desde As Date, marca As String) As String
-        For intento = 1 To 40
-            For Each pdf In New DirectoryInfo(Carpeta).GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= desde).OrderBy(Function(f) f.LastWriteTime)
-                Dim leido = Texto(pdf.FullName)
-                If leido.Contains(marca) Then Return leido
-            Next
-            Threading.Thread.Sleep(500)
-        Next
-        Return ""
-    End Function
-
-    Private Shared Function Texto(pdf As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-        Dim s = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return s
-    End Function
 
     ''' <summary>A new quick sale with two lines (2 x I17-001 at 12.50, 3 x I17-002 at 20.00 = 85.00); returns its id.</summary>
     Private Shared Function VentaRapida(pos As PrineRa.FRMGeneracionTiket) As Integer
@@ -114,26 +90,13 @@ Public Class VentasFlujoTests
         Ejecutar("Insert Into Clientes (cli_id,cli_nombre,cli_doc,cli_direccion) Values (17001,'PRUEBA I17 COMERCIAL SAC','20617000001','Av. Prueba 170'),(17002,'PRUEBA I17 ANA TORRES','41700017','Jr. Prueba 17')")
     End Sub
 
-    ''' <summary>Runs accion answering Yes to each MsgBox; returns their texts.</summary>
-    Private Shared Function ConSi(accion As Action) As List(Of String)
-        Dim textos As New List(Of String)
-        ConTimer(Function()
-                     For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
-                         textos.Add(CStr(caja.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(caja)))
-                         caja.DialogResult = DialogResult.Yes
-                     Next
-                     Return False
-                 End Function, accion)
-        Return textos
-    End Function
-
     ''' <summary>From the program's start, opens CONTROL DE VENTAS and runs accion there, answering Yes to each MsgBox; returns their texts.</summary>
     Private Shared Function EnControl(accion As Action(Of PrineRa.frmcontrolVentas)) As List(Of String)
         Dim principal = Entrar()
         Try
             principal.FtnControlVentas.PerformClick()
             Dim control = Application.OpenForms.OfType(Of PrineRa.frmcontrolVentas)().Single()
-            Return ConSi(Sub() accion(control))
+            Return Contestando(DialogResult.Yes, Sub() accion(control))
         Finally
             Application.OpenForms.OfType(Of PrineRa.frmcontrolVentas)().ToList().ForEach(Sub(f) f.Dispose())
             principal.Dispose()
@@ -310,7 +273,7 @@ Public Class VentasFlujoTests
         Try
             principal.Fbtnventacoorp.PerformClick()
             Dim lista = principal.PanelContenedor.Controls.OfType(Of PrineRa.FrmVentaCorporativa)().Single()
-            Return ConSi(Sub()
+            Return Contestando(DialogResult.Yes, Sub()
                              lista.btnNuevo.PerformClick()
                              accion(Application.OpenForms.OfType(Of PrineRa.FrmRegistroVentaNew)().Single())
                          End Sub)

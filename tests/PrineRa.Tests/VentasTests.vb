@@ -72,12 +72,7 @@ Public Class VentasTests
             Assert.Equal("P092-00009202", anular.txtdoc.Text)
             Assert.Equal("Comercial Andina SAC", anular.txtcli.Text)
             ' Every MsgBox (the Yes/No question, then the notice) is answered Yes.
-            ConTimer(Function()
-                         For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
-                             caja.DialogResult = DialogResult.Yes
-                         Next
-                         Return False
-                     End Function, Sub() anular.btnanular.PerformClick())
+            Contestando(DialogResult.Yes, Sub() anular.btnanular.PerformClick())
             Assert.True(anular.IsDisposed)
             Assert.Equal("Anulado", Leer("Select Estado From V_VentasNew Where id=9202"))
         Finally
