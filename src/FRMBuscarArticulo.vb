@@ -44,17 +44,7 @@ Public Class FRMBuscarArticulo
                 ' Column indexes follow the column order in the designer: 0 art_id, 2 articulo, 4
                 ' precioventa, 5 precioventamayor, 6 stockreal. Reordering columns changes what is
                 ' copied. This needs a current cell, and an empty grid has none.
-                ' The pick goes to the transfer screen when it opened the search (ShowDialog(Me)); both
-                ' screens name these boxes alike.
-                Dim destino As Form = If(TypeOf Owner Is FrmTransferencias, Owner, FrmAsignacionArticulos)
-                Dim campo = Function(nombre As String) destino.Controls.Find(nombre, True)(0)
-                campo("Txtart_id").Text = DataGridView1(0, DataGridView1.CurrentCell.RowIndex).Value
-                campo("TxtArticulo").Text = DataGridView1(2, DataGridView1.CurrentCell.RowIndex).Value
-                ' txtcosto takes index 4, the precioventa column, not preciocompra.
-                campo("txtcosto").Text = DataGridView1(4, DataGridView1.CurrentCell.RowIndex).Value
-                campo("txtstock").Text = DataGridView1(6, DataGridView1.CurrentCell.RowIndex).Value
-
-                campo("TxtCantidad").Focus()
+                PasarAAsignacion()
 
             Case "VENTAS"
                 ' When num is True, the row above the current cell is read, so the current row
@@ -112,6 +102,22 @@ Public Class FRMBuscarArticulo
         Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
     End Sub
 
+    ''' <summary>
+    ''' The "ASIGNA" pick of both handlers. It goes to the transfer screen when that screen opened the
+    ''' search (ShowDialog(Me)), else to FrmAsignacionArticulos; both name these boxes alike.
+    ''' </summary>
+    Private Sub PasarAAsignacion()
+        Dim destino As Form = If(TypeOf Owner Is FrmTransferencias, Owner, FrmAsignacionArticulos)
+        Dim campo = Function(nombre As String) destino.Controls.Find(nombre, True)(0)
+        campo("Txtart_id").Text = DataGridView1(0, DataGridView1.CurrentCell.RowIndex).Value
+        campo("TxtArticulo").Text = DataGridView1(2, DataGridView1.CurrentCell.RowIndex).Value
+        ' txtcosto takes index 4, the precioventa column, not preciocompra.
+        campo("txtcosto").Text = DataGridView1(4, DataGridView1.CurrentCell.RowIndex).Value
+        campo("txtstock").Text = DataGridView1(6, DataGridView1.CurrentCell.RowIndex).Value
+
+        campo("TxtCantidad").Focus()
+    End Sub
+
     Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyDown
         ' This copies the same fields as the double-click handler. A change to one case must be
         ' made in both handlers.
@@ -119,14 +125,7 @@ Public Class FRMBuscarArticulo
             Select Case xfrom
                 ''ASIGNACION
                 Case "ASIGNA"
-                    Dim destino As Form = If(TypeOf Owner Is FrmTransferencias, Owner, FrmAsignacionArticulos)
-                    Dim campo = Function(nombre As String) destino.Controls.Find(nombre, True)(0)
-                    campo("Txtart_id").Text = DataGridView1(0, DataGridView1.CurrentCell.RowIndex).Value
-                    campo("TxtArticulo").Text = DataGridView1(2, DataGridView1.CurrentCell.RowIndex).Value
-                    campo("txtcosto").Text = DataGridView1(4, DataGridView1.CurrentCell.RowIndex).Value
-                    campo("txtstock").Text = DataGridView1(6, DataGridView1.CurrentCell.RowIndex).Value
-
-                    campo("TxtCantidad").Focus()
+                    PasarAAsignacion()
 
                 Case "VENTAS"
                     If num = True Then
