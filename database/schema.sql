@@ -42,16 +42,6 @@ CREATE TABLE T_EMPLEADOS (
   emp_estado VARCHAR(20) NOT NULL DEFAULT 'Activo'
 );
 
--- Employees as the screens list them (user editing, transfers, delivery-note drivers; clsBd.llenaEmpleado):
--- EmpDatos and Emp_Datos are the same full name under the two spellings the code uses.
-CREATE VIEW V_Empleados AS
-SELECT emp_id, CONCAT_WS(' ', emp_nombres, emp_appaterno, emp_apmaterno) AS EmpDatos,
-       CONCAT_WS(' ', emp_nombres, emp_appaterno, emp_apmaterno) AS Emp_Datos, emp_cargo AS Cargo,
-       emp_estado AS Estado, emp_tipodoc_id AS TpDocIdenti, emp_nrodoc AS NroDoc, emp_nombres AS Nombres,
-       emp_appaterno AS ApPaterno, emp_apmaterno AS ApMaterno, emp_catlicencia AS CatLicencia,
-       emp_licencia AS NroLicencia
-FROM T_EMPLEADOS;
-
 -- Users. The login reads every column of V_Usuario non-NULL; Nivel and Rol are read into Bytes.
 CREATE TABLE Usuarios (
   us_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
@@ -2471,8 +2461,10 @@ LEFT JOIN MotivoTraslado m ON m.mot_id = g.Guia_mot_id
 LEFT JOIN Estado e ON e.est_id = g.Guia_est_id
 LEFT JOIN TipodocIdent t ON t.tipodoc_id = g.Guia_tipodoc_id;
 
--- The guide's driver (FRMGuiaDeRemision.txtnroDocCond): TpDocIdenti goes into cboTipodocCond, whose items and
--- lookup are TipodocIdent's short names, so it is the name ('DNI'), not the code. Defined here, after TipodocIdent.
+-- Employees as the screens list them (user editing, transfers, delivery-note drivers; clsBd.llenaEmpleado):
+-- EmpDatos and Emp_Datos are the same full name under the two spellings the code uses. The guide's driver
+-- (FRMGuiaDeRemision.txtnroDocCond): TpDocIdenti goes into cboTipodocCond, whose items and lookup are TipodocIdent's
+-- short names, so it is the name ('DNI'), not the code. Defined here, after TipodocIdent.
 CREATE OR REPLACE VIEW V_Empleados AS
 SELECT e.emp_id, CONCAT_WS(' ', e.emp_nombres, e.emp_appaterno, e.emp_apmaterno) AS EmpDatos,
        CONCAT_WS(' ', e.emp_nombres, e.emp_appaterno, e.emp_apmaterno) AS Emp_Datos, e.emp_cargo AS Cargo,
