@@ -161,6 +161,9 @@ Friend Module Programa
     ''' <summary>Starts the main window as My.Application does; alLogin acts on the login once it shows.</summary>
     Function Arrancar(alLogin As Action(Of PrineRa.FrmLogin)) As PrineRa.MDIPrincipal
         Preparar()
+        ' The program starts with no screen open: one an earlier test left open (the default
+        ' frmcontrolVentas, for one) would stand in for the screen a button opens.
+        Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(f) f.Dispose())
         PrineRa.modgen.xus_id = 0
         Dim principal As PrineRa.MDIPrincipal = PrineRa.My.MyProject.Forms.MDIPrincipal
         Dim login As PrineRa.FrmLogin = Nothing
