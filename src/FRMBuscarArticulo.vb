@@ -111,8 +111,7 @@ Public Class FRMBuscarArticulo
         Dim campo = Function(nombre As String) destino.Controls.Find(nombre, True)(0)
         campo("Txtart_id").Text = DataGridView1(0, DataGridView1.CurrentCell.RowIndex).Value
         campo("TxtArticulo").Text = DataGridView1(2, DataGridView1.CurrentCell.RowIndex).Value
-        ' txtcosto takes index 4, the precioventa column, not preciocompra.
-        campo("txtcosto").Text = DataGridView1(4, DataGridView1.CurrentCell.RowIndex).Value
+        campo("txtcosto").Text = DataGridView1("preciocompra", DataGridView1.CurrentCell.RowIndex).Value
         campo("txtstock").Text = DataGridView1(6, DataGridView1.CurrentCell.RowIndex).Value
 
         campo("TxtCantidad").Focus()

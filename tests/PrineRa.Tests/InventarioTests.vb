@@ -27,6 +27,9 @@ Public Class InventarioTests
         End Try
         Assert.Equal("15|8", Stock())
         Assert.Equal("13001:2:15|13002:2:8", Saldos())
+        ' Each line keeps its article's purchase price, not its sale price.
+        Assert.Equal("1.20|0.80", Leer("Select group_concat(round(art_precioCompra,2) Order By art_id Separator '|') From Articulos Where art_id In (13001,13002)"))
+        Assert.Equal("1.20|0.80", Leer("Select group_concat(round(inv_precio,2) Order By inv_art_id Separator '|') From Inventario Where inv_art_id In (13001,13002)"))
         Dim kardex As New PrineRa.FrmKardex
         Try
             kardex.Show()
@@ -97,6 +100,7 @@ Public Class InventarioTests
         End Try
         Assert.Equal("10|5", Stock())
         Assert.Equal("13001:2:6|13002:2:3|13001:3:4|13002:3:2", Saldos())
+        Assert.Equal("1.20|1.20|0.80|0.80", Leer("Select group_concat(round(inv_precio,2) Order By inv_art_id Separator '|') From Inventario Where inv_art_id In (13001,13002)"))
     End Sub
 
 
@@ -257,7 +261,7 @@ Public Class InventarioTests
         Ejecutar("Delete From SaldoArticulo Where sald_art_id Between 13000 And 13999")
         Ejecutar("Delete From InventarioVigente Where inv_id Between 13000 And 13999")
         Ejecutar("Delete From Articulos Where art_id Between 13000 And 13999")
-        Ejecutar("Insert Into Articulos (art_id,art_nombre,art_est_id,art_stock,art_precioCompra,art_precioventa,art_clas_id) Values (13001,'PRUEBA I13 LAPIZ',1,10,1,2,1),(13002,'PRUEBA I13 BORRADOR',1,5,1,2,1)")
+        Ejecutar("Insert Into Articulos (art_id,art_nombre,art_est_id,art_stock,art_precioCompra,art_precioventa,art_clas_id) Values (13001,'PRUEBA I13 LAPIZ',1,10,1.2,2,1),(13002,'PRUEBA I13 BORRADOR',1,5,0.8,2,1)")
         Ejecutar("Insert Into SaldoArticulo (sald_art_id,sald_alm_id,sald_cantidad,sald_costo) Values (13001,2,10,1),(13002,2,5,1)")
         Ejecutar("Insert Into InventarioVigente (inv_id) Values (13001),(13002)")
     End Sub
