@@ -516,7 +516,7 @@ BEGIN
     AND (p_NroDocumento IS NULL OR CONCAT(v.ven_serie, '-', v.ven_numdoc) LIKE CONCAT('%', p_NroDocumento, '%'))
     AND (p_EstadoNC IS NULL OR p_EstadoNC =
          CASE WHEN n.nc_estado LIKE 'ANULAD%' THEN 'Anulada'
-              WHEN n.nc_estadoSunat = 'ACEPTADO' THEN 'Aceptada'
+              WHEN n.nc_estadoSunat = 'ACEPTADO' OR n.nc_estado = 'ENVIADO' THEN 'Aceptada'
               WHEN n.nc_estadoSunat LIKE 'RECHAZAD%' THEN 'Rechazada'
               ELSE 'Registrada' END)
   ORDER BY n.nc_feha, n.nc_id;

@@ -2,8 +2,8 @@ Partial Public Class FRMRegistroVentas
     Inherits System.Windows.Forms.Form
 
     Private Sub btncerrar_Click(sender As Object, e As EventArgs) Handles btncerrar.Click
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
 

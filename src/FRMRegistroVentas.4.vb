@@ -313,7 +313,8 @@ Partial Public Class FRMRegistroVentas
     Private Sub btn_Click(sender As Object, e As EventArgs) Handles btn.Click
         Dim tipo_comprobante As String = If(UCase(Strings.Left(txtserie.Text, 1)) = "F", "01", "03")
         lblmensaje.Text = ctrl.urlPDF("<USUARIO_OSE>", "<CLAVE_OSE>", My.Settings.OseBackendRuta & "getPdfURL", tipo_comprobante, txtserie.Text, Val(txtnumdoc.Text))
-        Process.Start(lblmensaje.Text)
+        ' Mono hands only an existing file to the desktop's opener, so a link goes to xdg-open itself.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", lblmensaje.Text) Else Process.Start(lblmensaje.Text)
     End Sub
 
 End Class

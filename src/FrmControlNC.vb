@@ -101,8 +101,9 @@ Public Class FrmControlNC
                 .Value = DBNull.Value
             })
             Else
+                ' The combo holds plain items: the sale's doc_id, 5 FacturaElectronica or 6 BoletaElectronica.
                 parametros.Add(New SqlParameter("@TipoDocumento", SqlDbType.Int) With {
-                .Value = Convert.ToInt32(cboTipoDocumento.SelectedValue)
+                .Value = If(cboTipoDocumento.Text = "Factura", 5, 6)
             })
             End If
 

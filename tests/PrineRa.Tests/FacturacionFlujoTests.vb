@@ -123,6 +123,7 @@ Public Class FacturacionFlujoTests
     <Fact>
     Public Sub NotaDeCreditoDeFacturaYBoletaEnviadaAlOseYAlPse()
         Dim principal = Entrar()
+        Dim notas As New List(Of Integer)
         Try
             For Each caso In {New With {.Ruc = "20180001801", .Serie = "FP01", .Opcion = "F"}, New With {.Ruc = "18000180", .Serie = "BP01", .Opcion = "B"}}
                 Dim ven_id = Vender(caso.Ruc)
@@ -155,8 +156,22 @@ Public Class FacturacionFlujoTests
                 nc.BtnVerNC.PerformClick()
                 Assert.Equal("ENVIADO", ElegirNota(nc, ven_id).Cells("EstadoDoc").Value)
                 Assert.Equal({"La Nota de Credito ya fue enviada a SUNAT"}, Mensajes(Sub() nc.btnenvionubefact.PerformClick()))
+                notas.Add(CInt(Leer("Select nc_id From NotaCredito Where nc_ven_id=@p0", ven_id)))
                 nc.Close()
             Next
+            ' In the notes' control each is listed under its own document type, and as Aceptada.
+            Menu(principal, "Control de Notas de Crédito")
+            Dim control = principal.PanelContenedor.Controls.OfType(Of PrineRa.FrmControlNC)().Single()
+            Dim listadas = Function(tipo As String, estado As String)
+                               control.cboTipoDocumento.SelectedItem = tipo
+                               control.cboEstadoNC.SelectedItem = estado
+                               control.btnBuscar.PerformClick()
+                               Return control.dgvNotasCredito.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells("NC_Id").Value)).Intersect(notas)
+                           End Function
+            Assert.Equal({notas(0)}, listadas("Factura", "Todos"))
+            Assert.Equal({notas(1)}, listadas("Boleta", "Todos"))
+            Assert.Equal(notas, listadas("Todos", "Aceptada"))
+            Assert.Empty(listadas("Todos", "Registrada"))
         Finally
             principal.Dispose()
         End Try

@@ -246,6 +246,10 @@ Public Class VentasFlujoTests
         Articulos() : Clientes()
         Dim ven_id As Integer
         Dim desde = New FileInfo(LogEFacturacion).Length
+        ' The link opens in the browser xdg-open is given, here one that saves the PDF.
+        Dim archivo = Path.Combine(Path.GetTempPath(), "prinera-venta-22.pdf")
+        File.Delete(archivo)
+        Environment.SetEnvironmentVariable("BROWSER", "curl -s -o " & archivo & " %s")
         Dim textos = EnRegistroVentas(Sub(rv)
                                           ven_id = NuevaVentaRegistro(rv, "PRUEBA I17 COMERCIAL SAC", "FacturaElectronica", "Contado")
                                           ' The lines' cell clicks and the article boxes' changes leave the sale as it is.
@@ -253,11 +257,7 @@ Public Class VentasFlujoTests
                                           rv.txtart_id.Text = "17002" : rv.txtartnombre.Text = "PRUEBA I17 PAPEL BOND"
                                           Assert.Equal(2, rv.DataGridView1.Rows.Count)
                                           rv.btnfacturar.PerformClick()
-                                          Try
-                                              rv.btn.PerformClick()
-                                          Catch ex As ComponentModel.Win32Exception
-                                              ' No URL opener on this machine; the link is already on the screen.
-                                          End Try
+                                          rv.btn.PerformClick()
                                           Assert.StartsWith("http", rv.lblmensaje.Text)
                                           EnDialogo(Of PrineRa.FRMGuiaDeRemision)(Sub() rv.btngenerarguia.PerformClick(),
                                                                                   Sub(guia) Assert.Equal(CStr(ven_id), guia.txtguia_ven_id.Text))
@@ -265,6 +265,12 @@ Public Class VentasFlujoTests
         Assert.Contains("getPdfURL", LogDesde(desde))
         Assert.Contains("F001", LogDesde(desde))
         Assert.Equal(85D, CDec(Leer("Select Ven_monto From Ventas Where ven_id=@p0", ven_id)))
+        Dim limite = Date.Now.AddSeconds(10)
+        While Not File.Exists(archivo) AndAlso Date.Now < limite
+            Threading.Thread.Sleep(100)
+        End While
+        Threading.Thread.Sleep(300)
+        Assert.StartsWith("%PDF", File.ReadAllText(archivo))
     End Sub
 
     ''' <summary>From the program's start, the corporate list's "Nuevo" opens FrmRegistroVentaNew; accion runs in it, answering Yes to each MsgBox.</summary>
@@ -371,6 +377,23 @@ Public Class VentasFlujoTests
         End Try
         Assert.Equal(0, CInt(Leer("Select count(*) From Inventario Where inv_tipoInv_id=2 And inv_Doc_id=@p0", ven_id)))
         Ejecutar("Delete From Ventas Where ven_id=@p0", ven_id)
+    End Sub
+
+    <Fact>
+    Public Sub RegistroVentasCerrarVuelveAlControlYSeAbreOtraVez()
+        Dim cerradas As Integer
+        EnControl(Sub(control)
+                      For vez = 1 To 2
+                          ConTimer(Function()
+                                       Dim rv = Application.OpenForms.OfType(Of PrineRa.FRMRegistroVentas)().FirstOrDefault(Function(f) f.Visible)
+                                       If rv Is Nothing Then Return False
+                                       rv.btncerrar.PerformClick()
+                                       cerradas += 1
+                                       Return True
+                                   End Function, Sub() control.btnventas.PerformClick())
+                      Next
+                  End Sub)
+        Assert.Equal(2, cerradas)
     End Sub
 
     <Fact>
