@@ -1717,8 +1717,9 @@ CREATE PROCEDURE spClienteCombo()
   SELECT cli_id AS ClienteID, cli_nombre AS ClienteNombre FROM Clientes WHERE cli_estado = 'Activo' ORDER BY cli_nombre//
 
 DROP PROCEDURE IF EXISTS spFormaPago//
+-- FrmNuevacotizacion's payment condition: its save looks the name up in CondicionPago, its load sets the cpag_id.
 CREATE PROCEDURE spFormaPago()
-  SELECT fpago_id AS formapagoID, fpago_nombre AS FormaPagoNombre FROM FormaPago ORDER BY fpago_id//
+  SELECT cpag_id AS formapagoID, cpag_nombre AS FormaPagoNombre FROM CondicionPago ORDER BY cpag_id//
 
 -- 19 values in Cotizacion's column order (the 11th is ven_estcompra, the 19th the warehouse). Two names
 -- for the same insert: frmCotizacion calls sp_Cotiza_insert, FrmNuevacotizacion sp_CotizacionInsert.

@@ -400,7 +400,7 @@ Partial Public Class FrmCotizacionNew
                 PanelDetalle.Enabled = True
 
                 btnguardar.Enabled = True
-                btnbuscar.Enabled = False
+                btnbuscar.Enabled = True
                 btnAprobar.Enabled = False
                 btnRechazar.Enabled = False
                 btnAnular.Enabled = False

@@ -506,6 +506,7 @@ Partial Public Class FrmCotizacionNew
             txtArticulo.Text = .Cells("Articulo").Value.ToString()
             txtcantidad.Text = .Cells("Cantidad").Value.ToString()
             TxtPreciov.Text = .Cells("Precio").Value.ToString()
+            TxtCostoUnitario.Text = .Cells("CostoUnitario").Value.ToString()
             ' Through TextChanged this also writes TxtPreciov again, with the same value.
             TxtPrecioN.Text = .Cells("Precio").Value.ToString()
         End With

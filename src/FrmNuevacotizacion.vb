@@ -42,7 +42,7 @@ Public Class FrmNuevacotizacion
             Dim codart As Long
             codart = Val(txtart_id.Text)
             If codart = 0 Or txtart_id.Text = "" Then
-                frmBuscarArticuloscoti.Show()
+                frmBuscarArticuloscoti.Show(Me)
             Else
                 xsql = "spSaldoArt " & codart
                 Dim dt8 As New DataTable
@@ -54,7 +54,7 @@ Public Class FrmNuevacotizacion
                     txtartstock.Text = dt8.Rows(0).Item(3)
                     txtvencant.Focus()
                 Else
-                    frmBuscarArticuloscoti.Show()
+                    frmBuscarArticuloscoti.Show(Me)
                 End If
             End If
         End If
@@ -62,7 +62,7 @@ Public Class FrmNuevacotizacion
 
     Private Sub TextBox8_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles txtart_id.MouseDoubleClick
         frmBuscarArticuloscoti.almacen = CboAlmacen.Text
-        frmBuscarArticuloscoti.Show()
+        frmBuscarArticuloscoti.Show(Me)
     End Sub
 
     Private Sub txtvencant_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtvencant.KeyPress
@@ -111,8 +111,6 @@ Public Class FrmNuevacotizacion
         Dim xprecio, T, xsubt_vent As Double
         Dim xven_coti_id, xsql2 As String
         Dim max As String
-        DgvDetalle.Enabled = False
-        DgvDetalle.Visible = False
 
         xfecha = dtpfecha.Text
         Dim xobserva As String
@@ -712,7 +710,6 @@ Public Class FrmNuevacotizacion
     End Sub
     Dim cad As String
     Private Sub FrmNuevacotizacion_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.DgvDetalle.Visible = False
         Dim dt7 As DataTable
         xnew = False
         cad = "spClienteCombo"

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 ''' <summary>
-''' Search window for quotation products. Selecting a row writes into the frmCotizacion fields and
-''' closes this window.
+''' Search window for quotation products. Selecting a row writes into the fields of the quotation screen
+''' that opened it (frmCotizacion or FrmNuevacotizacion) and closes this window.
 ''' </summary>
 Public Class frmBuscarArticuloscoti
     Dim ctrl As New claseBD
@@ -38,31 +38,32 @@ Public Class frmBuscarArticuloscoti
         ' Any exception is dropped. A failure partway leaves the fields set so far in place and
         ' this window open.
         Try
+            Dim campo = Destino()
             If num = True Then
-                frmCotizacion.txtart_id.Text = DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex - 1).Value
-                frmCotizacion.txtartnombre.Text = DataGridView1.Item(2, DataGridView1.CurrentCell.RowIndex - 1).Value
-                frmCotizacion.txtartprecioventa.Text = DataGridView1.Item(4, DataGridView1.CurrentCell.RowIndex - 1).Value
-                frmCotizacion.txtartprecioventamayor.Text = DataGridView1.Item(5, DataGridView1.CurrentCell.RowIndex - 1).Value
+                campo("txtart_id").Text = DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex - 1).Value
+                campo("txtartnombre").Text = DataGridView1.Item(2, DataGridView1.CurrentCell.RowIndex - 1).Value
+                campo("txtartprecioventa").Text = DataGridView1.Item(4, DataGridView1.CurrentCell.RowIndex - 1).Value
+                campo("txtartprecioventamayor").Text = DataGridView1.Item(5, DataGridView1.CurrentCell.RowIndex - 1).Value
 
-                frmCotizacion.txtartstock.Text = DataGridView1.Item(6, DataGridView1.CurrentCell.RowIndex - 1).Value
-                frmCotizacion.txtPrecioDist.Text = DataGridView1.Item(6, DataGridView1.CurrentCell.RowIndex - 1).Value
+                campo("txtartstock").Text = DataGridView1.Item(6, DataGridView1.CurrentCell.RowIndex - 1).Value
+                campo("txtPrecioDist").Text = DataGridView1.Item(6, DataGridView1.CurrentCell.RowIndex - 1).Value
             Else
                 ' Cell indices follow the designer column order: 0 art_id, 2 articulo, 4
                 ' precioventa, 5 precioventamayor, 6 stockreal, 9 PrecioDist. Reordering the grid
                 ' columns changes what is copied.
-                frmCotizacion.txtart_id.Text = DataGridView1.CurrentRow.Cells(0).Value
-                frmCotizacion.txtartnombre.Text = DataGridView1.CurrentRow.Cells(2).Value
-                frmCotizacion.txtartprecioventa.Text = DataGridView1.CurrentRow.Cells(4).Value
-                frmCotizacion.txtartprecioventamayor.Text = DataGridView1.CurrentRow.Cells(5).Value
-                frmCotizacion.txtartstock.Text = DataGridView1.CurrentRow.Cells(6).Value
-                frmCotizacion.txtPrecioDist.Text = DataGridView1.CurrentRow.Cells(9).Value
+                campo("txtart_id").Text = DataGridView1.CurrentRow.Cells(0).Value
+                campo("txtartnombre").Text = DataGridView1.CurrentRow.Cells(2).Value
+                campo("txtartprecioventa").Text = DataGridView1.CurrentRow.Cells(4).Value
+                campo("txtartprecioventamayor").Text = DataGridView1.CurrentRow.Cells(5).Value
+                campo("txtartstock").Text = DataGridView1.CurrentRow.Cells(6).Value
+                campo("txtPrecioDist").Text = DataGridView1.CurrentRow.Cells(9).Value
             End If
             num = False
             ' Quantity and amount are cleared so values typed for the previous product are not
             ' kept with the new one.
-            frmCotizacion.txtvencant.Clear()
-            frmCotizacion.txtvenimporte.Clear()
-            frmCotizacion.txtvencant.Focus()
+            campo("txtvencant").Clear()
+            campo("txtvenimporte").Clear()
+            campo("txtvencant").Focus()
             ' Closed once the double click is over: Mono's grid reads the mouse position after this handler.
             BeginInvoke(New MethodInvoker(AddressOf Close))
         Catch ex As Exception
@@ -70,31 +71,38 @@ Public Class frmBuscarArticuloscoti
         End Try
     End Sub
 
+    ''' <summary>The boxes, by name, of the quotation screen that opened this search (Show(owner)), else frmCotizacion's.</summary>
+    Private Function Destino() As Func(Of String, Object)
+        Dim frm As Form = If(Owner, frmCotizacion)
+        Return Function(nombre As String) frm.Controls.Find(nombre, True)(0)
+    End Function
+
     ''' <summary>
     ''' Enter on the grid picks the row the same way a double-click does.
     ''' </summary>
     Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyDown
         If e.KeyCode = Keys.Enter Then
             Try
+                Dim campo = Destino()
                 If num = True Then
-                    frmCotizacion.txtart_id.Text = DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex - 1).Value
-                    frmCotizacion.txtartnombre.Text = DataGridView1.Item(2, DataGridView1.CurrentCell.RowIndex - 1).Value
-                    frmCotizacion.txtartprecioventa.Text = DataGridView1.Item(4, DataGridView1.CurrentCell.RowIndex - 1).Value
-                    frmCotizacion.txtartprecioventamayor.Text = DataGridView1.Item(5, DataGridView1.CurrentCell.RowIndex - 1).Value
-                    frmCotizacion.txtartstock.Text = DataGridView1.Item(6, DataGridView1.CurrentCell.RowIndex - 1).Value
-                    frmCotizacion.txtPrecioDist.Text = DataGridView1.Item(9, DataGridView1.CurrentCell.RowIndex - 1).Value
+                    campo("txtart_id").Text = DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex - 1).Value
+                    campo("txtartnombre").Text = DataGridView1.Item(2, DataGridView1.CurrentCell.RowIndex - 1).Value
+                    campo("txtartprecioventa").Text = DataGridView1.Item(4, DataGridView1.CurrentCell.RowIndex - 1).Value
+                    campo("txtartprecioventamayor").Text = DataGridView1.Item(5, DataGridView1.CurrentCell.RowIndex - 1).Value
+                    campo("txtartstock").Text = DataGridView1.Item(6, DataGridView1.CurrentCell.RowIndex - 1).Value
+                    campo("txtPrecioDist").Text = DataGridView1.Item(9, DataGridView1.CurrentCell.RowIndex - 1).Value
                 Else
-                    frmCotizacion.txtart_id.Text = DataGridView1.CurrentRow.Cells(0).Value
-                    frmCotizacion.txtartnombre.Text = DataGridView1.CurrentRow.Cells(2).Value
-                    frmCotizacion.txtartprecioventa.Text = DataGridView1.CurrentRow.Cells(4).Value
-                    frmCotizacion.txtartprecioventamayor.Text = DataGridView1.CurrentRow.Cells(5).Value
-                    frmCotizacion.txtartstock.Text = DataGridView1.CurrentRow.Cells(6).Value
-                    frmCotizacion.txtPrecioDist.Text = DataGridView1.CurrentRow.Cells(9).Value
+                    campo("txtart_id").Text = DataGridView1.CurrentRow.Cells(0).Value
+                    campo("txtartnombre").Text = DataGridView1.CurrentRow.Cells(2).Value
+                    campo("txtartprecioventa").Text = DataGridView1.CurrentRow.Cells(4).Value
+                    campo("txtartprecioventamayor").Text = DataGridView1.CurrentRow.Cells(5).Value
+                    campo("txtartstock").Text = DataGridView1.CurrentRow.Cells(6).Value
+                    campo("txtPrecioDist").Text = DataGridView1.CurrentRow.Cells(9).Value
                 End If
                 num = False
-                frmCotizacion.txtvencant.Clear()
-                frmCotizacion.txtvenimporte.Clear()
-                frmCotizacion.txtvencant.Focus()
+                campo("txtvencant").Clear()
+                campo("txtvenimporte").Clear()
+                campo("txtvencant").Focus()
                 Me.Close()
             Catch ex As Exception
             End Try

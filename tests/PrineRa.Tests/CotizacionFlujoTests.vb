@@ -152,23 +152,31 @@ Public Class CotizacionFlujoTests
 
     <Fact>
     Public Sub NuevaCotizacionSeGuardaConSusLineas()
-        Dim frm As New PrineRa.FrmNuevacotizacion
+        Dim frm = PrineRa.My.MyProject.Forms.FrmNuevacotizacion
         Try
             frm.Show()
             frm.btnnuevo.PerformClick()
             frm.CboCliente.SelectedIndex = frm.CboCliente.FindStringExact(ClienteA)
+            frm.CboFormaPago.SelectedIndex = frm.CboFormaPago.FindStringExact("Credito 30 dias")
             Assert.Equal({"El Almacen no fue seleccionado"}, Mensajes(Sub() frm.btnguardar.PerformClick()))
             frm.CboAlmacen.Text = "AlmacenCentral"
             Assert.Empty(Mensajes(Sub() frm.btnguardar.PerformClick()))
             Dim id = CInt(frm.txtven_id.Text)
-            For Each linea In {New String() {"16001", "3"}, New String() {"16002", "2"}}
-                frm.txtart_id.Text = linea(0)
+            ' Both lines picked through the article search, which the screen opens on an empty code.
+            For Each linea In {New String() {Lapiz, "3"}, New String() {Regla, "2"}}
                 Tecla(frm.txtart_id, Chr(13))
+                Dim art = Application.OpenForms.OfType(Of PrineRa.frmBuscarArticuloscoti)().Single()
+                art.txtdato.Text = linea(0)
+                art.DataGridView1.CurrentCell = art.DataGridView1(0, 0)
+                Evento(art.DataGridView1, "OnDoubleClick")
+                Application.DoEvents()
+                Assert.Equal(linea(0), frm.txtartnombre.Text)
                 frm.txtvencant.Text = linea(1)
                 Assert.Empty(Mensajes(Sub() frm.btnagregar.PerformClick()))
             Next
-            Assert.Equal("16001 PROF 15.50 Cotizacion", String.Join(" ", Filas("Select q.ven_cli_id,Serie,Monto,Estado From V_Cotizacion v Join Cotizacion q On q.ven_id=v.id Where id=@p0", id)))
+            Assert.Equal("16001 PROF 15.50 Cotizacion 3", String.Join(" ", Filas("Select q.ven_cli_id,Serie,Monto,Estado,ven_cpago_id From V_Cotizacion v Join Cotizacion q On q.ven_id=v.id Where id=@p0", id)))
             Assert.Equal({"16001 3.000 2.5000", "16002 2.000 4.0000"}, Filas("Select dtcoti_art_id,dtcoti_cantidad,dtcoti_precio From DTCotizacion Where dtcoti_coti_id=@p0 Order By dtcoti_id", id))
+            Assert.True(frm.DgvDetalle.Visible)
             Assert.Equal(2, frm.DgvDetalle.Rows.Count)
         Finally
             frm.Dispose()
@@ -293,6 +301,45 @@ Public Class CotizacionFlujoTests
             Assert.Equal(6, CInt(Leer("Select ven_estcoti_id From Cotizacion Where ven_id=@p0", id)))
         Finally
             frm.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CotizacionV2LineaEditadaGuardaSuCosto()
+        Dim frm = CotizarV2(ClienteA)
+        Try
+            GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.dgvDetalle, {New DataGridViewCellEventArgs(0, 0)})
+            frm.txtcantidad.Text = "4"
+            Assert.Empty(Mensajes(Sub() frm.btnagregar.PerformClick()))
+            Assert.Equal({"La cotización fue actualizada correctamente."}, Mensajes(Sub() frm.btnguardar.PerformClick()))
+            Assert.Equal({"16001 4.000 1.0000", "16002 2.000 2.0000"}, Filas("Select dtcoti_art_id,dtcoti_cantidad,dtcoti_costounitario From DTCotizacion Where dtcoti_coti_id=@p0 Order By dtcoti_art_id", frm.CotiId))
+        Finally
+            frm.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CotizacionV2GuardadaAntesSeBuscaApruebaYVende()
+        Dim id = CotizarV2(ClienteB, True).CotiId
+        Dim principal = Entrar()
+        Try
+            principal.BtnCotizacion.PerformClick()
+            Dim frm = Application.OpenForms.OfType(Of PrineRa.FrmCotizacionNew)().Single()
+            ConTimer(Function()
+                         Dim dlg = Application.OpenForms.OfType(Of PrineRa.FrmCotizacioncorporativa)().FirstOrDefault(Function(f) f.Visible)
+                         If dlg Is Nothing Then Return False
+                         dlg.txtCliente.Text = "PRUEBA I16 LIBRERIA"
+                         dlg.btnBuscar.PerformClick()
+                         dlg.btnAceptar.PerformClick()
+                         Return True
+                     End Function, Sub() frm.btnbuscar.PerformClick())
+            Assert.Equal(id, frm.CotiId)
+            Contestando(DialogResult.Yes, Sub() frm.btnAprobar.PerformClick())
+            Contestando(DialogResult.Yes, Sub() frm.btnGenerarVenta.PerformClick())
+            Assert.Equal(2, CInt(Leer("Select ven_estcoti_id From Cotizacion Where ven_id=@p0", id)))
+            Assert.Equal(41.5D, CDec(Leer("Select Ven_monto From Ventas Where ven_coti_id=@p0", id)))
+        Finally
+            principal.Dispose()
         End Try
     End Sub
 

@@ -164,7 +164,7 @@ Public Class CotizacionTests
         Dim frm As New PrineRa.FrmNuevacotizacion
         Try
             Assert.Empty(Mensajes(Sub() frm.Show()))
-            Assert.Equal({"EFECTIVO", "TARJETA", "TRANSFERENCIA"}, frm.CboFormaPago.Items.Cast(Of Object)().Take(3).Select(Function(x) frm.CboFormaPago.GetItemText(x)))
+            Assert.Equal({"Contado", "Credito 15 dias", "Credito 30 dias"}, frm.CboFormaPago.Items.Cast(Of Object)().Take(3).Select(Function(x) frm.CboFormaPago.GetItemText(x)))
             Assert.Equal(1, CInt(frm.CboFormaPago.SelectedValue))
             Assert.Equal({"Cancelado Parcial", "Cancelado Total", "Pendiente"}, frm.cboepagnombre.Items.Cast(Of Object)().Select(Function(x) CStr(x)).OrderBy(Function(x) x))
             Assert.Equal("Pendiente", frm.cboepagnombre.Text)
