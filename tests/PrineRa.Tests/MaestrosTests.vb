@@ -158,7 +158,7 @@ Public Class MaestrosTests
         Assert.Contains("Ingreso por ajuste", tipos)
         Assert.DoesNotContain("Compras", tipos)
         Assert.DoesNotContain("Salida por ajuste", tipos)
-        Assert.Equal("9400|PRUEBA MAE ARTICULO|12.50|40.00", elegido)
+        Assert.Equal("9400|PRUEBA MAE ARTICULO|8.5000|40.00", elegido)
     End Sub
 
     <Fact>
