@@ -282,21 +282,13 @@ Public Class CotizacionFlujoTests
         Dim frm = CotizarV2(ClienteA)
         Try
             Contestando(DialogResult.Yes, Sub() frm.btnAprobar.PerformClick())
-            Dim buscar = Sub() ConTimer(Function()
-                                            Dim dlg = Application.OpenForms.OfType(Of PrineRa.FrmCotizacioncorporativa)().FirstOrDefault(Function(f) f.Visible)
-                                            If dlg Is Nothing Then Return False
-                                            dlg.txtCliente.Text = "PRUEBA I16 LIBRERIA"
-                                            dlg.btnBuscar.PerformClick()
-                                            dlg.btnAceptar.PerformClick()
-                                            Return True
-                                        End Function, Sub() frm.btnbuscar.PerformClick())
-            buscar()
+            BuscarLibreria(frm)
             Assert.Equal(id, frm.CotiId)
             Assert.Equal({True, True, True}, {frm.btnAprobar.Enabled, frm.btnRechazar.Enabled, frm.btnAnular.Enabled})
             frm.TxtObservaciones.Text = "PRUEBA I16 entrega en sede"
             Assert.Equal({"La cotización fue actualizada correctamente."}, Mensajes(Sub() frm.btnguardar.PerformClick()))
             Assert.Equal("1 PRUEBA I16 entrega en sede", String.Join(" ", Filas("Select Count(*),Max(Ven_Observa) From Cotizacion Where ven_cli_id=16002")))
-            buscar()
+            BuscarLibreria(frm)
             Contestando(DialogResult.Yes, Sub() frm.btnAnular.PerformClick())
             Assert.Equal(6, CInt(Leer("Select ven_estcoti_id From Cotizacion Where ven_id=@p0", id)))
         Finally
@@ -325,14 +317,7 @@ Public Class CotizacionFlujoTests
         Try
             principal.BtnCotizacion.PerformClick()
             Dim frm = Application.OpenForms.OfType(Of PrineRa.FrmCotizacionNew)().Single()
-            ConTimer(Function()
-                         Dim dlg = Application.OpenForms.OfType(Of PrineRa.FrmCotizacioncorporativa)().FirstOrDefault(Function(f) f.Visible)
-                         If dlg Is Nothing Then Return False
-                         dlg.txtCliente.Text = "PRUEBA I16 LIBRERIA"
-                         dlg.btnBuscar.PerformClick()
-                         dlg.btnAceptar.PerformClick()
-                         Return True
-                     End Function, Sub() frm.btnbuscar.PerformClick())
+            BuscarLibreria(frm)
             Assert.Equal(id, frm.CotiId)
             Contestando(DialogResult.Yes, Sub() frm.btnAprobar.PerformClick())
             Contestando(DialogResult.Yes, Sub() frm.btnGenerarVenta.PerformClick())
@@ -424,6 +409,18 @@ Public Class CotizacionFlujoTests
         If cerrar Then frm.Dispose()
         Return frm
     End Function
+
+    ''' <summary>FrmCotizacionNew's Buscar: the LIBRERIA client's quotation picked in FrmCotizacioncorporativa.</summary>
+    Private Sub BuscarLibreria(frm As PrineRa.FrmCotizacionNew)
+        ConTimer(Function()
+                     Dim dlg = Application.OpenForms.OfType(Of PrineRa.FrmCotizacioncorporativa)().FirstOrDefault(Function(f) f.Visible)
+                     If dlg Is Nothing Then Return False
+                     dlg.txtCliente.Text = "PRUEBA I16 LIBRERIA"
+                     dlg.btnBuscar.PerformClick()
+                     dlg.btnAceptar.PerformClick()
+                     Return True
+                 End Function, Sub() frm.btnbuscar.PerformClick())
+    End Sub
 
     Private Sub ElegirCliente(frm As PrineRa.FrmCotizacionNew, texto As String)
         EnDialogo(Of PrineRa.FrmBucarcliente)(Sub() Tecla(frm.txtRUC, Keys.Enter),

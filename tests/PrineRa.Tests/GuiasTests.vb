@@ -99,10 +99,7 @@ Public Class GuiasTests
         Dim desde = New FileInfo(LogEFacturacion).Length
         Dim textos As New List(Of String)
         Dim numero As String = Nothing, respuesta As String = Nothing, pdf As String = Nothing
-        ' The link opens in the browser xdg-open is given, here one that saves the PDF.
-        Dim archivo = Path.Combine(Path.GetTempPath(), "prinera-guia-19.pdf")
-        File.Delete(archivo)
-        Environment.SetEnvironmentVariable("BROWSER", "curl -s -o " & archivo & " %s")
+        Dim archivo = NavegadorQueGuarda("prinera-guia-19.pdf")
         EnGuia(Sub(g)
                    LlenarGuia(g, 19002, "I19-001", "MIRAFLORES")
                    textos.AddRange(Mensajes(Sub() g.btnguardar.PerformClick()))
@@ -120,12 +117,7 @@ Public Class GuiasTests
         Assert.Contains($"""operacion"":""generar_guia"",""tipo_de_comprobante"":7,""serie"":""T001"",""numero"":{numero}", log)
         Assert.Contains($"""operacion"":""consultar_guia"",""tipo_de_comprobante"":7,""serie"":""T001"",""numero"":""{numero}""", log)
         Assert.Contains($"/pdf/T001-{numero}""", pdf)
-        Dim limite = Date.Now.AddSeconds(10)
-        While Not File.Exists(archivo) AndAlso Date.Now < limite
-            Threading.Thread.Sleep(100)
-        End While
-        Threading.Thread.Sleep(300)
-        Assert.StartsWith("%PDF", File.ReadAllText(archivo))
+        Assert.StartsWith("%PDF", Guardado(archivo))
     End Sub
 
     <Fact>

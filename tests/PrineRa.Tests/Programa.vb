@@ -150,6 +150,24 @@ Friend Module Programa
         Return ""
     End Function
 
+    ''' <summary>Makes the browser xdg-open is given one that saves the page it opens in a temporary file of this name; its path.</summary>
+    Function NavegadorQueGuarda(nombre As String) As String
+        Dim archivo = Path.Combine(Path.GetTempPath(), nombre)
+        File.Delete(archivo)
+        Environment.SetEnvironmentVariable("BROWSER", "curl -s -o " & archivo & " %s")
+        Return archivo
+    End Function
+
+    ''' <summary>The text of the file that browser saved, waiting for it.</summary>
+    Function Guardado(archivo As String) As String
+        Dim limite = Date.Now.AddSeconds(10)
+        While Not File.Exists(archivo) AndAlso Date.Now < limite
+            Threading.Thread.Sleep(100)
+        End While
+        Threading.Thread.Sleep(300)
+        Return File.ReadAllText(archivo)
+    End Function
+
     ''' <summary>Fills the login as a user does: "Local", user, password and the first store.</summary>
     Sub LlenarLogin(login As PrineRa.FrmLogin, usuario As String, clave As String)
         login.optlocal.Checked = True

@@ -246,10 +246,7 @@ Public Class VentasFlujoTests
         Articulos() : Clientes()
         Dim ven_id As Integer
         Dim desde = New FileInfo(LogEFacturacion).Length
-        ' The link opens in the browser xdg-open is given, here one that saves the PDF.
-        Dim archivo = Path.Combine(Path.GetTempPath(), "prinera-venta-22.pdf")
-        File.Delete(archivo)
-        Environment.SetEnvironmentVariable("BROWSER", "curl -s -o " & archivo & " %s")
+        Dim archivo = NavegadorQueGuarda("prinera-venta-22.pdf")
         Dim textos = EnRegistroVentas(Sub(rv)
                                           ven_id = NuevaVentaRegistro(rv, "PRUEBA I17 COMERCIAL SAC", "FacturaElectronica", "Contado")
                                           ' The lines' cell clicks and the article boxes' changes leave the sale as it is.
@@ -265,12 +262,7 @@ Public Class VentasFlujoTests
         Assert.Contains("getPdfURL", LogDesde(desde))
         Assert.Contains("F001", LogDesde(desde))
         Assert.Equal(85D, CDec(Leer("Select Ven_monto From Ventas Where ven_id=@p0", ven_id)))
-        Dim limite = Date.Now.AddSeconds(10)
-        While Not File.Exists(archivo) AndAlso Date.Now < limite
-            Threading.Thread.Sleep(100)
-        End While
-        Threading.Thread.Sleep(300)
-        Assert.StartsWith("%PDF", File.ReadAllText(archivo))
+        Assert.StartsWith("%PDF", Guardado(archivo))
     End Sub
 
     ''' <summary>From the program's start, the corporate list's "Nuevo" opens FrmRegistroVentaNew; accion runs in it, answering Yes to each MsgBox.</summary>
