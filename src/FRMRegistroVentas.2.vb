@@ -9,7 +9,7 @@ Partial Public Class FRMRegistroVentas
 
     Private Sub FRMRegistroVentas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         DataGridView2.Visible = False
-        ' xnew is true only after btnnuevo; btnmodificar sets it back to false.
+        ' xnew is true only after btnnuevo; btnguardar and btnmodificar set it back to false.
         xnew = False
 
         Dim sqlc, sqlcpago, sqlepago, sqldoc, sqlest As String

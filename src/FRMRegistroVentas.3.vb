@@ -97,8 +97,8 @@ Partial Public Class FRMRegistroVentas
                 cMaxcod = Val(txtven_id.Text)
                 sql = cMaxcod & ",'" & ven_fecha & "','" & ven_oc & "'," & ven_coti_id & "," & doc_id & ",'" & ven_serie & "','" & ven_numdoc & "'," & Cli_id & ",'" & Ven_monto & "'," & xus_id & "," & Ven_est & "," & ven_cpag_id & "," & Ven_epag_id & "," & ven_est_id & "," & Ven_igv & ",'" & ven_guia_remision & "','" & ven_fechaVcto & "','" & ven_comentario & "','" & ven_credito & "'"
                 ctrl.actualizaDatos("sp_venta_update " & sql)
-                xnew = False
             End If
+            xnew = False
 
             GroupBox2.Visible = True
             btnguardar.Enabled = False

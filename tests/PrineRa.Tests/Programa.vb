@@ -139,6 +139,7 @@ Friend Module Programa
     Function Impreso(desde As Date, texto As String) As String
         Dim carpeta = New DirectoryInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF"))
         For intento = 1 To 60
+            carpeta.Refresh()
             For Each pdf In If(carpeta.Exists, carpeta.GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= desde).OrderBy(Function(f) f.LastWriteTime), Enumerable.Empty(Of FileInfo)())
                 Dim p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-layout """ & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                 Dim leido = p.StandardOutput.ReadToEnd()

@@ -143,6 +143,24 @@ Public Class VentasFlujoTests
         Assert.Contains("El comprobante 20000000001-01-F001-" & numero & " ha sido aceptado (4 lineas)", LogDesde(desde))
     End Sub
 
+    <Fact>
+    Public Sub RegistroVentasFacturarNubefactEnviaLaVentaNueva()
+        Articulos() : Clientes()
+        Dim ven_id As Integer
+        Dim desde = New FileInfo(LogEFacturacion).Length
+        Dim textos = EnRegistroVentas(Sub(rv)
+                                          ven_id = NuevaVentaRegistro(rv, "PRUEBA I17 COMERCIAL SAC", "FacturaElectronica", "Contado")
+                                          rv.btnfacturarNubefact.PerformClick()
+                                          Assert.Contains("aceptada_por_sunat|true|", rv.lblmensaje.Text)
+                                      End Sub)
+        Assert.Equal({"FACTURA GUARDADA EN TSUNAT"}, textos)
+        Assert.Equal(1, CInt(Leer("Select count(*) From Ventas Where ven_cli_id=17001")))
+        Assert.Equal("F001", Leer("Select ven_serie From Ventas Where ven_id=@p0", ven_id))
+        Dim envio = LogDesde(desde)
+        Assert.Contains("PRUEBA I17 TINTA NEGRA", envio)
+        Assert.Contains("PRUEBA I17 PAPEL BOND", envio)
+    End Sub
+
     ''' <summary>The sale's number as the e-invoice names it, padded to 8 digits.</summary>
     Private Shared Function Numero(ven_id As Integer) As String
         Return Strings.Right("00000000" & CStr(Leer("Select ven_numdoc From Ventas Where ven_id=@p0", ven_id)), 8)
