@@ -139,8 +139,7 @@ Public Class VentasFlujoTests
         Assert.Equal(85D, CDec(Leer("Select Ven_monto From Ventas Where ven_id=@p0", ven_id)))
         Assert.Equal("F001", Leer("Select ven_serie From Ventas Where ven_id=@p0", ven_id))
         Assert.Equal(17001, CInt(Leer("Select ven_cli_id From Ventas Where ven_id=@p0", ven_id)))
-        Dim numero = Strings.Right("00000000" & CStr(Leer("Select ven_numdoc From Ventas Where ven_id=@p0", ven_id)), 8)
-        Assert.Contains("El comprobante 20000000001-01-F001-" & numero & " ha sido aceptado (4 lineas)", LogDesde(desde))
+        Assert.Contains("El comprobante 20000000001-01-F001-" & Numero(ven_id) & " ha sido aceptado (4 lineas)", LogDesde(desde))
     End Sub
 
     <Fact>
