@@ -36,12 +36,17 @@ Public Class FacturacionFlujoTests
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New KeyEventArgs(tecla)})
     End Sub
 
-    ''' <summary>frmventaElectronica as frmcontrolVentas opens it, with a new sale to ruc of the lines (code, quantity).</summary>
-    Private Shared Function VentaElectronica(ruc As String, ParamArray lineas As String()) As PrineRa.FrmventaElectronica
+    ''' <summary>frmventaElectronica as frmcontrolVentas' "Venta Electronica" opens it.</summary>
+    Private Shared Function AbrirVentaElectronica() As PrineRa.FrmventaElectronica
         Dim control As PrineRa.frmcontrolVentas = PrineRa.My.MyProject.Forms.frmcontrolVentas
         control.Show()
         control.btnventaelectronica.PerformClick()
-        Dim frm = Application.OpenForms.OfType(Of PrineRa.FrmventaElectronica)().Single()
+        Return Application.OpenForms.OfType(Of PrineRa.FrmventaElectronica)().Single()
+    End Function
+
+    ''' <summary>frmventaElectronica as frmcontrolVentas opens it, with a new sale to ruc of the lines (code, quantity).</summary>
+    Private Shared Function VentaElectronica(ruc As String, ParamArray lineas As String()) As PrineRa.FrmventaElectronica
+        Dim frm = AbrirVentaElectronica()
         frm.btnfactura.PerformClick()
         frm.txtruc.Text = ruc
         Tecla(frm.txtruc, ChrW(13))
@@ -323,10 +328,7 @@ Public Class FacturacionFlujoTests
     Public Sub ClienteNuevoSeRegistraConsultandoSuRuc()
         Dim principal = Entrar()
         Try
-            Dim control As PrineRa.frmcontrolVentas = PrineRa.My.MyProject.Forms.frmcontrolVentas
-            control.Show()
-            control.btnventaelectronica.PerformClick()
-            Dim frm = Application.OpenForms.OfType(Of PrineRa.FrmventaElectronica)().Single()
+            Dim frm = AbrirVentaElectronica()
             frm.btnfactura.PerformClick()
             frm.txtruc.Text = "20481739021"
             Dim dialogo As Form = Nothing
@@ -357,10 +359,7 @@ Public Class FacturacionFlujoTests
     Public Sub BotonPdfConsultaUnRuc()
         Dim principal = Entrar()
         Try
-            Dim control As PrineRa.frmcontrolVentas = PrineRa.My.MyProject.Forms.frmcontrolVentas
-            control.Show()
-            control.btnventaelectronica.PerformClick()
-            Dim frm = Application.OpenForms.OfType(Of PrineRa.FrmventaElectronica)().Single()
+            Dim frm = AbrirVentaElectronica()
             Dim desde = New FileInfo(LogEFacturacion).Length
             frm.btnpdf.PerformClick()
             Assert.Contains("""ruc"":""10000001""", LogDesde(desde).Replace(" ", ""))
