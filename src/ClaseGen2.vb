@@ -114,6 +114,8 @@ Module ClaseGen2
                         'Asignamos las Decenas
                         '-----------------------
                         Select Case Mid(Num_Ent_Aux, Puntero, 1)
+                            Case "0"
+                                Num_Disparador = "N"
                             Case "1"
                                 If Mid(Num_Ent_Aux, Puntero + 1, 1) = "0" Then
                                     ' Num_Disparador = "S" means the tens word already says the
@@ -268,8 +270,8 @@ Module ClaseGen2
                 '-----------------------------------------
                 If Cont_1 = 4 Then
                     ' For 4 to 6 digit numbers "mil" is always added. For longer ones it is added
-                    ' only if one of the characters at positions 4 to 6 from the left is not "0".
-                    If Mid(Num_Ent_Aux, 6, 1) <> "0" Or Mid(Num_Ent_Aux, 5, 1) <> "0" Or Mid(Num_Ent_Aux, 4, 1) <> "0" Or (Mid(Num_Ent_Aux, 6, 1) = "0" And Mid(Num_Ent_Aux, 5, 1) = "0" And Mid(Num_Ent_Aux, 4, 1) = "0" And Len(Num_Ent_Aux) <= 6) Then
+                    ' only if the thousands group is not all "0".
+                    If Len(Num_Ent_Aux) <= 6 OrElse Mid(Num_Ent_Aux, Len(Num_Ent_Aux) - 5, 3) <> "000" Then
                         Num_Ent_letra = Num_Ent_letra + "mil "
                     End If
                 End If
@@ -288,10 +290,10 @@ Module ClaseGen2
             ' -------------------------------
             If Not Num_Dec_letra = "" Then
                 If Num_Ent_letra = "" Then
-                    Num_letr = "CERO CON 00/100 SOLES"
+                    Num_Ent_letra = "CERO"
                 End If
                 If Num_Dec_letra.Length > 2 Then
-                    Dim converTochar = Mid(Num_Dec_letra, 2, 1)
+                    Dim converTochar = Mid(Num_Dec_letra, 1, 2)
                     Num_letr = String.Concat(Num_Ent_letra, " CON ", converTochar, "/100 SOLES")
                 Else
                     Num_letr = String.Concat(Num_Ent_letra, " CON ", Num_Dec_letra, "/100 SOLES")

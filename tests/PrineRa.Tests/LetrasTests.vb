@@ -6,6 +6,7 @@ Public Class LetrasTests
         Assert.Equal("doscientos cuarenta y cinco  CON 00/100 SOLES", PrineRa.ClaseGen2.Letras("245"))
         Assert.Equal("un mil doscientos treinta y cuatro  CON 56/100 SOLES", PrineRa.ClaseGen2.Letras("1234.56"))
         Assert.Equal("cinco  CON 50/100 SOLES", PrineRa.ClaseGen2.Letras("5.5"))
+        Assert.Equal("cinco  CON 12/100 SOLES", PrineRa.ClaseGen2.Letras("5.125"))
         Assert.Equal("dieciseis  CON 00/100 SOLES", PrineRa.ClaseGen2.Letras("16"))
     End Sub
 
@@ -18,6 +19,9 @@ Public Class LetrasTests
     <Fact>
     Public Sub MilesYMillones()
         Assert.Equal("veinte y un mil  CON 00/100 SOLES", PrineRa.ClaseGen2.Letras("21000"))
+        Assert.Equal("diez mil cinco  CON 00/100 SOLES", PrineRa.ClaseGen2.Letras("10005"))
+        Assert.Equal("un millón quinientos mil  CON 00/100 SOLES", PrineRa.ClaseGen2.Letras("1500000"))
+        Assert.Equal("un millón quinientos  CON 00/100 SOLES", PrineRa.ClaseGen2.Letras("1000500"))
         Assert.Equal("un millón  CON 00/100 SOLES", PrineRa.ClaseGen2.Letras("1000000"))
         Assert.Equal("dos millones  CON 00/100 SOLES", PrineRa.ClaseGen2.Letras("2000000"))
     End Sub
@@ -26,6 +30,7 @@ Public Class LetrasTests
     Public Sub NegativoYCero()
         Assert.Equal("menos quince  CON 00/100 SOLES", PrineRa.ClaseGen2.Letras("-15"))
         Assert.Equal("CERO CON 00/100 SOLES", PrineRa.ClaseGen2.Letras("0"))
+        Assert.Equal("CERO CON 50/100 SOLES", PrineRa.ClaseGen2.Letras("0.50"))
     End Sub
 
     <Fact>
