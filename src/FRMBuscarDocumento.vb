@@ -144,6 +144,7 @@ Public Class FRMBuscarDocumento
     ''' the column order of the query its mode ran.
     ''' </summary>
     Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Select Case Xform
             Case "VENTAS"
                 With FRMRegistroVentas
@@ -195,7 +196,6 @@ Public Class FRMBuscarDocumento
                     .txtnumdoc.Text = numdoc
                     .txtoc.Text = orden
                     .txtclidoc.Text = ruccli
-                    .cbodocnombre.Text = ruccli
                     .cboclinombre.Text = clinombre
                     .txtclidireccion.Text = clidireccion
                     .txtven_coti_id.Text = coti_id
@@ -272,7 +272,6 @@ Public Class FRMBuscarDocumento
                     .txtnumdoc.Text = numdoc
                     .txtObserva.Text = observa
                     .txtclidoc.Text = ruccli
-                    .cbodocnombre.Text = ruccli
                     .cboclinombre.Text = clinombre
                     .txtclidireccion.Text = clidireccion
                     .txtven_coti_id.Text = vendor_id
