@@ -163,7 +163,7 @@ Public Class FRMGuiaDeRemision
         Dim CodDirec2 As Integer
         Dim nro As Integer
 
-        Dim Guiaven_id As Integer = txtguia_ven_id.Text
+        Dim Guiaven_id As Integer = Val(txtguia_ven_id.Text)
         Dim guiaser As String = txtserie.Text
         Dim guiaNro As String
         Dim guiafecemi As Date = dtpfechaemision.Text
@@ -650,7 +650,10 @@ Public Class FRMGuiaDeRemision
                 If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", Trim(respuesta)) Else Process.Start(Trim(respuesta))
                 Return result
             Catch e As WebException
-                Return (New IO.StreamReader(e.Response.GetResponseStream())).ReadToEnd
+                If e.Response Is Nothing Then Return e.Message
+                Using resp As WebResponse = e.Response, reader As New IO.StreamReader(resp.GetResponseStream())
+                    Return reader.ReadToEnd
+                End Using
             End Try
         End Using
     End Function
