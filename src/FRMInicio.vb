@@ -41,9 +41,8 @@ Public Class FRMInicio
         Dim serie, consulta As String
         serie = txtseriefac.Text.Replace("'", "''")
 
-        ' The series is a prefix match, so a partial or empty series matches every series of this
-        ' document type that starts with it.
-        consulta = "select top 1 ven_numdoc from ventas where ven_serie like '" & serie & "%' and Ven_doc_id=1 order by ven_numdoc desc"
+        ' The series is matched exactly, so only sales of this series of this document type count.
+        consulta = "select top 1 ven_numdoc from ventas where ven_serie = '" & serie & "' and Ven_doc_id=1 order by ven_numdoc desc"
         ' This suggests the next number from the highest recorded sale. For example, a last number
         ' of 125 gives 126. Val reads only the leading digits of the result.
         txtnumdocfac.Text = Val(ctrl.buscarid(consulta)) + 1
