@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports System.Globalization
 Public Class FRMRegistroUnidades
     Dim ctrl As New claseBD
     Dim xnew As Boolean
@@ -78,12 +79,12 @@ Public Class FRMRegistroUnidades
         motor = txtmotor.Text.Replace("'", "''")
         año = nudaño.Value
         colores = txtcolor.Text.Replace("'", "''")
-        asientos = Double.Parse(txtasientos.Text)
-        pax = Double.Parse(txtpax.Text)
+        If Not Double.TryParse(txtasientos.Text, asientos) Then MsgBox("Ingrese un valor numérico válido en asientos") : Exit Sub
+        If Not Double.TryParse(txtpax.Text, pax) Then MsgBox("Ingrese un valor numérico válido en pax") : Exit Sub
         tiposervicio = cboTipoServicio.Text.Replace("'", "''")
         observacion = txtobservacion.Text.Replace("'", "''")
-        galonaje = Double.Parse(txtgalonaje.Text)
-        tanqueo = Double.Parse(txttanqueo.Text)
+        If Not Double.TryParse(txtgalonaje.Text, galonaje) Then MsgBox("Ingrese un valor numérico válido en galonaje") : Exit Sub
+        If Not Double.TryParse(txttanqueo.Text, tanqueo) Then MsgBox("Ingrese un valor numérico válido en tanqueo") : Exit Sub
         nroGPS = txtreceptorGPS.Text.Replace("'", "''")
         estado = cboestado.Text.Replace("'", "''")
 
@@ -100,11 +101,11 @@ Public Class FRMRegistroUnidades
         codigo = ctrl.generarCodigo(strVehiID)
         If xnew = True Then
             txtvehi_id.Text = codigo
-            strGuardar = "sp_vehiculo_insert " & codigo & ",'" & fechareg & "','" & nrounidad & "','" & placa & "'," & marID & "," & modID & ",'" & chasis & "','" & motor & "'," & año & ",'" & colores & "'," & asientos & "," & pax & ",'" & tiposervicio & "','" & observacion & "'," & galonaje & "," & tanqueo & ",'" & nroGPS & "','" & estado & "'"
+            strGuardar = "sp_vehiculo_insert " & codigo & ",'" & fechareg & "','" & nrounidad & "','" & placa & "'," & marID & "," & modID & ",'" & chasis & "','" & motor & "'," & año.ToString(CultureInfo.InvariantCulture) & ",'" & colores & "'," & asientos.ToString(CultureInfo.InvariantCulture) & "," & pax.ToString(CultureInfo.InvariantCulture) & ",'" & tiposervicio & "','" & observacion & "'," & galonaje.ToString(CultureInfo.InvariantCulture) & "," & tanqueo.ToString(CultureInfo.InvariantCulture) & ",'" & nroGPS & "','" & estado & "'"
             ctrl.actualizaDatos(strGuardar)
         Else
-            codigo = txtvehi_id.Text
-            strGuardar = "sp_vehiculo_update " & codigo & ",'" & fechareg & "','" & nrounidad & "','" & placa & "'," & marID & "," & modID & ",'" & chasis & "','" & motor & "'," & año & ",'" & colores & "'," & asientos & "," & pax & ",'" & tiposervicio & "','" & observacion & "'," & galonaje & "," & tanqueo & ",'" & nroGPS & "','" & estado & "'"
+            If Not Integer.TryParse(txtvehi_id.Text, codigo) Then MsgBox("Seleccione una unidad de la lista") : Exit Sub
+            strGuardar = "sp_vehiculo_update " & codigo & ",'" & fechareg & "','" & nrounidad & "','" & placa & "'," & marID & "," & modID & ",'" & chasis & "','" & motor & "'," & año.ToString(CultureInfo.InvariantCulture) & ",'" & colores & "'," & asientos.ToString(CultureInfo.InvariantCulture) & "," & pax.ToString(CultureInfo.InvariantCulture) & ",'" & tiposervicio & "','" & observacion & "'," & galonaje.ToString(CultureInfo.InvariantCulture) & "," & tanqueo.ToString(CultureInfo.InvariantCulture) & ",'" & nroGPS & "','" & estado & "'"
             ctrl.actualizaDatos(strGuardar)
         End If
         xnew = False
@@ -156,6 +157,12 @@ Public Class FRMRegistroUnidades
 
     End Sub
 
+    Private Function valorCelda(indice As Integer) As Object
+        Dim valor As Object = DataGridView1.CurrentRow.Cells(indice).Value
+        If IsDBNull(valor) Then Return Nothing
+        Return valor
+    End Function
+
     Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
         Try
             Dim vehi_id As Long
@@ -164,22 +171,22 @@ Public Class FRMRegistroUnidades
             Dim pax, asientos, tanqueo, galonaje, añofab As Double
             vehi_id = DataGridView1.CurrentRow.Cells(0).Value
             fecha = DataGridView1.CurrentRow.Cells(1).Value
-            nrounidad = DataGridView1.CurrentRow.Cells(2).Value
-            placa = DataGridView1.CurrentRow.Cells(3).Value
-            marca = DataGridView1.CurrentRow.Cells(4).Value
-            modelo = DataGridView1.CurrentRow.Cells(5).Value
-            chasis = DataGridView1.CurrentRow.Cells(6).Value
-            motor = DataGridView1.CurrentRow.Cells(7).Value
-            añofab = DataGridView1.CurrentRow.Cells(8).Value
-            colores = DataGridView1.CurrentRow.Cells(9).Value
-            asientos = DataGridView1.CurrentRow.Cells(10).Value
-            pax = DataGridView1.CurrentRow.Cells(11).Value
-            tiposervicio = DataGridView1.CurrentRow.Cells(12).Value
-            observacion = DataGridView1.CurrentRow.Cells(13).Value
-            galonaje = DataGridView1.CurrentRow.Cells(14).Value
-            tanqueo = DataGridView1.CurrentRow.Cells(15).Value
-            nrogps = DataGridView1.CurrentRow.Cells(16).Value
-            estado = DataGridView1.CurrentRow.Cells(17).Value
+            nrounidad = valorCelda(2)
+            placa = valorCelda(3)
+            marca = valorCelda(4)
+            modelo = valorCelda(5)
+            chasis = valorCelda(6)
+            motor = valorCelda(7)
+            añofab = valorCelda(8)
+            colores = valorCelda(9)
+            asientos = valorCelda(10)
+            pax = valorCelda(11)
+            tiposervicio = valorCelda(12)
+            observacion = valorCelda(13)
+            galonaje = valorCelda(14)
+            tanqueo = valorCelda(15)
+            nrogps = valorCelda(16)
+            estado = valorCelda(17)
             txtvehi_id.Text = vehi_id
             dtpfechareg.Text = fecha
             txtnro.Text = nrounidad
@@ -201,7 +208,7 @@ Public Class FRMRegistroUnidades
             btnmodificar.Focus()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -201,7 +201,7 @@ Public Class GuiasTests
             frm.txtasientos.Text = "2"
             frm.txtpax.Text = ""
             ' An empty number is refused before anything is saved.
-            Assert.Throws(Of FormatException)(Sub() frm.btnguardar.PerformClick())
+            Assert.Equal({"Ingrese un valor numérico válido en pax"}, Mensajes(Sub() frm.btnguardar.PerformClick()))
             Assert.Equal(0L, CLng(Leer("Select count(*) From Vehiculos Where vehi_placa='I19-002'")))
             frm.txtpax.Text = "3"
             frm.txtgalonaje.Text = "50"
