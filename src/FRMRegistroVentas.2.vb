@@ -175,16 +175,20 @@ Partial Public Class FRMRegistroVentas
         ven_Id = CLng(Val(txtven_id.Text))
         ' The document id is fixed here and is not read from cbodocnombre.
         doc_id = 2
-        ' CInt throws on empty or non-numeric text, unlike Val, so an article and quantity must be
+        ' Empty or non-numeric text is refused here, unlike Val, so an article and quantity must be
         ' entered before adding.
+        If Not IsNumeric(txtart_id.Text) OrElse Not IsNumeric(txtvencant.Text) Then
+            MsgBox("Ingrese un artículo y una cantidad válidos")
+            Exit Sub
+        End If
         art_id = CInt(txtart_id.Text)
         ven_cant = CInt(txtvencant.Text)
         ven_precio = CDbl(Val(txtPreciov.Text))
 
         ' Argument order must match the sp_inventario_nuevo parameters: sale id, quoted date,
-        ' document id, article id, quantity, price. The date and price are turned into text with
-        ' the current culture.
-        spcad = ven_Id & ",'" & ven_fecha & "'," & doc_id & "," & art_id & "," & ven_cant & "," & ven_precio
+        ' document id, article id, quantity, price. The date is sent as yyyyMMdd and the price is
+        ' turned into text with the current culture.
+        spcad = ven_Id & ",'" & Format(ven_fecha, "yyyyMMdd") & "'," & doc_id & "," & art_id & "," & ven_cant & "," & ven_precio
         ctrl.actualizaDatos("sp_inventario_nuevo " + spcad)
 
         ' Runs after the insert so the returned total already includes the new line.
