@@ -19,7 +19,7 @@ Partial Public Class FRMRegistroVentas
         Dim xclientedocumento As String
         Dim Cli_id As Integer
 
-        Dim Ven_monto As Single = Double.Parse(txtvenmonto.Text)
+        Dim Ven_monto As Double = If(txtvenmonto.Text = "", 0.0, Double.Parse(txtvenmonto.Text, Globalization.NumberStyles.Number))
         Dim xus_id As Integer
         Dim Ven_est As Integer
         Dim ven_cpag_id, Ven_epag_id, ven_est_id As Integer
@@ -89,13 +89,13 @@ Partial Public Class FRMRegistroVentas
             If xnew = True Then
                 'Procedimiento para grabar una nueva venta
                 cMaxcod = ctrl.generarCodigo(cAdjacente)
-                sql = cMaxcod & ",'" & ven_fecha & "','" & ven_oc & "'," & ven_coti_id & "," & doc_id & ",'" & ven_serie & "','" & ven_numdoc & "'," & Cli_id & ",'" & Ven_monto & "'," & xus_id & "," & Ven_est & "," & ven_cpag_id & "," & Ven_epag_id & "," & ven_est_id & "," & Ven_igv & ",'" & ven_guia_remision & "','" & ven_fechaVcto & "','" & ven_comentario & "','" & ven_credito & "'"
+                sql = cMaxcod & ",'" & Format(ven_fecha, "yyyyMMdd") & "','" & ven_oc & "'," & ven_coti_id & "," & doc_id & ",'" & ven_serie & "','" & ven_numdoc & "'," & Cli_id & ",'" & Ven_monto & "'," & xus_id & "," & Ven_est & "," & ven_cpag_id & "," & Ven_epag_id & "," & ven_est_id & "," & Ven_igv & ",'" & ven_guia_remision & "','" & ven_fechaVcto & "','" & ven_comentario & "','" & ven_credito & "'"
                 ctrl.actualizaDatos("sp_venta_insert " & sql)
                 txtven_id.Text = cMaxcod
             Else
                 'Procedimiento para modificar una venta
                 cMaxcod = Val(txtven_id.Text)
-                sql = cMaxcod & ",'" & ven_fecha & "','" & ven_oc & "'," & ven_coti_id & "," & doc_id & ",'" & ven_serie & "','" & ven_numdoc & "'," & Cli_id & ",'" & Ven_monto & "'," & xus_id & "," & Ven_est & "," & ven_cpag_id & "," & Ven_epag_id & "," & ven_est_id & "," & Ven_igv & ",'" & ven_guia_remision & "','" & ven_fechaVcto & "','" & ven_comentario & "','" & ven_credito & "'"
+                sql = cMaxcod & ",'" & Format(ven_fecha, "yyyyMMdd") & "','" & ven_oc & "'," & ven_coti_id & "," & doc_id & ",'" & ven_serie & "','" & ven_numdoc & "'," & Cli_id & ",'" & Ven_monto & "'," & xus_id & "," & Ven_est & "," & ven_cpag_id & "," & Ven_epag_id & "," & ven_est_id & "," & Ven_igv & ",'" & ven_guia_remision & "','" & ven_fechaVcto & "','" & ven_comentario & "','" & ven_credito & "'"
                 ctrl.actualizaDatos("sp_venta_update " & sql)
             End If
             xnew = False
@@ -139,9 +139,10 @@ Partial Public Class FRMRegistroVentas
     Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
         Dim sql As String
         Dim id As String
-        Dim ven_total As Double = Double.Parse(txtvenmonto.Text)
+        Dim ven_total As Double = If(txtvenmonto.Text = "", 0.0, Double.Parse(txtvenmonto.Text, Globalization.NumberStyles.Number))
         Dim precio As Double
         Dim xid As Long = Val(txtven_id.Text)
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
 
         id = DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex).Value
         precio = DataGridView1.Item(4, DataGridView1.CurrentCell.RowIndex).Value
