@@ -80,7 +80,7 @@ Partial Public Class FRMRegistroVentas
         Try
             Dim streamText As New StreamReader(rutafile)
             Dim data As String = streamText.ReadToEnd
-            Dim bytes As Byte() = System.Text.Encoding.Default.GetBytes(data)
+            Dim bytes As Byte() = System.Text.Encoding.UTF8.GetBytes(data)
             Dim utf8String As String = System.Text.Encoding.UTF8.GetString(bytes)
             streamText.Dispose()              ' cierro el archivo y lo libero
 
@@ -95,7 +95,9 @@ Partial Public Class FRMRegistroVentas
                 ' Response is Nothing when no server reply arrived, for example on a connection
                 ' failure.
                 If ex.Response IsNot Nothing Then
-                    endpoint = (New StreamReader(ex.Response.GetResponseStream())).ReadToEnd()
+                    Using errorResponse As WebResponse = ex.Response, errorReader As New StreamReader(errorResponse.GetResponseStream())
+                        endpoint = errorReader.ReadToEnd()
+                    End Using
                 Else
                     endpoint = ex.Message
                 End If
