@@ -6,6 +6,9 @@ Public Class FrmAsignacionArticulos
     Public ot As Long
     Public unidad As String
     Dim cc_id, area_id As Integer
+    ' Day and movement type under which the detail lines of this document were last stored.
+    Private fechaAnt As String = ""
+    Private tipoAnt As Integer
     ''' <summary>
     ''' 1 or 2. Chooses whether the stock limit applies, and which
     ''' procedure saves each line.
@@ -46,6 +49,8 @@ Public Class FrmAsignacionArticulos
         GroupBox1.Enabled = True
         GrupoDet.Enabled = True
         xnew = False
+        fechaAnt = Format(DtpFecDespacho.Value, "yyyyMMdd")
+        tipoAnt = cls.buscarCodigo("SELECT TipoInv_id From TipoInventario WHERE TipoInv_Nombre='" & Replace(CboMovimiento.Text, "'", "''") & "'")
         lstVdetalle.Enabled = True
         BtnGuardar.Enabled = True
     End Sub
@@ -119,11 +124,18 @@ Public Class FrmAsignacionArticulos
         End If
         Dim SFecha As String = Format(DtpFecDespacho.Value, "yyyyMMdd")
 
-        ' Clears the stored lines of this document and movement type on the picked day, from
-        ' midnight to 23:59:59, before the loop writes every row again. Saving twice therefore
-        ' replaces the lines instead of adding duplicates. Types 1 and 2 are never deleted here.
-        cad = "Delete Inventario Where inv_tipoinv_id>2 And  inv_fecha>='" & SFecha & "' And inv_fecha<='" & SFecha & " 23:59:59' And  inv_doc_id=" & docid & " And inv_tipoinv_id=" & tipo
+        If xnew Or fechaAnt = "" Then
+            fechaAnt = SFecha
+            tipoAnt = tipo
+        End If
+        ' Clears the stored lines of this document and movement type on the day they were last
+        ' saved, from midnight to 23:59:59, before the loop writes every row again. Saving twice
+        ' therefore replaces the lines instead of adding duplicates. Types 1 and 2 are never
+        ' deleted here.
+        cad = "Delete Inventario Where inv_tipoinv_id>2 And  inv_fecha>='" & fechaAnt & "' And inv_fecha<='" & fechaAnt & " 23:59:59' And  inv_doc_id=" & docid & " And inv_tipoinv_id=" & tipoAnt
         cls.actualizaDato(cad)
+        fechaAnt = SFecha
+        tipoAnt = tipo
 
         For Each VerLista As ListViewItem In lstVdetalle.Items
             ' NroMov 2 posts through sp_inventario_nuevo; any other value posts through
