@@ -68,7 +68,7 @@ Public Class FrmBuscaComprasArt
 
     Private Sub txtcodigo_TextChanged(sender As Object, e As EventArgs) Handles txtcodigo.TextChanged
         ' The code matches as a prefix: "AB" finds "AB12" but not "XAB12".
-        Dim Sq As String = "select ins_id,Codigo,Nombre,Color,PrecioCompra,Stock from v_Insumos Where codigo like '" & Replace(txtcodigo.Text, "'", "''") & "%'"
+        Dim Sq As String = "select art_id,Codigo,Articulo,Marca,PrecioCompra,StockReal from V_ArticuloSaldos Where Estado='Activo' And Codigo like '" & Replace(txtcodigo.Text, "'", "''") & "%'"
         ctrl.LLenarGridview(DataGridView1, Sq)
     End Sub
 

@@ -467,6 +467,8 @@ Public Class CajaTests
                                                          busca.txtdato.Text = "PRUEBA I15 TONER"
                                                          Dim grilla = DirectCast(busca.Controls.Find("DataGridView1", True).Single(), DataGridView)
                                                          Assert.Equal({"PRUEBA I15 TONER NEGRO"}, Celdas(grilla, 2))
+                                                         busca.txtcodigo.Text = "I15X00"
+                                                         Assert.Equal({"PRUEBA I15 TONER NEGRO"}, Celdas(grilla, 2))
                                                          grilla.CurrentCell = grilla(0, 0)
                                                          Evento(grilla, "OnDoubleClick")
                                                      End Sub)
