@@ -191,6 +191,11 @@ Public Class FrmCierreCaja
             xlapp = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            If xlapp IsNot Nothing Then
+                If xlbook IsNot Nothing Then xlbook.Close(False)
+                xlapp.Quit()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub
@@ -247,6 +252,7 @@ Public Class FrmCierreCaja
 
     Private Sub cbocaja_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbocaja.SelectedIndexChanged
         btnconsulta.Enabled = True
+        btncerrarcaja.Enabled = False
 
 
     End Sub
@@ -280,5 +286,9 @@ Public Class FrmCierreCaja
 
     Private Sub dtfechaopera_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtfechaopera.ValueChanged
         dtfechaoperafin.Value = dtfechaopera.Value
+    End Sub
+
+    Private Sub seleccion_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtfechaliquidafin.ValueChanged, dtfechaoperafin.ValueChanged, rbtfechaliquida.CheckedChanged, cbocaja.TextChanged
+        btncerrarcaja.Enabled = False
     End Sub
 End Class

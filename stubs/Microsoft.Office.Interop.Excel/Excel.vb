@@ -55,6 +55,13 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
+        Public Property DisplayAlerts As Boolean
+
+        ' Quitting drops the open workbook unsaved.
+        Public Sub Quit()
+            ActiveWorkbook = Nothing
+        End Sub
+
         Public Function InchesToPoints(Inches As Double) As Double
             Return Inches * 72
         End Function
@@ -90,6 +97,11 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Workbook
         Public ReadOnly Property Worksheets As New Sheets(Me)
         Public Property ActiveSheet As Object
+
+        ' Closing drops the workbook's sheet; nothing is saved.
+        Public Sub Close(Optional SaveChanges As Object = Nothing)
+            ActiveSheet = Nothing
+        End Sub
     End Class
 
     Public Class Sheets

@@ -236,8 +236,9 @@ Public Class CajaTests
             Assert.Equal("200.00", CDec(Leer("Select cajasal_saldo From CajaSaldos Where cajasal_caja_id=150 And cajasal_Tipo='Liquidacion' And cajasal_fecha=@p0", Dia)).ToString("0.00"))
             ' Closing the same day again asks first.
             Assert.Equal({"Ya Existe un Cierre para Esta Caja y Fecha. Desea Cerrar nuevamente?"}, Mensajes(Sub() frm.btncerrarcaja.PerformClick()))
-            ' The next day opens with the closed balance.
+            ' The next day opens with the closed balance; until it is queried, there is nothing to close.
             frm.dtfechaliquida.Value = Dia.AddDays(1)
+            Assert.False(frm.btncerrarcaja.Enabled)
             frm.btnconsulta.PerformClick()
             Assert.Equal(1, frm.datagrid1.Rows.Count)
             Assert.Equal("200.00", frm.txtsaldo.Text)
