@@ -31,6 +31,10 @@ Public Class FrmClaseArticulos
             TxtId.Text = cidc
         Else
             cidc = Val(TxtId.Text)
+            If cidc = 0 Then
+                MsgBox("Seleccione un registro para modificar")
+                Exit Sub
+            End If
             cad = cidc & ",'" & cc & "'"
 
             cls.GuardarDatos("spClases_update " & cad)
