@@ -195,6 +195,11 @@ Public Class FrmConsultaCaja
             oExcel = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            If oExcel IsNot Nothing Then
+                If oBook IsNot Nothing Then oBook.Close(False)
+                oExcel.Quit()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical,
                    "Error al exportar a Excel")
         End Try
@@ -328,6 +333,11 @@ Public Class FrmConsultaCaja
             oExcel = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            If oExcel IsNot Nothing Then
+                If oBook IsNot Nothing Then oBook.Close(False)
+                oExcel.Quit()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical,
                    "Error al exportar a Excel")
         End Try
