@@ -354,7 +354,7 @@ Public Class FrmControlNC
 
             Else
                 ' Tratar respuesta como JSON con System.Text.Json
-                Dim jsonDoc = JsonDocument.Parse(respuesta)
+                Using jsonDoc = JsonDocument.Parse(respuesta)
 
                 Dim aceptadaNubefact As Boolean = False
                 Dim mensajeSunat = ""
@@ -398,6 +398,7 @@ Public Class FrmControlNC
 
                     Mens = "NO ACEPTADO"
                 End If
+                End Using
 
             End If
 
