@@ -33,7 +33,7 @@ Public Class FrmControlfacturasvb
               .txtserie.Text = DataGridView1("Serie", DataGridView1.CurrentCell.RowIndex).Value
               .txtNumero.Text = DataGridView1("Correlativo", DataGridView1.CurrentCell.RowIndex).Value
               .lblmensaje.Text = DataGridView1("EstadoFact", DataGridView1.CurrentCell.RowIndex).Value
-              txtname = DataGridView1("RazonSocial", DataGridView1.CurrentCell.RowIndex).Value
+              If DataGridView1.Columns.Contains("RazonSocial") Then txtname = DataGridView1("RazonSocial", DataGridView1.CurrentCell.RowIndex).Value
 
               .ShowDialog()
               ' A form shown with ShowDialog is not disposed when it closes, so it is disposed
@@ -137,10 +137,10 @@ Public Class FrmControlfacturasvb
               Next
               y = 1
               Do
-                  If LCase(hoja.Range("N1").Offset(y, 0).Value) = "" Then
+                  If LCase(hoja.Range("A1").Offset(y, 0).Value) = "" Then
                       Exit Do
                   End If
-                  hoja.Range("O1").Offset(y, 0).NumberFormat = "_(* #,##0.00_);_(* (#,##0.00);_(* ""-""??_);_(@_)"
+                  hoja.Range("F1").Offset(y, 0).NumberFormat = "_(* #,##0.00_);_(* (#,##0.00);_(* ""-""??_);_(@_)"
                   y = y + 1
               Loop While y <= 10000
               hoja.Columns.AutoFit()
@@ -226,6 +226,7 @@ Public Class FrmControlfacturasvb
           Aplica = Nothing
           Me.Cursor = Cursors.Default
       Catch ex As Exception
+          Me.Cursor = Cursors.Default
           MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
       End Try
 
