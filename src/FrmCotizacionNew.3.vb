@@ -99,6 +99,7 @@ Partial Public Class FrmCotizacionNew
             txtCondiciones.Text = frmCond.CondicionesSeleccionadas
         End If
         ' Si el usuario cancela (Esc), no hay cambios
+        frmCond.Dispose()
 
     End Sub
 
@@ -115,9 +116,9 @@ Partial Public Class FrmCotizacionNew
                     TxtPrecioN.Text = FrmbuscarArticulo.PrecioNormal
                     TxtPrecioM.Text = FrmbuscarArticulo.PrecioMayor
                     TxtPrecioD.Text = FrmbuscarArticulo.PrecioDistribuidor
-                    ' The sale price starts at the normal price. ChkPrecioMayor switches it to the
-                    ' wholesale price.
-                    TxtPreciov.Text = FrmbuscarArticulo.PrecioNormal
+                    ' The sale price starts at the wholesale price when ChkPrecioMayor is checked,
+                    ' otherwise at the normal price.
+                    TxtPreciov.Text = If(ChkPrecioMayor.Checked, TxtPrecioM.Text, TxtPrecioN.Text)
                     TxtCostoUnitario.Text = FrmbuscarArticulo.CostoUnitario
                     'obtener stock del articulo
                     Dim pStock As List(Of SqlParameter)
@@ -132,6 +133,7 @@ Partial Public Class FrmCotizacionNew
                 End If
             Else
             End If
+            FrmbuscarArticulo.Dispose()
         End If
     End Sub
 
