@@ -208,6 +208,9 @@ Partial Public Class FrmCotizacionNew
             ' This id is the key for the detail rows and for any later update of this record.
             CotiId = coti_id
 
+            ' The header is stored from here on, so a later save must update it, not insert again.
+            EstadoActual = EstadoFormulario.Edicion
+
             If Not GuardarDetalle(coti_id) Then
                 MessageBox.Show("No fue posible registrar el detalle de la cotización.", "MELDETRO", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
