@@ -20,7 +20,10 @@ Public Class FrmEditarUsuario
         Clave2 = txtClave2a.Text
         area = cboArea.Text
         coperaciones = cbocoperacion.Text
-        Nivel = cboNivel.Text
+        If Not Byte.TryParse(cboNivel.Text, Nivel) Then
+            MsgBox("Seleccione un nivel válido")
+            Exit Sub
+        End If
         Estado = cboEstado.Text
         Cod = cls.buscarCodigo("Select emp_id From V_Empleados Where empdatos='" & Esc(cboEmpleado.Text) & "'")
         nlocal = cls.buscarCodigo("Select loc_id From locales where loc_nombre='" & Esc(cbolocal.Text) & "'")
