@@ -260,6 +260,7 @@ Public Class FrmInventario
             End If
             sValor = "'" & fecha & "'," & artID
             ctrl.actualizaDatos("sp_Newinventario_insertUnidad " & sValor)
+            txtdato_TextChanged(txtdato, EventArgs.Empty)
             GrupoNuevoArt.Visible = False
         Catch ex As Exception
             MsgBox(ex.ToString)
