@@ -25,11 +25,11 @@ Public Class FrmLiquidacion
         Dim sqlex, fechaTxt As String
         Dim montofici As Double
         ' The unseparated yyyyMMdd form is read by SQL Server the same way under any language or
-        ' date-format setting. Each query spans that day up to its last minute or second.
+        ' date-format setting. Each query spans that day up to its last second.
         fechaTxt = Format(dtpfecha.Value, "yyyyMMdd")
         GridResumen.DataSource = Nothing
 
-        sqlex = "Select Usuario,isnull(count(id),0) as Cant,isnull(Sum(Monto),0) as Monto from v_ventasNew Where   Fecha between '" & fechaTxt & "' and '" & fechaTxt & " 23:59'"
+        sqlex = "Select Usuario,isnull(count(id),0) as Cant,isnull(Sum(Monto),0) as Monto from v_ventasNew Where   Fecha between '" & fechaTxt & "' and '" & fechaTxt & " 23:59:59'"
         sqlex &= " Group by Usuario"
         ctrl.verDatos(GridResumen, sqlex)
 
@@ -107,7 +107,7 @@ Public Class FrmLiquidacion
         fechaTxt = Format(dtpfecha.Value, "yyyyMMdd")
         GridResumen.DataSource = Nothing
 
-        sqlex = "Select Usuario,isnull(count(id),0) as Cant,isnull(Sum(Monto),0) as Monto from v_ventasNew Where Fecha between '" & fechaTxt & "' and '" & fechaTxt & " 23:59'"
+        sqlex = "Select Usuario,isnull(count(id),0) as Cant,isnull(Sum(Monto),0) as Monto from v_ventasNew Where Fecha between '" & fechaTxt & "' and '" & fechaTxt & " 23:59:59'"
         sqlex &= " Group by Usuario"
         ctrl.verDatos(GridResumen, sqlex)
     End Sub
