@@ -56,7 +56,7 @@ Public Class FrmLogin
             cbolocal.Items.Clear()
             clasegen.LlenarLocalArea(cbolocal, cadena)
         Catch ex As Exception
-
+            If optremoto.Checked Then MsgBox(ex.ToString)
         End Try
     End Sub
 
