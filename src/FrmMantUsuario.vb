@@ -13,7 +13,12 @@ Public Class FrmMantUsuario
 
 
         If cboMantUsuario.Text <> "" Then
-            cad = "select us_id, Empleado,Usuario, Clave,Clave2,Area,Coperaciones,Nivel,Nlocal,Estado from V_Usuario  where estado Like 'Activo'"
+            If txtUsuario.Text <> "" Then
+                cad = cad & " and estado Like 'Activo'"
+            Else
+                cad = "select us_id, Empleado,Usuario, Clave,Clave2,Area,Coperaciones,Nivel,Nlocal,Estado from V_Usuario  where estado Like 'Activo'"
+            End If
+            cad = cad & " and Nlocal like '" & Local.Replace("'", "''") & "'"
         End If
         cls.LLenarGridview(DataGridView1, cad)
 
@@ -51,7 +56,7 @@ Public Class FrmMantUsuario
         FrmEditarUsuario.txtUsuario.Text = "" & DataGridView1.Item("Usuario", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.txtclaveA.Text = DataGridView1.Item("Clave", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.txtClaveB.Text = FrmEditarUsuario.txtclaveA.Text
-        FrmEditarUsuario.txtClave2a.Text = DataGridView1.Item("Clave2", DataGridView1.CurrentCell.RowIndex).Value
+        FrmEditarUsuario.txtClave2a.Text = "" & DataGridView1.Item("Clave2", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.txtClave2b.Text = FrmEditarUsuario.txtClave2a.Text
         FrmEditarUsuario.cboArea.Text = "" & DataGridView1.Item("Area", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.cbocoperacion.Text = "" & DataGridView1.Item("Coperaciones", DataGridView1.CurrentCell.RowIndex).Value
