@@ -14,6 +14,7 @@ Public Class FrmMovInventario
         ' Both sides are compared as yyyyMMdd text, so a movement recorded at any time of the
         ' chosen day matches. Rows that carry a NroOt are never listed.
         cadena = cadena & " Where Format(fecha,'yyyyMMdd')='" & fecha & "' And  NroOt is null " _
+                                                                & If(alm = "", "", " And Origen='" & alm.Replace("'", "''") & "'") _
                                                                 & " Order by Fecha desc"
 
         cls.LLenarGridview(DgvGuiaSalida, cadena)
@@ -51,7 +52,7 @@ Public Class FrmMovInventario
 
     Private Sub DgvGuiaSalida_DoubleClick(sender As Object, e As EventArgs) Handles DgvGuiaSalida.DoubleClick
         Dim numdoc As String = ""
-        If DgvGuiaSalida.Rows.Count < 0 Then
+        If DgvGuiaSalida.CurrentCell Is Nothing Then
             Exit Sub
         End If
         Try
@@ -85,13 +86,16 @@ Public Class FrmMovInventario
             FrmAsignacionArticulos.Dispose()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "E R R O R")
         End Try
 
 
     End Sub
 
     Private Sub BtnEliminar_Click(sender As Object, e As EventArgs) Handles BtnEliminar.Click
+        If DgvGuiaSalida.CurrentCell Is Nothing Then
+            Exit Sub
+        End If
         Dim tiporegistro As Integer = DgvGuiaSalida.Item("TipoInvId", DgvGuiaSalida.CurrentCell.RowIndex).Value
         Dim codigo As String = Val("" & DgvGuiaSalida.Item(0, DgvGuiaSalida.CurrentCell.RowIndex).Value)
         Dim cant As Integer = 0
@@ -101,7 +105,7 @@ Public Class FrmMovInventario
         cad = "Select Count(inv_id) from V_Inventario Where doc_id=" & codigo & " and TipoInv_Id=" & tiporegistro
         cant = cls.buscarDATO(cad)
 
-        If cant > 1 Then
+        If cant > 0 Then
             MsgBox("Registro Contiene Articulos " & vbNewLine &
                    " si desea eliminar Ingrese al " & vbNewLine &
                    " Documento y Retire los articulos", MsgBoxStyle.Information, "Borrar Movimientos")
@@ -148,7 +152,7 @@ Public Class FrmMovInventario
         FrmTransferencias.lbtitulo.ForeColor = Color.Green
         FrmTransferencias.DtpFecDespacho.Value = dtfecha.Value
         cad = "SELECT TipoInv_Nombre From TipoInventario WHERE TIPOINV_MOV=1 and tipoinv_id>0 Order by 1"
-        cls.llenarcbo(FrmAsignacionArticulos.CboMovimiento, cad)
+        cls.llenarcbo(FrmTransferencias.CboMovimiento, cad)
 
         FrmTransferencias.ShowDialog()
         FrmTransferencias.Dispose()

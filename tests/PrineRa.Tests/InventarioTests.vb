@@ -107,9 +107,10 @@ Public Class InventarioTests
     <Fact>
     Public Sub MovimientosDelDiaSeAbrenYSeBorran()
         Datos()
-        Ejecutar("Insert Into MovInventario (movinv_fecha,movinv_tipoinv_id,movinv_tipodoc_id,movinv_numdoc,movinv_ot_id,movinv_cc_id,movinv_almO_id,movinv_almD_id) Values (now(),3,13,'PRUEBA I13 M1',0,2,2,2),(now(),3,13,'PRUEBA I13 M2',0,2,2,2)")
+        Ejecutar("Insert Into MovInventario (movinv_fecha,movinv_tipoinv_id,movinv_tipodoc_id,movinv_numdoc,movinv_ot_id,movinv_cc_id,movinv_almO_id,movinv_almD_id) Values (now(),3,13,'PRUEBA I13 M1',0,2,2,2),(now(),3,13,'PRUEBA I13 M2',0,2,2,2),(now(),3,13,'PRUEBA I13 M3',0,2,2,2)")
         Dim m1 = CInt(Leer("Select movinv_id From MovInventario Where movinv_numdoc='PRUEBA I13 M1'"))
-        Ejecutar("Insert Into Inventario (inv_fecha,inv_tipoInv_id,inv_Doc_id,inv_art_id,inv_cantidad,inv_precio,inv_alm_id) Values (now(),3,@p0,13001,1,1,2),(now(),3,@p0,13002,2,1,2)", m1)
+        Dim m3 = CInt(Leer("Select movinv_id From MovInventario Where movinv_numdoc='PRUEBA I13 M3'"))
+        Ejecutar("Insert Into Inventario (inv_fecha,inv_tipoInv_id,inv_Doc_id,inv_art_id,inv_cantidad,inv_precio,inv_alm_id) Values (now(),3,@p0,13001,1,1,2),(now(),3,@p0,13002,2,1,2),(now(),3,@p1,13001,1,1,2)", m1, m3)
         Dim movis = AbrirMovimientos()
         Try
             Dim dgv = movis.DgvGuiaSalida
@@ -121,16 +122,28 @@ Public Class InventarioTests
                     Assert.Equal({"13001|PRUEBA I13 LAPIZ|1", "13002|PRUEBA I13 BORRADOR|2"},
                                  frm.lstVdetalle.Items.Cast(Of ListViewItem)().Select(Function(i) $"{i.Text}|{i.SubItems(1).Text}|{Val(i.SubItems(3).Text)}"))
                 End Sub)
-            Assert.Equal({"Registro Contiene Articulos " & vbNewLine & " si desea eliminar Ingrese al " & vbNewLine & " Documento y Retire los articulos"},
-                         Mensajes(Sub() movis.BtnEliminar.PerformClick()))
+            Dim contiene = {"Registro Contiene Articulos " & vbNewLine & " si desea eliminar Ingrese al " & vbNewLine & " Documento y Retire los articulos"}
+            Assert.Equal(contiene, Mensajes(Sub() movis.BtnEliminar.PerformClick()))
+            ' One article is enough to keep a movement.
+            dgv.CurrentCell = dgv(0, fila("PRUEBA I13 M3"))
+            Assert.Equal(contiene, Mensajes(Sub() movis.BtnEliminar.PerformClick()))
             dgv.CurrentCell = dgv(0, fila("PRUEBA I13 M2"))
             Assert.Empty(Mensajes(Sub() movis.BtnEliminar.PerformClick()))
             movis.btnVermovis.PerformClick()
-            Assert.Equal({"PRUEBA I13 M1"}, Filas(dgv, "NumDoc").Where(Function(n) n IsNot Nothing AndAlso n.StartsWith("PRUEBA I13")))
+            Assert.Equal({"PRUEBA I13 M1", "PRUEBA I13 M3"}, Filas(dgv, "NumDoc").Where(Function(n) n IsNot Nothing AndAlso n.StartsWith("PRUEBA I13")))
+            ' Moving M1 to the next day moves its lines; it does not copy them.
+            dgv.CurrentCell = dgv(0, fila("PRUEBA I13 M1"))
+            EnDialogo(Of PrineRa.FrmAsignacionArticulos)(Sub() Evento(dgv, "OnDoubleClick"),
+                Sub(frm)
+                    frm.BtnModifica.PerformClick()
+                    frm.DtpFecDespacho.Value = Date.Today.AddDays(1)
+                    Mensajes(Sub() frm.BtnGuardar.PerformClick())
+                End Sub)
         Finally
             Cerrar()
         End Try
-        Assert.Equal(1, CInt(Leer("Select count(*) From MovInventario Where movinv_numdoc Like 'PRUEBA I13 M%'")))
+        Assert.Equal(2, CInt(Leer("Select count(*) From MovInventario Where movinv_numdoc Like 'PRUEBA I13 M%'")))
+        Assert.Equal(2, CInt(Leer("Select count(*) From Inventario Where inv_Doc_id=@p0 And inv_tipoInv_id=3", m1)))
     End Sub
 
     <Fact>
