@@ -1,6 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Drawing.Drawing2D
 Imports System.IO
+Imports System.Globalization
 Public Class FrmProducto
     Dim xnew As Boolean
     Dim Cn As New SqlConnection(cadenasql)
@@ -32,7 +33,7 @@ Public Class FrmProducto
         Cls.llenarcbo(cboestado, "Select est_nombre  from Estado where est_tabla='Articulo'")
         picFoto.Image = picFoto.InitialImage
         ' The initial listing shows the first 50 rows of V_Articulos.
-        Cls.LLenarGridview(Me.dataproducto, "Select top 50 art_id,Codigo,Articulo,Clase,Marca,UnidadMedida,Presentacion,Estado,PrecioVenta,PrecioVentaMayor,stockReal,Foto,TipoArt from V_Articulos")
+        Cls.LLenarGridview(Me.dataproducto, "Select top 50 art_id,Codigo,Articulo,Clase,Marca,UnidadMedida,Presentacion,Estado,PrecioVenta,PrecioVentaMayor,stockReal,Foto,PrecioDist,TipoArt from V_Articulos")
         GrupoTarifa.Visible = False
         Me.GrupoProducto.Visible = False
         Me.GrupoFoto.Visible = False
@@ -162,18 +163,18 @@ Public Class FrmProducto
     End Sub
 
     Private Sub btnsalir1_Click(sender As Object, e As EventArgs) Handles btnOk.Click
-        ' Val stops at the first character it cannot read. "12,50" gives 12 and empty text gives
+        ' The prices are read in the current culture. Empty or unreadable text gives
         ' 0.
-        Dim preVen As Double = Val(txtprecio.Text)
-        Dim preNot As Double = Val(txtprecioMayor.Text)
-        Dim precioDist As Double = Val(txtPrecioDist.Text)
+        Dim preVen As Double : Double.TryParse(txtprecio.Text, preVen)
+        Dim preNot As Double : Double.TryParse(txtprecioMayor.Text, preNot)
+        Dim precioDist As Double : Double.TryParse(txtPrecioDist.Text, precioDist)
         Dim idart As Long, xsql As String
         Try
             idart = Val(txtid.Text)
             ' An empty or non-numeric id gives 0, which means no product has been picked from the
             ' grid.
             If idart = 0 Then MsgBox("Seleccione un Producto para hacer cambios", vbCritical, "Advertencia") : Exit Sub
-            xsql = "Update ARTICULOS  set art_precioVenta=" & preVen & ",art_precioVentamayor=" & preNot & ",art_precioDistribuidor=" & precioDist
+            xsql = "Update ARTICULOS  set art_precioVenta=" & preVen.ToString(CultureInfo.InvariantCulture) & ",art_precioVentamayor=" & preNot.ToString(CultureInfo.InvariantCulture) & ",art_precioDistribuidor=" & precioDist.ToString(CultureInfo.InvariantCulture)
             xsql = xsql & " Where art_id=" & idart
             Cls.GuardarDatos(xsql)
             txtdato1.Text = Microsoft.VisualBasic.Left(txtnombre.Text, 5)
@@ -265,6 +266,7 @@ Public Class FrmProducto
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             Dim ImagenOriginal As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read, FileShare.Read)
             tamimagen = ImagenOriginal.Length
+            ImagenOriginal.Close()
             ' The limit is 200 KB, or 200 × 1024 = 204800 bytes.
             If tamimagen > 204800 Then
                 MsgBox("El tamaño excede los 200 KB, favor ajuste el tamaño de imagen", vbCritical)
@@ -288,7 +290,7 @@ Public Class FrmProducto
                 ' The photo is saved in the format it was loaded in, so the stored bytes keep
                 ' their original encoding.
                 picFoto.Image.Save(ms, Me.picFoto.Image.RawFormat)
-                imagen = ms.GetBuffer
+                imagen = ms.ToArray
             End If
             ' The form keeps one connection for its whole life and opens it only when it is
             ' closed.
