@@ -203,7 +203,7 @@ Public Class FrmProveedor
 
     Private Sub cboprov_SelectedValueChanged(sender As Object, e As EventArgs) Handles cboprov.SelectedValueChanged
         cbodistrito.Items.Clear()
-        Dim xsql = "Select Distrito from V_Ubigeo Where Provincia='" & cboprov.Text.Replace("'", "''") & "'"
+        Dim xsql = "Select Distrito from V_Ubigeo Where Departamento='" & cbodepa.Text.Replace("'", "''") & "' And Provincia='" & cboprov.Text.Replace("'", "''") & "'"
         ctrl.llenarcbo(cbodistrito, xsql)
     End Sub
 
