@@ -53,6 +53,7 @@ Public Class FrmRegPagos
 
     Private Sub DgvProvision_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvProvision.CellContentClick
         BtnModificar.Enabled = True
+        If e.ColumnIndex <> 0 OrElse e.RowIndex < 0 Then Exit Sub
         ' The check value is read here but this handler never changes it. Only the row colour and
         ' the stored EstPago toggle, between PROCESO and PENDIENTE.
         Dim xchk As Boolean = DgvProvision.Item(0, DgvProvision.CurrentCell.RowIndex).Value
