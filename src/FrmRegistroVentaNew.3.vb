@@ -98,13 +98,13 @@ Partial Public Class FrmRegistroVentaNew
             Exit Sub
         End If
 
-        If Val(TxtCantidad.Text) <= 0 Then
+        If Not IsNumeric(TxtCantidad.Text) OrElse Val(TxtCantidad.Text) <= 0 Then
             MsgBox("Ingrese una cantidad válida.", MsgBoxStyle.Exclamation)
             TxtCantidad.Focus()
             Exit Sub
         End If
 
-        If Val(txtPreciov.Text) <= 0 Then
+        If Not IsNumeric(txtPreciov.Text) OrElse Val(txtPreciov.Text) <= 0 Then
             MsgBox("Ingrese un precio válido.", MsgBoxStyle.Exclamation)
             txtPreciov.Focus()
             Exit Sub
@@ -223,11 +223,11 @@ Partial Public Class FrmRegistroVentaNew
             subtotalAcumulado += CDec(fila.Cells("SubTotal").Value)
             igvAcumulado += CDec(fila.Cells("IGV").Value)
             totalAcumulado += CDec(fila.Cells("Importe").Value)
-            ' TotalVenta is subtotal plus IGV, not the sum of Importe, so the observation amounts
-            ' can differ from TxtTotal by line rounding; it is assigned only while a row is
-            ' visited.
-            TotalVenta = subtotalAcumulado + igvAcumulado
         Next
+        ' TotalVenta is subtotal plus IGV, not the sum of Importe, so the observation amounts
+        ' can differ from TxtTotal by line rounding; it is assigned even when the grid is
+        ' empty.
+        TotalVenta = subtotalAcumulado + igvAcumulado
 
         TxtSubtotal.Text = Format(subtotalAcumulado, "N2")
         TxtIgv.Text = Format(igvAcumulado, "N2")
