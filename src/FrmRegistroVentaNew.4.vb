@@ -378,7 +378,13 @@ Partial Public Class FrmRegistroVentaNew
                 ' CRLF, quotes, parentheses and apostrophes are stripped so the link can be cut
                 ' out by keyword positions alone.
                 Dim cadena As String = res.Replace(vbCrLf, "").Replace("""", "").Replace("(", "").Replace(")", "").Replace("'", "")
-                cadena = cadena.Substring(cadena.IndexOf("enlace") + 7, cadena.IndexOf("aceptada") - cadena.IndexOf("enlace") - 8)
+                Dim posEnlace As Integer = cadena.IndexOf("enlace")
+                Dim posAceptada As Integer = cadena.IndexOf("aceptada")
+                If posEnlace >= 0 AndAlso posAceptada - posEnlace - 8 >= 0 Then
+                    cadena = cadena.Substring(posEnlace + 7, posAceptada - posEnlace - 8)
+                Else
+                    cadena = ""
+                End If
 
                 ''''''Descarga PDF Cliente
                 Dim enlace As Uri = Nothing
@@ -395,6 +401,7 @@ Partial Public Class FrmRegistroVentaNew
             Catch ex As Net.WebException
                 ' The service's error body is returned as the result, so callers get a string on
                 ' both paths. ex.Response is Nothing when no HTTP reply arrived.
+                If ex.Response Is Nothing Then Return ex.Message
                 Dim resd = New System.IO.StreamReader(ex.Response.GetResponseStream()).ReadToEnd()
                 Return resd
             End Try
@@ -420,7 +427,7 @@ Partial Public Class FrmRegistroVentaNew
             Dim Reader1 As String
             Reader1 = fil.ReadToEnd
             Dim EmpaquetarDatos() As Byte = System.Text.Encoding.Default.GetBytes(Reader1)
-            Dim r = System.Text.Encoding.UTF8.GetString(EmpaquetarDatos)
+            Dim r = System.Text.Encoding.Default.GetString(EmpaquetarDatos)
             ' The file is read completely and closed before the request is sent.
             fil.Dispose()
             Dim rutaJsondefinitivo = r
@@ -439,6 +446,7 @@ Partial Public Class FrmRegistroVentaNew
                 Return rpta
 
             Catch ex As Net.WebException
+                If ex.Response Is Nothing Then Return ex.Message
                 Dim resd = New IO.StreamReader(ex.Response.GetResponseStream()).ReadToEnd()
                 Return resd
             End Try
