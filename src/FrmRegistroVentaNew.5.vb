@@ -11,6 +11,8 @@ Partial Public Class FrmRegistroVentaNew
         Confirmado
     End Enum
 
+    Private facturacionExitosa As Boolean
+
     Private Enum ModoDetalle
         Nuevo
         Edicion
@@ -88,10 +90,8 @@ Partial Public Class FrmRegistroVentaNew
         End If
         Try
             FacturarVenta()
+            If Not facturacionExitosa Then Exit Sub
             CargarVenta(CInt(txtVentaID.Text), CType(-1, EstadoFormulario))
-
-            MessageBox.Show("La venta fue facturada correctamente.", "MELDETRO",
-        MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             ' This refreshes the list on the default instance of FrmVentaCorporativa.
             FrmVentaCorporativa.CargarGrillaVentas()
@@ -107,6 +107,8 @@ Partial Public Class FrmRegistroVentaNew
     ''' here and are not passed back to the caller.
     ''' </summary>
     Private Sub FacturarVenta()
+
+        facturacionExitosa = False
 
         ' Val gives 0 for empty or non-numeric text, so a form with no sale ID returns silently.
         If Val(txtVentaID.Text) = 0 Then Exit Sub
@@ -155,6 +157,7 @@ Partial Public Class FrmRegistroVentaNew
 
             ' The parameter names above must match those declared by spVentas_Facturar.
             cls.EjecutarSP("spVentas_Facturar", p)
+            facturacionExitosa = True
 
             MessageBox.Show("La venta fue facturada correctamente.", "MELDETRO",
                         MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -344,7 +347,7 @@ Partial Public Class FrmRegistroVentaNew
     ''' </summary>
     Private Sub txtart_id_KeyDown(sender As Object, e As KeyEventArgs) Handles txtart_id.KeyDown
         If e.KeyCode = Keys.Enter Then
-            Dim f As New FrmBuscarArticuloNew
+            Using f As New FrmBuscarArticuloNew
             Dim idArticulo As Integer
             idArticulo = Val(txtart_id.Text)
             If txtart_id.Text = "" Then
@@ -366,6 +369,7 @@ Partial Public Class FrmRegistroVentaNew
             Else
 
             End If
+            End Using
 
         End If
     End Sub

@@ -331,7 +331,7 @@ Public Class VentasFlujoTests
                                             v.btneliminar.PerformClick()
                                         End Sub)
         Assert.Equal({"La venta fue registrada correctamente.", "¿Desea confirmar la venta Nº " & facturada & "?", "La venta fue confirmada correctamente.",
-                      "¿Desea facturar esta venta?", "La venta fue facturada correctamente.", "La venta fue facturada correctamente.",
+                      "¿Desea facturar esta venta?", "La venta fue facturada correctamente.",
                       "La venta fue registrada correctamente.", "¿Desea eliminar la venta Nº " & eliminada & "?", "La venta fue eliminada correctamente."}, textos)
         Assert.Equal("Facturado", Leer("Select e.est_nombre From Ventas v Join Estado e On e.est_id=v.ven_est_id Where v.ven_id=@p0", facturada))
         Assert.Equal("F001", Leer("Select ven_serie From Ventas Where ven_id=@p0", facturada))
