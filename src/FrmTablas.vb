@@ -2,6 +2,7 @@ Option Explicit On
 Imports System.Data.SqlClient
 Public Class FrmTablas
     Dim xnew As Boolean
+    Dim xnewsub As Boolean
     Dim clsbd As New clsBd
 	Private Sub FrmTablas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -136,8 +137,8 @@ Public Class FrmTablas
 		Dim nivel As String = cbonivel.Text
 		Dim movi As String = cmbmov.Text
 
-		' xnew is shared with the subtype panel, so whichever Nuevo or Modificar button was
-		' pressed last decides between insert and update here.
+		' xnew is set by the type panel's Nuevo or Modificar button and decides between insert
+		' and update here.
 		If xnew = True Then
 			'los datos llenados quiere convertiro a nuevo
 			'primero genero el id unico
@@ -222,7 +223,7 @@ Public Class FrmTablas
         txtnombresub.Text = ""
         cboestadosub.Text = ""
         cbomovisub.Text = ""
-        xnew = True
+        xnewsub = True
         btnguardarsub.Enabled = True
         cboestadosub.Text = "Activo"
         cbomovisub.Text = cmbmov.Text
@@ -236,7 +237,7 @@ Public Class FrmTablas
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles btnmodificarsub.Click
         btnguardarsub.Enabled = True
-        xnew = False
+        xnewsub = False
         habilitasub()
     End Sub
 
@@ -251,7 +252,7 @@ Public Class FrmTablas
 		Dim movimiento As String = cbomovisub.Text
         Dim movi As String = cmbmov.Text
 
-        If xnew = True Then
+        If xnewsub = True Then
             'los datos llenados quiere convertiro a nuevo
             'primero genero el id unico
             'el movimiento
@@ -274,6 +275,7 @@ Public Class FrmTablas
 
 		VerRegistros()
 		deshabilita()
+		deshabilitasub()
 	End Sub
 
 	Private Sub datatipo_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles datatipo.CellContentClick

@@ -401,9 +401,14 @@ Public Class CajaTests
             frm.btnguardarsub.PerformClick()
             frm.datatipo.CurrentCell = frm.datatipo(0, Array.IndexOf(Celdas(frm.datatipo, 1), "PRUEBA I15 MOVILIDAD"))
             Assert.Equal({"PRUEBA I15 TAXI"}, Celdas(frm.datasubtipo, 1))
+            ' The type saved again after the subtype panel's Nuevo is updated, not copied.
+            frm.btnmodificar.PerformClick()
+            frm.btnnuevosub.PerformClick()
+            frm.btnguardar.PerformClick()
         Finally
             frm.Dispose()
         End Try
+        Assert.Equal(1, CInt(Leer("Select count(*) From TIPOEGRESO Where tpegr_Nombre='PRUEBA I15 MOVILIDAD'")))
         Assert.Equal("1|Activo|1-2-3-4-5|Egreso|Activo", Leer("Select CONCAT(t.tpegr_clasegr_id,'|',t.tpegr_estado,'|',t.tpegr_nivelAcceso,'|',s.subtipo_movimiento,'|',s.subtipo_estado) From TIPOEGRESO t Join SubTipoMovimientos s On s.subtipo_movi_id=t.tpegr_id Where t.tpegr_Nombre='PRUEBA I15 MOVILIDAD' And s.subtipo_Nombre='PRUEBA I15 TAXI'"))
     End Sub
 
