@@ -107,15 +107,15 @@ Public Class FrmTransferencias
         tipodocid = 13
         motivo_ID = Val(LblTipoInvId.Text)
         Dim NroDoc As String = TxtNroDoc.Text
-        Dim total As Integer = 0
+        Dim total As Double = 0
         Dim preciop As Double = 0
         Dim art_id As Integer
         Dim cost As Double
         Dim Almacen As String = xlocal
         Dim Estado As String = "Activo"
         Dim observa As String = txtobserv.Text
-        ' These are Byte, so warehouse ids must fit 0 to 255. They are set only for a transfer and
-        ' stay 0 otherwise.
+        ' These are Byte, so warehouse ids must fit 0 to 255. The origin is set for every movement;
+        ' the destination is set only for a transfer and stays 0 otherwise.
         Dim almO_id, almD_id As Byte
         ' With no employee selected, SelectedValue is Nothing, which converts to 0.
         Dim response As Integer = CboResponsable.SelectedValue
@@ -141,7 +141,13 @@ Public Class FrmTransferencias
             almO_id = cls.buscarDATO(cad)
             cad = "Select loc_id From Locales Where  loc_nombre='" & Replace(cboAlmacenD.Text, "'", "''") & "'"
             almD_id = cls.buscarDATO(cad)
+        Else
+            cad = "Select loc_id From Locales Where  loc_nombre='" & Replace(CboalmacenO.Text, "'", "''") & "'"
+            almO_id = cls.buscarDATO(cad)
         End If
+        For Each Item As ListViewItem In lstVdetalle.Items
+            total += Val(Item.SubItems(2).Text) * Val(Item.SubItems(3).Text)
+        Next
 
         If xnew = True Then
             'Generamos un nuevo registro
@@ -155,7 +161,7 @@ Public Class FrmTransferencias
             Parametros.Add(New SqlParameter("@almO_id", almO_id))
             Parametros.Add(New SqlParameter("@almD_id", almD_id))
             Parametros.Add(New SqlParameter("@resp_id", response))
-            Parametros.Add(New SqlParameter("@monto", response))
+            Parametros.Add(New SqlParameter("@monto", total))
             Parametros.Add(New SqlParameter("@usuario", Xus))
             Parametros.Add(New SqlParameter("@local", xlocal))
             Parametros.Add(New SqlParameter("@estado", Estado))
@@ -187,7 +193,7 @@ Public Class FrmTransferencias
             Parametros.Add(New SqlParameter("@almO_id", almO_id))
             Parametros.Add(New SqlParameter("@almD_id", almD_id))
             Parametros.Add(New SqlParameter("@resp_id", response))
-            Parametros.Add(New SqlParameter("@monto", response))
+            Parametros.Add(New SqlParameter("@monto", total))
             Parametros.Add(New SqlParameter("@usuario", Xus))
             Parametros.Add(New SqlParameter("@local", xlocal))
             Parametros.Add(New SqlParameter("@estado", Estado))

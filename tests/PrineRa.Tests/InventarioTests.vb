@@ -101,6 +101,7 @@ Public Class InventarioTests
         Assert.Equal("10|5", Stock())
         Assert.Equal("13001:2:6|13002:2:3|13001:3:4|13002:3:2", Saldos())
         Assert.Equal("1.20|1.20|0.80|0.80", Leer("Select group_concat(round(inv_precio,2) Order By inv_art_id Separator '|') From Inventario Where inv_art_id In (13001,13002)"))
+        Assert.Equal(6.4D, CDec(Leer("Select movinv_monto From MovInventario Where movinv_numdoc='PRUEBA I13 T1'")))
     End Sub
 
 
