@@ -84,6 +84,7 @@ Public Class FrmguiaPedido
                 cad = "Select g.Preg_id,p.art_nombre Articulo,g.preg_SaldoAnt SaldoAnt,u.unim_ncorto UM,g.preg_cantSolicitado CantSol,G.preg_obs Observacion, g.preg_cantEntregada CantEntregada,g.preg_estado Estado"
                 cad = cad & " From unidadMedida U Inner Join Articulos P on U.unim_id=p.art_uni_id Inner Join Preguiadespacho G on p.art_id= G.preg_art_id"
                 cad = cad & " Where g.preg_loc_id=" & xLocId & " and g.preg_MovID=" & MovID
+                cls.LLenarGridview(dgvDatos, cad)
 
             Else
 
@@ -134,7 +135,7 @@ Public Class FrmguiaPedido
             Dim PregId As Integer = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("preg_id").Value)
             Dim nuevaCantidad As Double = Val(dgvDatos.Rows(e.RowIndex).Cells("CantSol").Value)
             Dim sql As String
-            sql = "UPDATE Preguiadespacho SET preg_CantSolicitado =" & nuevaCantidad & " WHERE preg_id=" & PregId
+            sql = "UPDATE Preguiadespacho SET preg_CantSolicitado =" & nuevaCantidad.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE preg_id=" & PregId
             cls.actualizaDato(sql)
             dgvDatos.Rows(e.RowIndex).Cells("Estado").Value = "Pedido"
 
@@ -157,7 +158,7 @@ Public Class FrmguiaPedido
         ' The whole row turns red while the requested quantity is above zero.
         If e.ColumnIndex = dgvDatos.Columns("CantSol").Index Then
             ' Verifica si el valor de la celda en la columna "CantSol" es diferente de cero
-            If e.Value IsNot Nothing AndAlso IsNumeric(e.Value) AndAlso Convert.ToInt32(e.Value) > 0 Then
+            If e.Value IsNot Nothing AndAlso IsNumeric(e.Value) AndAlso Convert.ToDouble(e.Value) > 0 Then
                 ' Cambia el color del texto de la fila
                 dgvDatos.Rows(e.RowIndex).DefaultCellStyle.ForeColor = Color.Red
             Else
@@ -256,6 +257,10 @@ Public Class FrmguiaPedido
     Private Sub BtnAgregar_Click(sender As Object, e As EventArgs) Handles BtnAgregar.Click
         ' Val gives 0 when the label is not numeric, for example "0000".
         Dim idpre As Long = Val(lblpreg_id.Text)
+        If idpre = 0 Then
+            MsgBox("Primero debe generar el Pedido", vbCritical, "E R R O R")
+            Exit Sub
+        End If
 
         Dim partes() As String
         ' The entry must be "name|id". The text after the first "|" must be a numeric article id,
