@@ -78,7 +78,7 @@ Public Class Frmguiasdespacho
             Dim preg_id As Integer = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("preg_id").Value)
             Dim cantEntregada As Double = Val(dgvDatos.Rows(e.RowIndex).Cells("cantEntregada").Value)
             ' Actualizar el estado y la cantidad entregada en la base de datos
-            Dim sql As String = "UPDATE Preguiadespacho SET preg_estado='Programado', preg_CantEntregada =" & cantEntregada & " WHERE preg_id=" & preg_id
+            Dim sql As String = "UPDATE Preguiadespacho SET preg_estado='Programado', preg_CantEntregada =" & cantEntregada.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE preg_id=" & preg_id
             cls.actualizaDato(sql)
             ' No es necesario volver a consultar la base de datos para actualizar toda la columna, basta con actualizar la fila que fue editada
             dgvDatos.Rows(e.RowIndex).Cells("Estado").Value = "Programado"
@@ -87,7 +87,7 @@ Public Class Frmguiasdespacho
     Private Sub PintarFilas()
         For Each row As DataGridViewRow In dgvDatos.Rows
             ' Verificar si el valor en cantSol es mayor a 0
-            If Convert.ToInt32(row.Cells("CantSol").Value) > 0 Then
+            If Convert.ToDouble(row.Cells("CantSol").Value) > 0 Then
                 row.DefaultCellStyle.ForeColor = Color.Red
             Else
             End If
@@ -99,9 +99,8 @@ Public Class Frmguiasdespacho
 
     Private Sub dgvDatos_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgvDatos.CellFormatting
         If e.ColumnIndex = dgvDatos.Columns("cantEntregada").Index Then
-            ' For a floating value, Convert.ToInt32 rounds to even: 0.5 gives 0 and keeps the
-            ' default color, while 0.6 gives 1 and turns blue.
-            If e.Value IsNot Nothing AndAlso IsNumeric(e.Value) AndAlso Convert.ToInt32(e.Value) > 0 Then
+            ' Any delivered quantity above zero, 0.5 included, turns blue.
+            If e.Value IsNot Nothing AndAlso IsNumeric(e.Value) AndAlso Convert.ToDouble(e.Value) > 0 Then
                 e.CellStyle.ForeColor = Color.Blue
             Else
                 ' Setting this explicitly means this column shows the grid's default color even on
@@ -139,7 +138,7 @@ Public Class Frmguiasdespacho
             movinv_estado = cls.buscarDatostr("Select movinv_estado From MovInventario Where movinv_id=" & movID)
 
             If movinv_estado = "AtendidoConforme" Then
-                lblpreg_id.Text = movinv_estado
+                lblpreg_id.Text = movID
                 MsgBox("Este Pedido ya fue atendido en sistema,si desea hacer una nueva solicitud vaya al control de Movimientos", MsgBoxStyle.Critical, "E R R O R")
                 Exit Sub
             Else
@@ -236,6 +235,10 @@ Public Class Frmguiasdespacho
             e.Graphics.DrawString(frmReportePedidos.lbCursadas.Text, fontitems, Brushes.Black, frmReportePedidos.lbCursadas.Left, PuntoY + 15)
             e.Graphics.DrawString(frmReportePedidos.Labelresponsable.Text, fontitems, Brushes.Black, frmReportePedidos.Labelresponsable.Left, PuntoY + 30)
         End If
+        fonttitulo.Dispose()
+        fontsubtitulo.Dispose()
+        fontcabecera.Dispose()
+        fontitems.Dispose()
     End Sub
     ''' <summary>
     ''' Loads only lines with a requested quantity above 0 into the report form, ordered by type
@@ -248,13 +251,12 @@ Public Class Frmguiasdespacho
         cad = cad & " From TipoProducto TP inner Join Producto P on tp.tipo_id=p.prod_tipo_id "
         cad = cad & "Inner Join Preguiadespacho G on p.prod_id= G.preg_prod_id"
         cad = cad & " Where g.preg_cantSolicitado>0 and g.preg_movID="
-        ' Val reads only leading digits, so a status text written into the label by the
-        ' served-order check turns into 0 here.
+        ' Val reads only leading digits, so non-numeric text in the label turns into 0 here.
         cad = cad & Val(lblpreg_id.Text) & " Order by tp.tipo_orderprint,P.prod_nombre"
         Dim da As New SqlClient.SqlDataAdapter(cad, cadenasql)
         Dim ds As New DataSet
         da.Fill(ds)
-        ' With no rows, the report grid and labels keep whatever they held before.
+        ' With no rows, the report grid is emptied and the count shows 0.
         If ds.Tables(0).Rows.Count > 0 Then
             frmReportePedidos.DataGridView1.DataSource = ds.Tables(0)
             frmReportePedidos.lbAlmacen.Text = cbolocal.Text
@@ -266,6 +268,10 @@ Public Class Frmguiasdespacho
             cursadas = ds.Tables(0).Rows.Count()
             frmReportePedidos.lbCursadas.Text = CStr(cursadas)
         Else
+            frmReportePedidos.DataGridView1.DataSource = ds.Tables(0)
+            frmReportePedidos.lbAlmacen.Text = cbolocal.Text
+            frmReportePedidos.lbFecha.Text = Date.Today.ToString
+            frmReportePedidos.lbCursadas.Text = CStr(cursadas)
         End If
     End Sub
 
