@@ -6,7 +6,7 @@ Public Module NubeFact
     Sub Main()
         Dim stRead As New System.IO.StreamReader("TXT_ENVIO.txt")
         Dim jsonEnvio As String = stRead.ReadToEnd
-        Dim bytes As Byte() = System.Text.Encoding.Default.GetBytes(jsonEnvio)
+        Dim bytes As Byte() = System.Text.Encoding.UTF8.GetBytes(jsonEnvio)
         Dim final = System.Text.Encoding.UTF8.GetString(bytes)
         stRead.Dispose()
 
@@ -32,9 +32,14 @@ Public Module NubeFact
                 Dim responsea = wc.UploadString(ruta, "POST", json)
                 Return responsea
             Catch ex As System.Net.WebException
-                ' Returns the service's error body instead of throwing, so Main prints failures
-                ' like successful replies.
-                Return New System.IO.StreamReader(ex.Response.GetResponseStream()).ReadToEnd()
+                ' Returns the service's error body, or the error message when there is no reply,
+                ' instead of throwing, so Main prints failures like successful replies.
+                If ex.Response Is Nothing Then Return ex.Message
+                Using resp As System.Net.WebResponse = ex.Response
+                    Using reader As New System.IO.StreamReader(resp.GetResponseStream())
+                        Return reader.ReadToEnd()
+                    End Using
+                End Using
             End Try
         End Using
 
