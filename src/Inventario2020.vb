@@ -34,9 +34,14 @@ Public Class Inventario2020
 
     Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
 
-        ' Switching tabs loads the rows whose name starts with the fixed text ALGO and ignores
-        ' that tab's filter box.
-        LlenarArticulo("ALGO")
+        ' Switching tabs loads the rows that match the selected tab's filter box.
+        If TabControl1.SelectedIndex = 0 Then
+            LlenarArticulo(txtdato1.Text)
+        ElseIf TabControl1.SelectedIndex = 1 Then
+            LlenarArticulo(txtdato2.Text)
+        Else
+            LlenarArticulo(txtdato3.Text)
+        End If
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
@@ -64,11 +69,11 @@ Public Class Inventario2020
             yid = DataGridView1("inv_id", DataGridView1.CurrentCell.RowIndex).Value
             dato = DataGridView1.CurrentCell.Value
             ' The value is always written as a quoted text literal with single quotes doubled. Any
-            ' error from the save is swallowed, so the grid keeps the typed value even when the
-            ' row was not updated.
+            ' error from the save is shown to the user.
             cadena = "Update InventarioVigente set " & campo & "='" & Replace(dato, "'", "''") & "' Where inv_id=" & CStr(yid)
             ctrl.actualizaDato(cadena)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
@@ -109,6 +114,7 @@ Public Class Inventario2020
             cadena = "Update InventarioVigente set " & campo & "='" & Replace(dato, "'", "''") & "' Where inv_id=" & CStr(yid)
             ctrl.actualizaDato(cadena)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
@@ -142,6 +148,7 @@ Public Class Inventario2020
             cadena = "Update InventarioVigente set " & campo & "='" & Replace(dato, "'", "''") & "' Where inv_id=" & CStr(yid)
             ctrl.actualizaDato(cadena)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
