@@ -40,6 +40,7 @@ Public Class claseBD
         Dim cmd As New SqlCommand(sql, Cn)
         Dim ID As String
         ID = cmd.ExecuteScalar
+        Cn.Close()
         Return ID
     End Function
 
@@ -50,6 +51,7 @@ Public Class claseBD
         Dim cmd As New SqlCommand(sql, Cn)
         Dim codigo
         codigo = cmd.ExecuteScalar
+        Cn.Close()
         If IsDBNull(codigo) = True Then
             codigo = "0000001"
         Else
@@ -164,7 +166,8 @@ Public Class claseBD
         Dim dt As New DataTable
         da.Fill(dt)
         If dt.Rows.Count > 0 Then
-            Dim res As String = CStr(0) + (dt.Rows(0).Item(0)).ToString
+            Dim res As String = (dt.Rows(0).Item(0)).ToString
+            If res = "" Then res = CStr(0)
             Return res
         Else
             Return 0
@@ -199,6 +202,8 @@ Public Class claseBD
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            TCn.Close()
         End Try
     End Sub
 
@@ -209,6 +214,7 @@ Public Class claseBD
         Dim cmd As New SqlCommand(sql, Cn)
         Dim ID As String
         ID = cmd.ExecuteScalar
+        Cn.Close()
         Return ID
     End Function
 
@@ -229,6 +235,8 @@ Public Class claseBD
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            TCn.Close()
         End Try
     End Sub
 
@@ -238,8 +246,11 @@ Public Class claseBD
             cn.Open()
         End If
         Dim cmd As New SqlCommand(sql, cn)
-        cmd.ExecuteNonQuery()
-        cn.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     Sub LLenarGridview(ByRef Dgv1 As DataGridView,
@@ -436,6 +447,8 @@ Public Class claseBD
                 myHttpWebResonse = MyHttpWebRequest.GetResponse()
                 myStreamReader = New StreamReader(myHttpWebResonse.GetResponseStream())
                 myString = myStreamReader.ReadToEnd()
+                myStreamReader.Close()
+                myHttpWebResonse.Close()
                 ObjResponse = JObject.Parse(myString)
 
                 Dim codigo As String = ObjResponse("codigo").ToString()
@@ -500,6 +513,8 @@ Public Class claseBD
                 myHttpWebResonse = MyHttpWebRequest.GetResponse()
                 myStreamReader = New StreamReader(myHttpWebResonse.GetResponseStream())
                 myString = myStreamReader.ReadToEnd()
+                myStreamReader.Close()
+                myHttpWebResonse.Close()
                 ObjResponse = JObject.Parse(myString)
 
                 Dim codigo As String = ObjResponse("codigo").ToString()
@@ -534,8 +549,11 @@ Public Class claseBD
             cn.Open()
         End If
         Dim cmd As New SqlCommand(sql, cn)
-        cmd.ExecuteNonQuery()
-        cn.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     Function consultaRUCNubefact(ByVal ruc) As DataTable
@@ -580,6 +598,8 @@ Public Class claseBD
                 Dim myHttpWebResonse = DirectCast(myHttpWebRequest.GetResponse(), HttpWebResponse)
                 Dim myStreamReader = New StreamReader(myHttpWebResonse.GetResponseStream())
                 Dim myString = myStreamReader.ReadToEnd()
+                myStreamReader.Close()
+                myHttpWebResonse.Close()
                 Dim ObjResponse As JObject = JObject.Parse(myString)
 
                 Dim nombrex As String = ObjResponse("success").ToString
