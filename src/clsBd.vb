@@ -178,6 +178,8 @@ Public Class clsBd
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            Cn_guardar.Close()
         End Try
 
     End Sub
@@ -186,6 +188,7 @@ Public Class clsBd
         If Cn.State = ConnectionState.Closed Then Cn.Open()
         Dim cmd As New SqlCommand(sql, Cn)
         datos = cmd.ExecuteScalar
+        Cn.Close()
 
 
         Return datos
@@ -323,7 +326,7 @@ Public Class clsBd
         Dim da As New SqlDataAdapter(cadsql, cadenasql)
         Dim dt As New DataTable
         da.Fill(dt)
-        If dt.Rows.Count > 0 Then
+        If dt.Rows.Count > 0 AndAlso Not IsDBNull(dt.Rows(0)(0)) Then
             Return dt.Rows(0)(0)
         Else
             Return 0
@@ -415,6 +418,7 @@ Public Class clsBd
         Dim cmd As New SqlCommand(sql, Cn)
         Dim codigo As Object
         codigo = cmd.ExecuteScalar
+        Cn.Close()
         If IsDBNull(codigo) Then
             codigo = "0000001"
         Else
@@ -474,20 +478,22 @@ Public Class clsBd
     End Sub
     Public Sub actualizaDato(sql As String)
 
-        Dim conn As New SqlConnection(cadserver)
+        Using conn As New SqlConnection(cadserver)
         If conn.State = ConnectionState.Closed Then conn.Open()
         Dim cmd As New SqlCommand(sql, conn)
         cmd.ExecuteNonQuery()
         conn.Close()
+        End Using
 
     End Sub
 
     Public Function actualizaDato2(sql As String)
-        Dim conn As New SqlConnection(cadenasql)
+        Dim dato As String
+        Using conn As New SqlConnection(cadenasql)
         If conn.State = ConnectionState.Closed Then conn.Open()
         Dim cmd As New SqlCommand(sql, conn)
-        Dim dato As String
         dato = cmd.ExecuteScalar
+        End Using
 
         Return dato
     End Function
