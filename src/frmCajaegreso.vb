@@ -181,10 +181,12 @@ Public Class frmCajaegreso
         xfechalipuida = Format(dtfechaliquida.Value, "yyyyMMdd")
         xfechaopera = Format(dtfechaopera.Value, "yyyyMMdd")
         ' The class id is resolved first because the egreso type lookup below is scoped to that
-        ' class. A type name that exists under another class gives 0.
+        ' class. A type name that exists under another class gives 0. With no matching class the
+        ' type is looked up by name alone, as the unfiltered list offers every type.
         sql = "Select Clasegr_id  From CLASEGRESO where Clasegr_nombre='" & SqlTexto(CboClase.Text.Trim) & "'"
         clase = clsbd.buscarCodigo(sql)
         sql = "Select tpegr_id From TipoEgreso Where  tpegr_clasegr_id=" & clase & " and tpegr_nombre='" & SqlTexto(cbotipoegreso.Text) & "'"
+        If clase = 0 Then sql = "Select tpegr_id From TipoEgreso Where tpegr_nombre='" & SqlTexto(cbotipoegreso.Text) & "'"
         subtipo = 0
         ' Despite its name, ClaseAux holds the tpegr id. It is stored as the Cajagen type and
         ' copied to rubro, while subtipo is always written as 0.
@@ -435,11 +437,10 @@ Public Class frmCajaegreso
     Private Sub btneliminar_Click(sender As Object, e As EventArgs) Handles btneliminar.Click
         Dim sql As String
         Dim xtipo As Byte
-        If datagrid1.RowCount < 0 Then Exit Sub
-        ' Column 11 is TipoMov. Rows with value 3 are refused here; the modify handler refuses
-        ' value 4.
+        If datagrid1.RowCount = 0 Then Exit Sub
+        ' Column 11 is TipoMov. Rows with value 4 are refused here, as in the modify handler.
         xtipo = datagrid1.Item(11, datagrid1.CurrentCell.RowIndex).Value
-        If xtipo = 3 Then
+        If xtipo = 4 Then
             MsgBox("No Puede Modificar este Registro Pertenece a Tranferencia", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo,
                     "  M O D I F I C A C I O N   N O   P E R M I T I D A ")
         Else

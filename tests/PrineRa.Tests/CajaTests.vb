@@ -76,12 +76,12 @@ Public Class CajaTests
         Assert.Empty(Mensajes(Sub() frm.btnguardar.PerformClick()))
     End Sub
 
-    ''' <summary>An expense of monto in box caja on day dia through frmCajaegreso; rubro given means "Por Rendir".</summary>
+    ''' <summary>An expense of monto in box caja on day dia through frmCajaegreso; clase Nothing leaves "Todos", rubro given means "Por Rendir".</summary>
     Private Shared Sub Egreso(frm As PrineRa.frmCajaegreso, caja As String, dia As Date, clase As String, tipo As String, monto As String, Optional rubro As String = Nothing)
         Elegir(frm.cbocaja, caja)
         frm.dtfechaliquida.Value = dia
         frm.btnnuevo.PerformClick()
-        Elegir(frm.CboClase, clase)
+        If clase IsNot Nothing Then Elegir(frm.CboClase, clase)
         Elegir(frm.cbotipoegreso, tipo)
         If rubro IsNot Nothing Then
             Elegir(frm.cborubro, rubro)
@@ -196,6 +196,15 @@ Public Class CajaTests
             frm.Dispose()
             principal.Dispose()
         End Try
+        ' On a screen just opened, a type picked under "Todos", with no class, is stored as that type.
+        Dim otro As New PrineRa.frmCajaegreso
+        Try
+            otro.Show()
+            Egreso(otro, Caja, Dia, Nothing, "Detraccion", "30")
+        Finally
+            otro.Dispose()
+        End Try
+        Assert.Equal("Detraccion", Leer("Select te.tpegr_Nombre From Cajagen g Join TIPOEGRESO te On te.tpegr_id=g.cajagen_tpegr_id Where g.cajagen_caja_id=150 And g.cajagen_monto=30"))
         Assert.Equal("Pago a Proveedores|SI", Leer("Select CONCAT(te.tpegr_Nombre,'|',r.GasRendir_liquidado) From Cajagen g Join GastosporRendir r On r.GasRendir_cajagen_id=g.cajagen_id Join TIPOEGRESO te On te.tpegr_id=g.cajagen_tpegr_id Where g.cajagen_caja_id=150"))
     End Sub
 
