@@ -274,7 +274,7 @@ Public Class frmCajaingreso
         Dim xid As Long
         Dim sql As String
         Dim tipomov As Byte
-        If datagrid1.RowCount < 0 Then Exit Sub
+        If datagrid1.RowCount = 0 OrElse datagrid1.CurrentCell Is Nothing Then Exit Sub
 
         tipomov = CByte(datagrid1.Item(11, datagrid1.CurrentCell.RowIndex).Value)
 
@@ -428,6 +428,7 @@ Public Class frmCajaingreso
         CboCCostos.Text = ""
         txtmonto.Text = ""
         txtdetalles.Text = ""
+        TxtDifer.Text = ""
 
     End Sub
 
