@@ -14,6 +14,12 @@ Public Class frmCajatraslado
         Return Replace(valor, "'", "''")
     End Function
 
+    Private Function LeerDiferencia(ByVal xref As String) As String
+        Dim xinc As Long = bd.buscarCodigo("Select cajagen_id from CajaGen where cajagen_reftraslado=" & xref)
+        If xinc = 0 Then Return ""
+        Return bd.buscarDatostr("Select cajagen_Monto from CajaGen where cajagen_reftraslado=" & xinc)
+    End Function
+
     Private Sub btnnuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnnuevo.Click
         txtid.Text = "(Automatico)"
         cbocajad.Text = ""
@@ -111,6 +117,7 @@ Public Class frmCajatraslado
         xnrodoc = SqlTexto(txtdoc.Text)
         ' CDbl throws on empty or non-numeric text. This happens before any row is written.
         ximporte = CDbl(TxtMoneda1.Text)
+        ximp2 = CDbl(TxtMoneda2.Text)
         If TxtTC.Text <> "" Then
             ' Val reads only the leading number. Empty text keeps the 1.0 default.
             xTC = Val(TxtTC.Text)
@@ -172,7 +179,6 @@ Public Class frmCajatraslado
         strsql = "Select tipodoc_id From TipoDocumento Where tipodoc_nombre='" & SqlTexto(cbotipodoc.Text) & "'"
         xtipodoc_id = bd.buscarCodigo(strsql)
         xnrodoc = SqlTexto(txtdoc.Text)
-        ximp2 = CDbl(TxtMoneda2.Text)
         xcod = CLng(txtid.Text)
         If xnew = True Then
             strsql = "Select max(cajagen_id) From Cajagen"
@@ -246,7 +252,7 @@ Public Class frmCajatraslado
                                       "cajagen_nrodoc='" & xnrodoc & "'" & _
                                         ",cajagen_cliprov='" & xclidiv & "'"
             strsql = strsql & " Where cajagen_reftraslado=" & codg
-            bd.GuardarDatos(strsql)
+            If codg <> 0 Then bd.GuardarDatos(strsql)
         End If
         VerRegistros()
         deshabilita()
@@ -290,6 +296,10 @@ Public Class frmCajatraslado
             cbotipodoc.Text = datagrid1(5, datagrid1.CurrentCell.RowIndex).Value.ToString + ""
             txtdoc.Text = datagrid1(6, datagrid1.CurrentCell.RowIndex).Value.ToString + ""
             txtdetalles.Text = datagrid1(8, datagrid1.CurrentCell.RowIndex).Value.ToString + ""
+            TxtMoneda1.Text = Val(0.0 + CDbl(datagrid1(7, datagrid1.CurrentCell.RowIndex).Value))
+            TxtTC.Text = datagrid1(9, datagrid1.CurrentCell.RowIndex).Value.ToString + ""
+            TxtMoneda2.Text = bd.buscarDatostr("Select cajagen_Monto from CajaGen where cajagen_reftraslado=" & txtid.Text)
+            TxtDifer.Text = LeerDiferencia(txtid.Text)
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
@@ -386,7 +396,7 @@ Public Class frmCajatraslado
                 strsql = "DELETE CAJAGEN WHERE CAJAGEN_REFTRASLADO=" & xcajaid
                 bd.actualizaDato(strsql)
                 strsql = "DELETE CAJAGEN WHERE CAJAGEN_REFTRASLADO=" & xcod
-                bd.actualizaDato(strsql)
+                If xcod <> 0 Then bd.actualizaDato(strsql)
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -413,7 +423,7 @@ Public Class frmCajatraslado
     Private Sub datagrid1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles datagrid1.CellContentClick
         Try
             txtid.Text = Val(0 & datagrid1(0, datagrid1.CurrentCell.RowIndex).Value.ToString)
-            ' Same column order as VerRegistros. Unlike SelectionChanged, this handler also loads
+            ' Same column order as VerRegistros. Like SelectionChanged, this handler also loads
             ' the amounts and the TC.
             dtfechaliquida.Text = datagrid1(1, datagrid1.CurrentCell.RowIndex).Value
             dtfechaopera.Text = datagrid1(2, datagrid1.CurrentCell.RowIndex).Value
@@ -428,6 +438,7 @@ Public Class frmCajatraslado
             ' outgoing id.
             Dim strsql = "Select cajagen_Monto from CajaGen where cajagen_reftraslado=" & txtid.Text
             TxtMoneda2.Text = bd.buscarDatostr(strsql)
+            TxtDifer.Text = LeerDiferencia(txtid.Text)
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
@@ -570,10 +581,11 @@ Public Class frmCajatraslado
 
     Private Sub TxtMoneda1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMoneda1.LostFocus
         Dim v As Double
+        If Not IsNumeric(TxtMoneda1.Text) Then Exit Sub
         v = CDbl(TxtMoneda1.Text)
         calculaimporte()
-        ' Leaving this box always converts the amount and moves focus to the second amount, so
-        ' CDbl needs numeric text here.
+        ' Leaving this box with numeric text converts the amount and moves focus to the second
+        ' amount.
         TxtMoneda1.Text = FormatNumber(v, 2, TriState.UseDefault, TriState.UseDefault, TriState.True)
         TxtMoneda2.Focus()
 
