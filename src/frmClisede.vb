@@ -25,13 +25,14 @@ Public Class frmClisede
 
     Private Sub DgvSucursal_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DgvSucursal.SelectionChanged
         Try
-            lblid.Text = DgvSucursal.Item("clised_id", DgvSucursal.CurrentCell.RowIndex).Value
-            txtsede.Text = DgvSucursal.Item("nombreSede", DgvSucursal.CurrentCell.RowIndex).Value
-            txtdir.Text = DgvSucursal.Item("dirSede", DgvSucursal.CurrentCell.RowIndex).Value
-            txtconta.Text = DgvSucursal.Item("contactoSede", DgvSucursal.CurrentCell.RowIndex).Value
-            txttelf.Text = DgvSucursal.Item("telefonoSede", DgvSucursal.CurrentCell.RowIndex).Value
-            txtcorreo.Text = DgvSucursal.Item("correoSede", DgvSucursal.CurrentCell.RowIndex).Value
-            cboestado.Text = DgvSucursal.Item("estadoSede", DgvSucursal.CurrentCell.RowIndex).Value
+            If DgvSucursal.CurrentCell Is Nothing Then Exit Sub
+            lblid.Text = Convert.ToString(DgvSucursal.Item("clised_id", DgvSucursal.CurrentCell.RowIndex).Value)
+            txtsede.Text = Convert.ToString(DgvSucursal.Item("nombreSede", DgvSucursal.CurrentCell.RowIndex).Value)
+            txtdir.Text = Convert.ToString(DgvSucursal.Item("dirSede", DgvSucursal.CurrentCell.RowIndex).Value)
+            txtconta.Text = Convert.ToString(DgvSucursal.Item("contactoSede", DgvSucursal.CurrentCell.RowIndex).Value)
+            txttelf.Text = Convert.ToString(DgvSucursal.Item("telefonoSede", DgvSucursal.CurrentCell.RowIndex).Value)
+            txtcorreo.Text = Convert.ToString(DgvSucursal.Item("correoSede", DgvSucursal.CurrentCell.RowIndex).Value)
+            cboestado.Text = Convert.ToString(DgvSucursal.Item("estadoSede", DgvSucursal.CurrentCell.RowIndex).Value)
             xnew = False
         Catch ex As Exception
 
