@@ -20,12 +20,10 @@ Public Class FrmConsultaGastoxRendir
         Dim mfila As Integer = 0
         Dim nrofilas As Integer
         Dim campofecha, tipofecha As String
-        If rbtliquida.Checked = True Then
-            ' yyyyMMdd text compares in the same order as the dates, so the string >= and <=
-            ' bounds keep the range.
-            fecini = Format(dtfechainiliquida.Value, "yyyyMMdd")
-            fecfin = Format(dtfechafinliquida.Value, "yyyyMMdd")
-        End If
+        ' yyyyMMdd text compares in the same order as the dates, so the string >= and <=
+        ' bounds keep the range.
+        fecini = Format(dtfechainiliquida.Value, "yyyyMMdd")
+        fecfin = Format(dtfechafinliquida.Value, "yyyyMMdd")
         banco = cbocaja.Text
 
         If rbtliquida.Checked Then
@@ -40,19 +38,19 @@ Public Class FrmConsultaGastoxRendir
             ' whose GasRendir_liquidado equals estliq are excluded, and estliq holds whatever the
             ' last-clicked status box set.
             If chktodascajas.Checked = True And chkpendiente.Checked = True And chkliquidado.Checked = True Then
-                consulta = "Select fechaliquida as Fecha_Abono,Caja_Nombre as Banco,Caja_Descripcion as CTA,Monto as Importe,TipoEgr as Rubro,Detalle,GasRendir_Abonoa as Abono_A,GasRendir_Responsable as Responsable,cc_nombre as Cede,GasRendir_liquidado as Liquidado,GasRendir_notas as Notas from V_GastosporRendir WHERE GasRendir_liquidado<>'null' and fechaliquida >= '" & fecini & "' and fechaliquida <= '" & fecfin & "'"
+                consulta = "Select fechaliquida as Fecha_Abono,Caja_Nombre as Banco,Caja_Descripcion as CTA,Monto as Importe,TipoEgr as Rubro,Detalle,GasRendir_Abonoa as Abono_A,GasRendir_Responsable as Responsable,cc_nombre as Cede,GasRendir_liquidado as Liquidado,GasRendir_notas as Notas from V_GastosporRendir WHERE GasRendir_liquidado<>'null' and " & campofecha & " >= '" & fecini & "' and " & campofecha & " <= '" & fecfin & "'"
 
             Else
-                consulta = "Select fechaliquida as Fecha_Abono,Caja_Nombre as Banco,Caja_Descripcion as CTA,Monto as Importe,TipoEgr as Rubro,Detalle,GasRendir_Abonoa as Abono_A,GasRendir_Responsable as Responsable,cc_nombre as Cede,GasRendir_liquidado as Liquidado,GasRendir_notas as Notas from V_GastosporRendir WHERE GasRendir_liquidado<>'null' and GasRendir_liquidado<>'" & estliq & "' and fechaliquida >= '" & fecini & "' and fechaliquida <= '" & fecfin & "'"
+                consulta = "Select fechaliquida as Fecha_Abono,Caja_Nombre as Banco,Caja_Descripcion as CTA,Monto as Importe,TipoEgr as Rubro,Detalle,GasRendir_Abonoa as Abono_A,GasRendir_Responsable as Responsable,cc_nombre as Cede,GasRendir_liquidado as Liquidado,GasRendir_notas as Notas from V_GastosporRendir WHERE GasRendir_liquidado<>'null' and GasRendir_liquidado<>'" & estliq & "' and " & campofecha & " >= '" & fecini & "' and " & campofecha & " <= '" & fecfin & "'"
 
             End If
         Else
             If chktodascajas.Checked = True And chkpendiente.Checked = True And chkliquidado.Checked = True Then
                 ' Single quotes are doubled so a box name containing one stays inside the SQL
                 ' literal.
-                consulta = "Select fechaliquida as Fecha_Abono,Caja_Nombre as Banco,Caja_Descripcion as CTA,Monto as Importe,TipoEgr as Rubro,Detalle,GasRendir_Abonoa as Abono_A,GasRendir_Responsable as Responsable,cc_nombre as Cede,GasRendir_liquidado as Liquidado,GasRendir_notas as Notas from V_GastosporRendir WHERE GasRendir_liquidado<>'null' AND Caja_Nombre='" & banco.Replace("'", "''") & "' and fechaliquida >= '" & fecini & "' and fechaliquida <= '" & fecfin & "'"
+                consulta = "Select fechaliquida as Fecha_Abono,Caja_Nombre as Banco,Caja_Descripcion as CTA,Monto as Importe,TipoEgr as Rubro,Detalle,GasRendir_Abonoa as Abono_A,GasRendir_Responsable as Responsable,cc_nombre as Cede,GasRendir_liquidado as Liquidado,GasRendir_notas as Notas from V_GastosporRendir WHERE GasRendir_liquidado<>'null' AND Caja_Nombre='" & banco.Replace("'", "''") & "' and " & campofecha & " >= '" & fecini & "' and " & campofecha & " <= '" & fecfin & "'"
             Else
-                consulta = "Select fechaliquida as Fecha_Abono,Caja_Nombre as Banco,Caja_Descripcion as CTA,Monto as Importe,TipoEgr as Rubro,Detalle,GasRendir_Abonoa as Abono_A,GasRendir_Responsable as Responsable,cc_nombre as Cede,GasRendir_liquidado as Liquidado,GasRendir_notas as Notas from V_GastosporRendir WHERE GasRendir_liquidado<>'null' and GasRendir_liquidado<>'" & estliq & "' AND Caja_Nombre='" & banco.Replace("'", "''") & "' and fechaliquida >= '" & fecini & "' and fechaliquida <= '" & fecfin & "'"
+                consulta = "Select fechaliquida as Fecha_Abono,Caja_Nombre as Banco,Caja_Descripcion as CTA,Monto as Importe,TipoEgr as Rubro,Detalle,GasRendir_Abonoa as Abono_A,GasRendir_Responsable as Responsable,cc_nombre as Cede,GasRendir_liquidado as Liquidado,GasRendir_notas as Notas from V_GastosporRendir WHERE GasRendir_liquidado<>'null' and GasRendir_liquidado<>'" & estliq & "' AND Caja_Nombre='" & banco.Replace("'", "''") & "' and " & campofecha & " >= '" & fecini & "' and " & campofecha & " <= '" & fecfin & "'"
             End If
 
         End If
@@ -185,6 +183,13 @@ Public Class FrmConsultaGastoxRendir
             xlApp = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            If xlApp IsNot Nothing Then
+                xlApp.DisplayAlerts = False
+                xlApp.Quit()
+                ReleaseComObject(xlApp)
+                xlApp = Nothing
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub
