@@ -146,7 +146,7 @@ Public Class frmCotizacion
 
     Private Sub txtvencant_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtvencant.KeyPress
         If e.KeyChar = Chr(13) Then
-            btnagregar.Enabled = True
+            btnagregar.Enabled = Val(txtvenimporte.Text) <> 0
             btnagregar.Focus()
         End If
     End Sub
@@ -202,7 +202,8 @@ Public Class frmCotizacion
         Dim sql, sql2, strCodigo, xprecioventa, xcant, xcod As String
         Dim fecha As Date = dtpfecha.Text
         Dim ximporte As Double
-        Dim xcoti_id, xcodigo, xart_id, xcanti As Integer
+        Dim xcoti_id, xcodigo, xart_id As Integer
+        Dim xcanti As Double
         Dim xprecio, xvalor As Double
         Dim xobserva As String = txtobservaitem.Text
         ' Grupoarticulos is only enabled once btnguardar has saved the header, so txtven_id holds
@@ -213,7 +214,7 @@ Public Class frmCotizacion
 
         xart_id = txtart_id.Text
 
-        xcanti = txtvencant.Text
+        xcanti = Val(txtvencant.Text)
         xprecio = Val(txtPreciov.Text)
         ' Double.Parse accepts the thousands separator that Format puts into txtvenmonto. Val
         ' alone stops at the first comma and would read "1,234.50" as 1.
@@ -481,7 +482,7 @@ Public Class frmCotizacion
         Dim xcod, sql, precioventa As String
         Dim coti_id As Long
         Dim precio As Double
-        Dim canti As Integer
+        Dim canti As Double
         Dim totalactual, total As Double
 
         Try
@@ -513,12 +514,23 @@ Public Class frmCotizacion
                 xcod = "Update DTCOTIZACION set dtcoti_cantidad=" & canti & ", dtcoti_precio=" & precio & " Where dtcoti_id=" & coti_id
                 ctrl.actualizaDato(xcod)
                 verdetalles()
-                actualizarmonto(0)
+                Dim nSuma As Double = 0
+                For Each xrow As DataGridViewRow In DataGridView1.Rows
+                    If Not xrow.IsNewRow Then
+                        nSuma = nSuma + Val(xrow.Cells("Importe").Value)
+                    End If
+                Next
+                If optsinigv.Checked = True Then
+                    nSuma = nSuma * 1.18
+                End If
+                nSuma = Math.Round(nSuma, 2)
+                actualizarmonto(nSuma)
+                txtvenmonto.Text = Format(nSuma, "##,##0.00")
 
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "E R R O R")
         End Try
     End Sub
 
@@ -759,7 +771,7 @@ Public Class frmCotizacion
         Dim sql As String
         Dim coti As Long = Val(txtven_id.Text)
         Dim result As Integer
-        result = MsgBox("Esta seguro de generar el registro de ventas para esta Cotización?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Pregunta")
+        result = MsgBox("Esta seguro de generar el registro de ventas para esta Cotización?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Pregunta")
         If result = MsgBoxResult.No Then Exit Sub
         ' 0 means there is no numeric id in txtven_id; for example, "(Automatico)" gives 0.
         If coti = 0 Then

@@ -46,6 +46,12 @@ Public Class CotizacionFlujoTests
             Assert.Equal("15.50 PROF Cotizacion 2", String.Join(" ", Filas("Select Monto,Serie,Estado,ven_loc_id From V_Cotizacion v Join Cotizacion q On q.ven_id=v.id Where id=@p0", id)))
             Assert.Equal({Lapiz, Regla}, coti.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Art_nombre").Value)))
             Assert.Equal("15.50", coti.txtvenmonto.Text)
+            ' A quantity edited in the grid, then a line deleted from it, carry the stored total.
+            coti.DataGridView1.CurrentCell = coti.DataGridView1("cantidad", 0)
+            coti.DataGridView1.CurrentCell.Value = 4
+            Assert.Equal(18D, CDec(Leer("Select Monto From V_Cotizacion Where id=@p0", id)))
+            Contestando(DialogResult.Yes, Sub() Evento(coti.DataGridView1, "OnDoubleClick"))
+            Assert.Equal(8D, CDec(Leer("Select Monto From V_Cotizacion Where id=@p0", id)))
         Finally
             coti.Dispose()
         End Try
