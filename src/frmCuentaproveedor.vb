@@ -87,7 +87,7 @@ Public Class frmCuentaproveedor
         xsql = "SELECT CP_ID FROM CuentaProv WHERE cp_prov_id =" & cp_prov_id & " AND cp_principal =1"
         Dim xcp_id As Integer
         xcp_id = Me.ctrl.buscarCodigo(xsql)
-        If xcp_id > 0 Then
+        If xcp_id > 0 AndAlso cp_principal = 1 AndAlso (xnew OrElse xcp_id <> Val(lbCp_id.Text)) Then
             Dim rpta As String
             rpta = MsgBox("Proveedor ya tiene una cuenta Principal Activa!!!" & vbCrLf & "¿ Desea Que esta Cuenta Sea la Principal ?",
             MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "Cambiar Cuenta Principal")
