@@ -39,8 +39,12 @@ Public Class frmKardexAuditoria
         Dim alm As Integer = CInt(Val(TxtAlmacen.Text))
         Dim art As Integer
         sArray = TxtArticulo.Text.Split("|"c)
-        ' The article text must contain a bar. Free-typed text without one makes this index fail
+        ' The article text must contain a bar. Free-typed text without one gets a warning
         ' before any query runs.
+        If sArray.Length < 2 Then
+            MsgBox("Seleccione un artículo de la lista.", MsgBoxStyle.Exclamation, "Kardex")
+            Exit Sub
+        End If
         TxtArt_id.Text = sArray(1)
         art = CInt(Val(TxtArt_id.Text))
 
