@@ -4,9 +4,10 @@
 ''' </summary>
 Public Class frmcajas
     ''' <summary>
-    ''' Shared by both panels and set by whichever Nuevo or Modificar button was pressed last.
+    ''' Set by whichever Nuevo or Modificar button of the cash panel was pressed last.
     ''' </summary>
     Dim xnew As Boolean
+    Dim xnewclas As Boolean
     Dim objBd As New clsBd
 
     Private Sub frmcajas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -131,7 +132,7 @@ Public Class frmcajas
         ' The movement combo stays enabled while the panel is locked, so the user can still switch
         ' the grid between expense and income categories.
         CboMovClas.Enabled = True
-        cbonivel.Enabled = False
+        cbonivel.Enabled = btnguardar.Enabled
         BtnGuardaClas.Enabled = False
     End Sub
 
@@ -162,7 +163,7 @@ Public Class frmcajas
         TxtDesClas.Text = ""
         ' The combo is cleared, so the user has to choose EGRESO or INGRESO again before saving.
         CboMovClas.Text = ""
-        xnew = True
+        xnewclas = True
         BtnGuardaClas.Enabled = True
         TxtDesClas.Focus()
         habilitaclas()
@@ -170,7 +171,7 @@ Public Class frmcajas
 
     Private Sub BtnModiClas_Click(sender As Object, e As EventArgs) Handles BtnModiClas.Click
         BtnGuardaClas.Enabled = True
-        xnew = False
+        xnewclas = False
         habilitaclas()
     End Sub
 
@@ -183,7 +184,7 @@ Public Class frmcajas
         ' para actualizar la tabla clasegreso
         If xmovclas = "EGRESO" Then
             ' para guardar en clases egreso
-            If xnew = True Then
+            If xnewclas = True Then
                 Consulta = "Select max(Clasegr_id) from Clasegreso"
                 xcodigo = objBd.generarCodigo(Consulta)
                 ' The values must follow the table's column order: id, then description.
@@ -202,7 +203,7 @@ Public Class frmcajas
             ' para guardar o actualizar la tabla clasingreso
         Else
             ' para guardar en clases ingreso
-            If xnew = True Then
+            If xnewclas = True Then
                 Consulta = "Select max(Clasing_id) from Claseingreso"
                 xcodigo = objBd.generarCodigo(Consulta)
                 Consulta = "Insert Into Claseingreso" & " " & "Values(" & xcodigo & ",'" & xdesclas & "')"

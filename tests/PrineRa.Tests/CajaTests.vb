@@ -357,6 +357,8 @@ Public Class CajaTests
         Try
             frm.Show()
             frm.btnnuevo.PerformClick()
+            ' Modificar in the class panel leaves the new box new.
+            frm.BtnModiClas.PerformClick()
             frm.txtnombre.Text = "PRUEBA I15 CAJA CHICA"
             frm.txtdescripcion.Text = "Caja chica de pruebas"
             Elegir(frm.cboestado, "Activo")
