@@ -6,14 +6,15 @@ Partial Public Class frmcontrolVentas
 
     Dim ven_id As Int64
     Dim estadoVenta As String
+    Private envioFallido As Boolean
     Dim rutaApi As String = My.Settings.PseRuta
     Dim token As String = My.Settings.PseToken
 
     Private Sub btnverventas_Click(sender As Object, e As EventArgs) Handles btnverventas.Click
         Dim fecinicio, xsqlcad As String
-        ' For a picked day D the query covers 'D' through 'D 23:59' as compared against Fecha.
+        ' For a picked day D the query covers Fecha from 'D' up to, but not including, the next day.
         fecinicio = Format(DtFEcha.Value, "yyyyMMdd")
-        xsqlcad = "Select * from V_VentasNew Where Fecha>='" & fecinicio & "' And Fecha<='" & fecinicio & " 23:59'"
+        xsqlcad = "Select * from V_VentasNew Where Fecha>='" & fecinicio & "' And Fecha<'" & Format(DtFEcha.Value.AddDays(1), "yyyyMMdd") & "'"
         clasegen.LLenarGridview(DataGridView1, xsqlcad)
     End Sub
 
@@ -95,10 +96,9 @@ Partial Public Class frmcontrolVentas
             ' contains "operacion". Otherwise nothing is sent and id keeps its initial value.
             If response.Contains("operacion") Then
                 Dim respuesta = enviarJson(response)
-                ' Only a reply holding the quoted key "errors" counts as a failed send. Any other
-                ' text, including an exception message returned by enviarJson, is recorded as
-                ' ENVIADO.
-                If respuesta.ToLower.Contains("""errors""") Then
+                ' A reply holding the quoted key "errors", or a call that threw inside enviarJson,
+                ' counts as a failed send. Any other text is recorded as ENVIADO.
+                If envioFallido OrElse respuesta.ToLower.Contains("""errors""") Then
                     id = "ERROR DE ENVIO"
 
                 Else
@@ -122,6 +122,7 @@ Partial Public Class frmcontrolVentas
     ''' the call throws. Callers can only tell these apart by content.
     ''' </summary>
     Function enviarJson(jsonFile As String) As String
+        envioFallido = False
         Try
             Using client As New HttpClient()
                 client.DefaultRequestHeaders.Add("Authorization", "Token " & token)
@@ -141,17 +142,19 @@ Partial Public Class frmcontrolVentas
                 End If
             End Using
         Catch ex As Exception
+            envioFallido = True
             Return ex.Message
         End Try
     End Function
 
     ''' <summary>
-    ''' Any error here, such as no current cell or no Estado column, is swallowed and ven_id keeps
-    ''' its previous value.
+    ''' Any error here, such as no Estado column, is swallowed. ven_id is cleared first, so it
+    ''' never keeps the id of a previously selected sale.
     ''' </summary>
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
         Try
-            If DataGridView1.RowCount < 0 Then Exit Sub
+            ven_id = 0
+            If DataGridView1.RowCount = 0 OrElse DataGridView1.CurrentCell Is Nothing Then Exit Sub
 
             ' Column 0 of V_VentasNew is taken as the sale id.
             ven_id = DataGridView1(0, DataGridView1.CurrentCell.RowIndex).Value
@@ -195,7 +198,7 @@ Partial Public Class frmcontrolVentas
             ' Show is modeless, so this reload runs at once, before the void form is used.
             Dim xsqlcad, fecinicio As String
             fecinicio = Format(DtFEcha.Value, "yyyyMMdd")
-            xsqlcad = "Select * from V_VentasNew  Where Fecha>='" & fecinicio & "' And Fecha<='" & fecinicio & " 23:59'"
+            xsqlcad = "Select * from V_VentasNew  Where Fecha>='" & fecinicio & "' And Fecha<'" & Format(DtFEcha.Value.AddDays(1), "yyyyMMdd") & "'"
             clasegen.LLenarGridview(DataGridView1, xsqlcad)
 
         Catch ex As Exception

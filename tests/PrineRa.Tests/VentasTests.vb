@@ -65,8 +65,12 @@ Public Class VentasTests
     <Fact>
     Public Sub AnularProformaDesdeControlDeVentas()
         NuevaVenta(9202, 8, "P092", 1, 2)
+        ' A sale of the day's last minute is listed with the day.
+        NuevaVenta(9209, 8, "P092")
+        Ejecutar("Update Ventas Set ven_fecha=@p1 Where ven_id=@p0", 9209, Date.Today.AddSeconds(86390))
         Dim control = ControlVentasEn(9202)
         Try
+            Assert.Contains(9209, control.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells(0).Value)))
             Assert.Empty(Mensajes(Sub() control.btnanular.PerformClick()))
             Dim anular = Application.OpenForms.OfType(Of PrineRa.frmanularventa)().Single()
             Assert.Equal("P092-00009202", anular.txtdoc.Text)
@@ -77,6 +81,7 @@ Public Class VentasTests
             Assert.Equal("Anulado", Leer("Select Estado From V_VentasNew Where id=9202"))
         Finally
             control.Dispose()
+            Ejecutar("Delete From Ventas Where ven_id=9209")
         End Try
     End Sub
 
