@@ -216,6 +216,14 @@ Public Class frmmulticonsultas
             exApp = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            Try
+                If exApp IsNot Nothing AndAlso Not exApp.Visible Then
+                    exApp.DisplayAlerts = False
+                    exApp.Quit()
+                End If
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub
