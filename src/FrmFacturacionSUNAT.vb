@@ -13,6 +13,7 @@ Public Class FrmFacturacionSUNAT
     Dim cls As New claseBD
     Dim rutaApi As String = My.Settings.PseRuta
     Dim token As String = My.Settings.PseToken
+    Private envioFallido As Boolean
 
     Private Sub btnconsultar_Click(sender As Object, e As EventArgs) Handles btnconsultar.Click
         Dim codigo, FechaIni, FechaFin As String
@@ -75,10 +76,9 @@ Public Class FrmFacturacionSUNAT
             If jsondoc.Contains("operacion") Then
                 Dim result = enviarJson(jsondoc)
 
-                ' Failure is judged by an "errors" key in the lowercased body, not by HTTP status.
-                ' A body without it, including an exception message from enviarJson, counts as
-                ' ENVIADO.
-                If result.ToLower().Contains("""errors""") Then
+                ' Failure is judged by an "errors" key in the lowercased body, not by HTTP status,
+                ' or by a call that threw inside enviarJson. Any other body counts as ENVIADO.
+                If envioFallido OrElse result.ToLower().Contains("""errors""") Then
                     xEstadoProceso = "ERROR DE ENVIO"
                 Else
                     xEstadoProceso = "ENVIADO"
@@ -157,7 +157,7 @@ Public Class FrmFacturacionSUNAT
             result = Me.enviarJson(jsondoc)
 
 
-            If result.ToLower().Contains("""errors""") Then
+            If envioFallido OrElse result.ToLower().Contains("""errors""") Then
                 cdr = "Error en el Proceso"
                 xsql = "UPDATE VENTAS SET Ven_estadoSunat='ERROR DE ENVIO' Where ven_id=" & NroVenta
                 cls2.actualizaDato(xsql)
@@ -176,7 +176,7 @@ Public Class FrmFacturacionSUNAT
 
 
     Public Function enviarJson(ByVal jsonFile As String) As String
-
+        envioFallido = False
         Try
 
             Using client As New HttpClient()
@@ -206,7 +206,8 @@ Public Class FrmFacturacionSUNAT
             End Using
 
         Catch ex As Exception
-            ' Failures come back as text, not exceptions.
+            ' Failures come back as text, not exceptions; envioFallido tells them apart.
+            envioFallido = True
             Return ex.Message
         End Try
 
