@@ -816,7 +816,7 @@ Public Class FrmventaElectronica
             'Read from File (create example as string)
             Dim sr As New System.IO.StreamReader(rutafile)
             Dim source As String = sr.ReadToEnd()
-            Dim encodeBytes() As Byte = System.Text.Encoding.Default.GetBytes(source)
+            Dim encodeBytes() As Byte = System.Text.Encoding.UTF8.GetBytes(source)
             Dim newset As String = System.Text.Encoding.UTF8.GetString(encodeBytes)
             sr.Dispose()
             'Send to the server
@@ -829,6 +829,7 @@ Public Class FrmventaElectronica
 
 
             Catch ex As System.Net.WebException
+                If ex.Response Is Nothing Then Return ex.Message
                 Dim errRespStream As New System.IO.StreamReader(ex.Response.GetResponseStream())
                 Return errRespStream.ReadToEnd()
             End Try
