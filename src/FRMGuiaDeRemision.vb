@@ -644,6 +644,7 @@ Public Class FRMGuiaDeRemision
 
                 Dim result As Object = client.UploadString(ruta, "POST", postData)
                 Dim respuesta As String = result.ToString().Replace(vbCrLf, "").Replace(Chr(34), "").Replace("(", "").Replace(")", "").Replace("'", "")
+                If respuesta.IndexOf("enlace") < 0 OrElse respuesta.IndexOf("aceptada") - respuesta.IndexOf("enlace") - 9 < 0 Then Return result
                 respuesta = respuesta.Substring(respuesta.IndexOf("enlace") + 7, respuesta.IndexOf("aceptada") - respuesta.IndexOf("enlace") - 9)
                 respuesta = respuesta + ".pdf"
                 ' Mono hands only an existing file to the desktop's opener, so a link goes to xdg-open itself.
