@@ -275,8 +275,8 @@ Public Class FRMGuiaDeRemision
             condNombre = txtnombreCond.Text
             condApellidos = txtApellidosCond.Text
 
-            NBultos = Val(txtPesototal.Text)
-            PTotal = Val(txtBultos.Text)
+            PTotal = Val(txtPesototal.Text)
+            NBultos = Val(txtBultos.Text)
 
             If NBultos = 0 Or PTotal = 0 Then
                 MsgBox("El número de bultos o el Peso Total no puede estar en cero (0)", 16)
@@ -289,7 +289,7 @@ Public Class FRMGuiaDeRemision
                 nro = ctrl.generarCodigo(sqlStr3)
                 txtguia_id.Text = nro
                 SqlStr = (nro & "," & Guiaven_id & ",'" & SqlTexto(guiaser) & "','" & SqlTexto(guiaNro) & "','" & guiafecemi & "','" & guiafectras & "','" & SqlTexto(guiaptopar) & "'," & CodDirec1 & ",'" & SqlTexto(guiaptoLleg) & "'," & CodDirec2 & "," & GuiaVehi_id & ",'" & SqlTexto(guiaLicenCond) & "','" & SqlTexto(guiaCertifInsc) & "'," & motTras_id & ",'" & SqlTexto(tipoDocVenta) & "','" & SqlTexto(transportista) _
-                                        & "','" & SqlTexto(transportistaRuc) & "','" & SqlTexto(obsguia) & "','" & SqlTexto(detallesguia) & "'," & GuiaEstado & "," & GuiaTipodoc & ",'" & SqlTexto(condNumDoc) & "','" & SqlTexto(condNombre) & "','" & SqlTexto(condApellidos) & "'," & NBultos & "," & PTotal)
+                                        & "','" & SqlTexto(transportistaRuc) & "','" & SqlTexto(obsguia) & "','" & SqlTexto(detallesguia) & "'," & GuiaEstado & "," & GuiaTipodoc & ",'" & SqlTexto(condNumDoc) & "','" & SqlTexto(condNombre) & "','" & SqlTexto(condApellidos) & "'," & PTotal & "," & NBultos)
                 guiaNro = ctrl.actualizaDatos2("sp_guia_insert " & SqlStr)
 
                 txtnro.Text = guiaNro
@@ -302,7 +302,7 @@ Public Class FRMGuiaDeRemision
                 nro = txtguia_id.Text
                 guiaNro = txtnro.Text
                 SqlStr = (nro & "," & Guiaven_id & ",'" & SqlTexto(guiaser) & "','" & SqlTexto(guiaNro) & "','" & guiafecemi & "','" & guiafectras & "','" & SqlTexto(guiaptopar) & "'," & CodDirec1 & ",'" & SqlTexto(guiaptoLleg) & "'," & CodDirec2 & "," & GuiaVehi_id & ",'" & SqlTexto(guiaLicenCond) & "','" & SqlTexto(guiaCertifInsc) & "'," & motTras_id & ",'" & SqlTexto(tipoDocVenta) & "','" & SqlTexto(transportista) _
-                                        & "','" & SqlTexto(transportistaRuc) & "','" & SqlTexto(obsguia) & "','" & SqlTexto(detallesguia) & "'," & GuiaEstado & "," & GuiaTipodoc & ",'" & SqlTexto(condNumDoc) & "','" & SqlTexto(condNombre) & "','" & SqlTexto(condApellidos) & "'," & NBultos & "," & PTotal)
+                                        & "','" & SqlTexto(transportistaRuc) & "','" & SqlTexto(obsguia) & "','" & SqlTexto(detallesguia) & "'," & GuiaEstado & "," & GuiaTipodoc & ",'" & SqlTexto(condNumDoc) & "','" & SqlTexto(condNombre) & "','" & SqlTexto(condApellidos) & "'," & PTotal & "," & NBultos)
                 ctrl.actualizaDatos("sp_guia_update " & SqlStr)
 
             End If

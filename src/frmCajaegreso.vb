@@ -165,7 +165,7 @@ Public Class frmCajaegreso
 
         Dim clase As Integer
         Dim subtipo As Integer
-        Dim ClaseAux As Integer
+        Dim tipoEgresoId As Integer
         Dim rubro As Integer
         Dim aplica As Integer
 
@@ -188,10 +188,10 @@ Public Class frmCajaegreso
         sql = "Select tpegr_id From TipoEgreso Where  tpegr_clasegr_id=" & clase & " and tpegr_nombre='" & SqlTexto(cbotipoegreso.Text) & "'"
         If clase = 0 Then sql = "Select tpegr_id From TipoEgreso Where tpegr_nombre='" & SqlTexto(cbotipoegreso.Text) & "'"
         subtipo = 0
-        ' Despite its name, ClaseAux holds the tpegr id. It is stored as the Cajagen type and
-        ' copied to rubro, while subtipo is always written as 0.
-        ClaseAux = clsbd.buscarCodigo(sql)
-        rubro = ClaseAux
+        ' The tpegr id is stored as the Cajagen type and copied to rubro, while subtipo is always
+        ' written as 0.
+        tipoEgresoId = clsbd.buscarCodigo(sql)
+        rubro = tipoEgresoId
         sql = "Select Subtipo_id From SubTipoMovimientos Where subtipo_Nombre='" & SqlTexto(cboaplica.Text) & "'"
         aplica = clsbd.buscarCodigo(sql)
         xrazon = SqlTexto(cborazon.Text)
@@ -232,7 +232,7 @@ Public Class frmCajaegreso
             xid = clsbd.generarCodigo(sql)
             ' This insert is positional. The 18 values must follow the CAJAGEN column order
             ' exactly, and a column added to the table breaks it.
-            sql = "INSERT INTO CAJAGEN  VALUES(" & xid & "," & codcaja & "," & xtipo & ",'" + xfechaopera + "','" + xfechalipuida + "'," & subtipo & "," & ClaseAux & "," & aplica & ",'" & xrazon & "','" & xdetalle & "'," & xtipodoc & ",'" & xnrodoc & "'," & xmonto & "," & xloc_id & "," & xus_id & "," + refTraslado.ToString + "," & xcc & "," & xcambio & ")"
+            sql = "INSERT INTO CAJAGEN  VALUES(" & xid & "," & codcaja & "," & xtipo & ",'" + xfechaopera + "','" + xfechalipuida + "'," & subtipo & "," & tipoEgresoId & "," & aplica & ",'" & xrazon & "','" & xdetalle & "'," & xtipodoc & ",'" & xnrodoc & "'," & xmonto & "," & xloc_id & "," & xus_id & "," + refTraslado.ToString + "," & xcc & "," & xcambio & ")"
             clsbd.GuardarDatos(sql)
             txtid.Text = xid
 
