@@ -280,7 +280,7 @@ Public Class frmCajatraslado
         btnguardar.Enabled = False
         btnregistros.Enabled = True
     End Sub
-    Private Sub datagrid1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles datagrid1.SelectionChanged
+    Private Sub datagrid1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles datagrid1.SelectionChanged, datagrid1.CellContentClick
         Try
             ' Prefixing "0" lets an empty cell give 0 instead of an error. For example, "" becomes
             ' "0", which is 0, and "125" becomes "0125", which is 125.
@@ -298,6 +298,8 @@ Public Class frmCajatraslado
             txtdetalles.Text = datagrid1(8, datagrid1.CurrentCell.RowIndex).Value.ToString + ""
             TxtMoneda1.Text = Val(0.0 + CDbl(datagrid1(7, datagrid1.CurrentCell.RowIndex).Value))
             TxtTC.Text = datagrid1(9, datagrid1.CurrentCell.RowIndex).Value.ToString + ""
+            ' The incoming amount is not in the grid. It is read from the row that refers to the
+            ' outgoing id.
             TxtMoneda2.Text = bd.buscarDatostr("Select cajagen_Monto from CajaGen where cajagen_reftraslado=" & txtid.Text)
             TxtDifer.Text = LeerDiferencia(txtid.Text)
         Catch ex As Exception
@@ -418,30 +420,6 @@ Public Class frmCajatraslado
         ' Changing the liquidation date carries the operation date along. This does not prompt
         ' because pdato stays False.
         dtfechaopera.Value = dtfechaliquida.Value
-    End Sub
-
-    Private Sub datagrid1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles datagrid1.CellContentClick
-        Try
-            txtid.Text = Val(0 & datagrid1(0, datagrid1.CurrentCell.RowIndex).Value.ToString)
-            ' Same column order as VerRegistros. Like SelectionChanged, this handler also loads
-            ' the amounts and the TC.
-            dtfechaliquida.Text = datagrid1(1, datagrid1.CurrentCell.RowIndex).Value
-            dtfechaopera.Text = datagrid1(2, datagrid1.CurrentCell.RowIndex).Value
-            cbocajao.Text = datagrid1(3, datagrid1.CurrentCell.RowIndex).Value.ToString + ""
-            cbocajad.Text = datagrid1(4, datagrid1.CurrentCell.RowIndex).Value.ToString + ""
-            cbotipodoc.Text = datagrid1(5, datagrid1.CurrentCell.RowIndex).Value.ToString + ""
-            txtdoc.Text = datagrid1(6, datagrid1.CurrentCell.RowIndex).Value.ToString + ""
-            TxtMoneda1.Text = Val(0.0 + CDbl(datagrid1(7, datagrid1.CurrentCell.RowIndex).Value))
-            txtdetalles.Text = datagrid1(8, datagrid1.CurrentCell.RowIndex).Value.ToString + ""
-            TxtTC.Text = datagrid1(9, datagrid1.CurrentCell.RowIndex).Value.ToString + ""
-            ' The incoming amount is not in the grid. It is read from the row that refers to the
-            ' outgoing id.
-            Dim strsql = "Select cajagen_Monto from CajaGen where cajagen_reftraslado=" & txtid.Text
-            TxtMoneda2.Text = bd.buscarDatostr(strsql)
-            TxtDifer.Text = LeerDiferencia(txtid.Text)
-        Catch ex As Exception
-            MsgBox(ex.ToString)
-        End Try
     End Sub
 
     ''' <summary>
