@@ -49,7 +49,7 @@ Public Class FrmLogin
     Private Sub optremoto_CheckedChanged(sender As Object, e As EventArgs) Handles optremoto.CheckedChanged
         Try
 
-            cadenasql = "Data Source=www.servidor.example,1433;Initial Catalog=BDASYSAC; User Id=sa; Password=<password>"
+            cadenasql = My.Settings.RemotoConnectionString
 
             Dim cadena As String
             cadena = "Select loc_id,loc_TipoArea,Loc_Nombre from Locales Where  loc_estado='Activo'"

@@ -65,6 +65,15 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=www.servidor.example,1433;Initial Catalog=BDASYSAC; User Id=sa; Password=<password>")>  _
+        Public ReadOnly Property RemotoConnectionString() As String
+            Get
+                Return CType(Me("RemotoConnectionString"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8095/api/v1/prinera")>  _
         Public ReadOnly Property PseRuta() As String
             Get
