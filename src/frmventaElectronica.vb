@@ -677,7 +677,7 @@ Public Class FrmventaElectronica
                     ctrl.actualizaDatos("update Ventas set ven_serie='" & serie & "',ven_numdoc='" & numdoc & "',ven_epag_id=3, ven_est_id=14 where ven_id=" & ven_id)
 
                     'pagado en efectivo creando ya el voucher.
-                    consulta = "'" & fecha & "'," & ven_id & "," & Monto & "," & epag_id & ",'" & TipoPago & "','1','" & xus_id & "'"
+                    consulta = "'" & fecha & "'," & ven_id & "," & Monto.ToString(Globalization.CultureInfo.InvariantCulture) & "," & epag_id & ",'" & TipoPago & "','1','" & xus_id & "'"
                     ctrl.actualizaDatos("sp_cobranza_nuevo " & consulta)
 
                     FacturaNubefact()
@@ -873,7 +873,7 @@ Public Class FrmventaElectronica
                     ctrl.actualizaDatos("update Ventas set ven_serie='" & serie & "',ven_numdoc='" & numdoc & "',ven_epag_id=3, ven_est_id=14 where ven_id=" & ven_id)
                     ctrl.actualizaDatos("update Kardex set kard_numdoc='" & serie & "-" & numdoc & "' where kard_tipoinv_id=1 and kard_doces_id=" & ven_id & "")
                     'pagado en efectivo creando ya el voucher.
-                    consulta = "'" & fecha & "'," & ven_id & "," & Monto & "," & epag_id & ",'" & TipoPago & "','1','" & xus_id & "'"
+                    consulta = "'" & fecha & "'," & ven_id & "," & Monto.ToString(Globalization.CultureInfo.InvariantCulture) & "," & epag_id & ",'" & TipoPago & "','1','" & xus_id & "'"
                     ctrl.actualizaDatos("sp_cobranza_nuevo " & consulta)
                     FacturaNubefact()
                     enviadoSunat = FacturarSunat()
@@ -1108,15 +1108,19 @@ Public Class FrmventaElectronica
                 Return "ERROR"
             End If
 
-            SQL = ven_id & "," & tipoComprobante & ",'" & serieDoc & "','" & fecha & "','" & rucCliente & "','" & monto & "','" & Estado1 & "','" & Estado2 & "','19000101'"
-            clasegen.GuardarDatos("spGeneraFactElectronica " & SQL)
+            clasegen.EjecutarSP("spGeneraFactElectronica", New List(Of SqlParameter) From {
+                        New SqlParameter("@ven_id", ven_id), New SqlParameter("@tipo", tipoComprobante),
+                        New SqlParameter("@documento", serieDoc), New SqlParameter("@fecha", fecha),
+                        New SqlParameter("@ruc", rucCliente), New SqlParameter("@letras", monto),
+                        New SqlParameter("@obs", Estado1), New SqlParameter("@detrac", Estado2),
+                        New SqlParameter("@fechavcto", "19000101")})
 
             clasegen.LLenarGridview(dgsunat, "Select C0,C1,C2,C3,C4,C5,C6,C7,C8,C9,C10,C11,C12,C13,C14,C15,C16,C17,C18,C19,C20,C21,C22,C23,C24,C25,C26,C27,C28,C29 From TSunat Where Estado='" & ven_id & "'")
 
             For Each row As DataGridViewRow In dgsunat.Rows
                 For Each c As DataGridViewCell In row.Cells
 
-                    If c.Value.ToString = "FIN" Then
+                    If c.Value IsNot Nothing AndAlso c.Value.ToString = "FIN" Then
                         Exit For
                     Else
                         If Not (c.Value Is Nothing) Then
