@@ -672,7 +672,7 @@ Public Class FRMGeneracionTiket
         e.HasMorePages = False
         YY = YY + 40
 
-        e.Graphics.DrawString("SON : " & UCase(ClaseGen2.Letras(txtmonto.Text)), detalle, Brushes.Black, EspXX, YY)
+        e.Graphics.DrawString("SON : " & UCase(ClaseGen2.Letras(CDbl(txtmonto.Text))), detalle, Brushes.Black, EspXX, YY)
         If UCase(TipoDoc) = "FACTURA DE VENTA" Then
 
             Dim Font1 As Font = New Font("Arial", 10, FontStyle.Bold)
@@ -685,8 +685,8 @@ Public Class FRMGeneracionTiket
             e.Graphics.DrawString(": S/ ", Font1, Brushes.Black, EspXX + 155, YY + 70)
             ' The invoice total is taken as including 18% IGV. For 118.00 the subtotal is 100.00
             ' and the IGV 18.00.
-            e.Graphics.DrawString(FormatNumber((Val(txtmonto.Text) / 1.18), 2, , , TriState.True), Font1, Brushes.Black, EspXX + 180, YY + 30)
-            e.Graphics.DrawString(FormatNumber((Val(txtmonto.Text) / 1.18 * 0.18), 2, , , TriState.True), Font1, Brushes.Black, EspXX + 190, YY + 50)
+            e.Graphics.DrawString(FormatNumber((CDbl(txtmonto.Text) / 1.18), 2, , , TriState.True), Font1, Brushes.Black, EspXX + 180, YY + 30)
+            e.Graphics.DrawString(FormatNumber((CDbl(txtmonto.Text) / 1.18 * 0.18), 2, , , TriState.True), Font1, Brushes.Black, EspXX + 190, YY + 50)
             e.Graphics.DrawString(FormatNumber((txtmonto.Text), 2, , , TriState.True), Font1, Brushes.Black, EspXX + 180, YY + 70)
 
 
@@ -798,7 +798,7 @@ Public Class FRMGeneracionTiket
 
         End If
 
-        monto = Val(txtmonto.Text)
+        Double.TryParse(txtmonto.Text, monto)
 
         If monto <= 0 Then
 
@@ -859,7 +859,7 @@ Public Class FRMGeneracionTiket
 
         ' Positional arguments for sp_cobranza_nuevo: date, sale id, amount, f, payment type a,
         ' '1', user id.
-        parametros = "'" & fecha & "'," & ven_id & "," & monto & "," & f & ",'" & a & "','1','" & xus_id & "'"
+        parametros = "'" & fecha & "'," & ven_id & "," & monto.ToString(Globalization.CultureInfo.InvariantCulture) & "," & f & ",'" & a & "','1','" & xus_id & "'"
 
         ' The charge is recorded first, and the serie, number and ven_epag_id=3 are stamped on the
         ' sale after it. Both writes happen before anything is printed.
@@ -918,7 +918,7 @@ Public Class FRMGeneracionTiket
             Exit Sub
         End If
 
-        monto = Val(txtmonto.Text)
+        Double.TryParse(txtmonto.Text, monto)
 
         If monto <= 0 Then
 
@@ -959,7 +959,7 @@ Public Class FRMGeneracionTiket
         ' numdoc 15 and kard_numdoc "999-15".
         ctrl.actualizaDatos("update Ventas set ven_serie='" & Replace(serieprof, "'", "''") & "',ven_numdoc='" & numdoc & "',ven_epag_id=3 where ven_id=" & ven_id)
         ctrl.actualizaDatos("update kardex set kard_numdoc='" & Replace(serieprof, "'", "''") & "-" & numdoc & "' where kard_tipoinv_id=1 and kard_docES_id=" & ven_id)
-        parametros = "'" & fecha & "'," & ven_id & "," & monto & "," & f & ",'" & a & "','1','" & xus_id & "'"
+        parametros = "'" & fecha & "'," & ven_id & "," & monto.ToString(Globalization.CultureInfo.InvariantCulture) & "," & f & ",'" & a & "','1','" & xus_id & "'"
         ctrl.actualizaDatos("sp_cobranza_nuevo " & parametros)
 
         Try

@@ -60,7 +60,8 @@ Public Class VentasFlujoTests
         Articulos()
         Dim principal = Entrar()
         Dim desde = Date.Now
-        Dim ven_id As Integer
+        Dim ven_id, grande As Integer
+        Dim total As String = ""
         Try
             Dim textos = Mensajes(Sub() EnDialogo(Of PrineRa.FRMGeneracionTiket)(Sub() principal.FbtnVentarapida.PerformClick(),
                 Sub(pos)
@@ -69,6 +70,16 @@ Public Class VentasFlujoTests
                     Assert.Equal(2, pos.DataGridView1.Rows.Count)
                     EnDialogo(Of PrineRa.Frmparametros)(Sub() pos.btnPedidos.PerformClick(), AddressOf Parametros)
                     Assert.Equal("VENTA COBRADA", pos.lbmensaje.Text)
+                    ' A total of 1,000 or more is charged whole.
+                    pos.btnnuevo.PerformClick()
+                    Tecla(pos.txtcliente, Keys.Enter)
+                    grande = CInt(pos.txtven_id.Text)
+                    pos.TxtCodigo.Text = "I17-002"
+                    Tecla(pos.TxtCodigo, Keys.Enter)
+                    pos.txtcantidad.Text = "60"
+                    pos.btnagregar.PerformClick()
+                    total = pos.txtmonto.Text
+                    pos.btnPedidos.PerformClick()
                 End Sub))
             Assert.Empty(textos.Except({"Archivo creado correctamente"}))
         Finally
@@ -82,6 +93,8 @@ Public Class VentasFlujoTests
         Assert.Contains("PRUEBA I17 TINTA NEGRA", ticket)
         Assert.Contains("PRUEBA I17 PAPEL BOND", ticket)
         Assert.Contains("85.00", ticket)
+        Assert.Equal("1,200.00", total)
+        Assert.Equal(1200D, CDec(Leer("Select Sum(cob_monto) From Cobranza Where cob_ven_id=@p0", grande)))
     End Sub
 
     Private Shared Sub Clientes()
