@@ -58,24 +58,24 @@ Public Class FRMPrecioArticulos
 
     Private Sub btnguardar_Click(sender As Object, e As EventArgs) Handles btnguardar.Click
         Dim Q As String, id As Integer, pm, pv, pdist As Single
-        id = txtart_id.Text
+        id = Val(txtart_id.Text)
         pv = Val(txtprecioventaactualizar.Text)
         pm = Val(txtprecioventamayoractualizar.Text)
         pdist = Val(txtPrecioDistActualizar.Text)
         ' Each price is written only when its box is checked. Val reads up to the first invalid
         ' character and uses a period decimal: "12.50" gives 12.5, "12,50" gives 12, and an empty
-        ' box stores 0.
+        ' box stores 0. The prices are written with a period decimal whatever the regional setting.
         If chkPrecioDist.Checked = True Then
-            Q = "update Articulos set art_precioDistribuidor=" & pdist & " where art_id=" & id
+            Q = "update Articulos set art_precioDistribuidor=" & pdist.ToString(Globalization.CultureInfo.InvariantCulture) & " where art_id=" & id
             ctrl.actualizaDatos(Q)
         End If
 
         If chbprecioventa.Checked = True Then
-            Q = "update Articulos set art_precioventa=" & pv & " where art_id=" & id
+            Q = "update Articulos set art_precioventa=" & pv.ToString(Globalization.CultureInfo.InvariantCulture) & " where art_id=" & id
             ctrl.actualizaDatos(Q)
         End If
         If chbprecioventamayor.Checked = True Then
-            Q = "update Articulos set art_precioventamayor=" & pm & " where art_id=" & id
+            Q = "update Articulos set art_precioventamayor=" & pm.ToString(Globalization.CultureInfo.InvariantCulture) & " where art_id=" & id
             ctrl.actualizaDatos(Q)
         End If
 

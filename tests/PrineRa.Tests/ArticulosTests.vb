@@ -159,8 +159,11 @@ Public Class ArticulosTests
         Articulo(12003, "PRUEBA I12 PRECIO", 5, 0)
         Articulo(12004, "PRUEBA I12 PRECIO DOS", 5, 0)
         Dim frm As New PrineRa.FRMPrecioArticulos
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
         Try
             frm.Show()
+            ' Guardar before an article is picked changes nothing.
+            Assert.Equal({"Datos Actualizados"}, Mensajes(Sub() frm.btnguardar.PerformClick()))
             Assert.Empty(Mensajes(Sub() frm.txtdato.Text = "PRUEBA I12 PRECI"))
             Assert.Empty(Mensajes(Sub() frm.txtdato.Text = "PRUEBA I12 PRECIO"))
             For Each id In {12003, 12004}
@@ -178,12 +181,18 @@ Public Class ArticulosTests
             frm.DataGridView1.CurrentCell = frm.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells(0).Value) = 12004).Cells(2)
             frm.cboestado.SelectedItem = "Inactivo"
             Assert.Equal({"Datos Actualizados"}, Mensajes(Sub() frm.btnestado.PerformClick()))
+            ' A price saved under a comma-decimal regional setting.
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+            frm.chbprecioventa.Checked = False
+            frm.txtPrecioDistActualizar.Text = "12.75"
+            Assert.Equal({"Datos Actualizados"}, Mensajes(Sub() frm.btnguardar.PerformClick()))
         Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
             frm.Dispose()
         End Try
         ' An unchecked price stays as it was.
         Assert.Equal("15.90|14.50|13.20|Activo", Leer("Select concat_ws('|',PrecioVenta,PrecioVentaMayor,PrecioDist,Estado) From V_Articulos Where art_id=12003"))
-        Assert.Equal("15.90|0.00|13.20|Inactivo", Leer("Select concat_ws('|',PrecioVenta,PrecioVentaMayor,PrecioDist,Estado) From V_Articulos Where art_id=12004"))
+        Assert.Equal("15.90|0.00|12.75|Inactivo", Leer("Select concat_ws('|',PrecioVenta,PrecioVentaMayor,PrecioDist,Estado) From V_Articulos Where art_id=12004"))
     End Sub
 
     <Fact>
