@@ -512,7 +512,7 @@ Partial Public Class FrmCotizacionNew
 
     ''' <summary>
     ''' The detail is replaced wholesale: the header is updated, every stored line is deleted, and
-    ''' the current grid rows are reinserted with their on-screen Item numbers.
+    ''' the current grid rows are reinserted with their on-screen Item numbers, in one transaction.
     ''' </summary>
     Private Sub ActualizarCotizacion()
 
@@ -520,16 +520,19 @@ Partial Public Class FrmCotizacionNew
 
         Try
 
+            cls.IniciarTransaccion()
             ActualizarCabecera()
 
             ' The delete must precede the reinsert, or the stored lines would be duplicated.
             EliminarDetalle(CotiId)
 
             If Not GuardarDetalle(CotiId) Then
+                cls.TerminarTransaccion(False)
                 MessageBox.Show("No fue posible actualizar el detalle.", "MELDETRO",
                             MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
+            cls.TerminarTransaccion(True)
 
             ' After a successful update the form returns to read-only mode.
             EstadoActual = EstadoFormulario.Consulta
@@ -539,6 +542,7 @@ Partial Public Class FrmCotizacionNew
                         MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Catch ex As Exception
+            cls.TerminarTransaccion(False)
             MessageBox.Show(ex.Message, "MELDETRO", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 

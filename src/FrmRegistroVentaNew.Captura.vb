@@ -344,10 +344,12 @@ Partial Public Class FrmRegistroVentaNew
         Try
 
             ' The header is saved first because every detail line needs its Ven_id; zero or less
-            ' means it was not inserted.
+            ' means it was not inserted. Both are one transaction, so a failed line leaves no sale.
+            cls.IniciarTransaccion()
             Dim Ven_id As Integer = GuardarCabecera()
 
             If Ven_id <= 0 Then
+                cls.TerminarTransaccion(False)
                 MessageBox.Show("No fue posible registrar la venta.",
                             "MELDETRO",
                             MessageBoxButtons.OK,
@@ -356,12 +358,14 @@ Partial Public Class FrmRegistroVentaNew
             End If
 
             If Not GuardarDetalle(Ven_id) Then
+                cls.TerminarTransaccion(False)
                 MessageBox.Show("No fue posible registrar el detalle de la venta.",
                             "MELDETRO",
                             MessageBoxButtons.OK,
                             MessageBoxIcon.Error)
                 Exit Sub
             End If
+            cls.TerminarTransaccion(True)
 
             txtVentaID.Text = Ven_id.ToString()
             EstadoActual = EstadoFormulario.Edicion
@@ -376,6 +380,7 @@ Partial Public Class FrmRegistroVentaNew
             CargarVenta(Ven_id)
 
         Catch ex As Exception
+            cls.TerminarTransaccion(False)
 
             MessageBox.Show(ex.Message,
                         "MELDETRO",

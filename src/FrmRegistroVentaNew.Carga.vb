@@ -6,11 +6,12 @@ Partial Public Class FrmRegistroVentaNew
     Private Sub ActualizarVenta()
 
         ' The header is written first. Then all detail lines are deleted and the whole grid is
-        ' inserted again, so the detail is replaced, not merged.
+        ' inserted again, so the detail is replaced, not merged. All of it is one transaction.
         If Not ValidarVenta() Then Exit Sub
 
         Try
             Dim Ven_id As Integer = CInt(txtVentaID.Text)
+            cls.IniciarTransaccion()
 
             ' Actualizar cabecera
             ActualizarCabecera()
@@ -20,15 +21,18 @@ Partial Public Class FrmRegistroVentaNew
 
             ' On failure the form stays in its current state and is not switched to consultation.
             If Not GuardarDetalle(Ven_id) Then
+                cls.TerminarTransaccion(False)
                 MessageBox.Show("No fue posible actualizar el detalle.", "MELDETRO", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
+            cls.TerminarTransaccion(True)
 
             MessageBox.Show("La venta fue actualizada correctamente.", "MELDETRO", MessageBoxButtons.OK, MessageBoxIcon.Information)
             EstadoActual = EstadoFormulario.Consulta
             ActualizarEstadoFormulario()
 
         Catch ex As Exception
+            cls.TerminarTransaccion(False)
             ' This also catches the CInt/CDec conversions in ActualizarCabecera, which throw on
             ' empty or non-numeric text.
             MessageBox.Show(ex.Message, "MELDETRO", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -194,11 +194,35 @@ Public Class clsBd
         Return datos
     End Function
 
+    ''' <summary>
+    ''' A save that writes a header and its lines holds one transaction: EjecutarSP and
+    ''' EjecutarSPyObtenerID run in it from IniciarTransaccion until TerminarTransaccion commits
+    ''' it or rolls it back.
+    ''' </summary>
+    Private transaccion As SqlTransaction
+
+    Public Sub IniciarTransaccion()
+        Dim cnTransaccion As New SqlConnection(cadserver)
+        cnTransaccion.Open()
+        transaccion = cnTransaccion.BeginTransaction()
+    End Sub
+
+    Public Sub TerminarTransaccion(confirmar As Boolean)
+        If transaccion Is Nothing Then Exit Sub
+        Dim cnTransaccion As SqlConnection = transaccion.Connection
+        Try
+            If confirmar Then transaccion.Commit() Else transaccion.Rollback()
+        Finally
+            cnTransaccion.Dispose()
+            transaccion = Nothing
+        End Try
+    End Sub
+
     Public Sub EjecutarSP(storedProcedure As String, parametros As List(Of SqlParameter))
         Try
             ' Usando bloques Using para manejar la conexión y el comando de manera segura
             Using cn As New SqlConnection(cadserver)
-                Using cmd As New SqlCommand(storedProcedure, cn)
+                Using cmd As New SqlCommand(storedProcedure, If(transaccion Is Nothing, cn, transaccion.Connection), transaccion)
                     cmd.CommandType = CommandType.StoredProcedure
 
                     ' Verificación de que la lista de parámetros no sea nula
@@ -209,7 +233,7 @@ Public Class clsBd
                     End If
 
                     ' Abrir la conexión antes de ejecutar el comando
-                    cn.Open()
+                    If transaccion Is Nothing Then cn.Open()
 
                     ' Ejecutar el procedimiento almacenado
                     cmd.ExecuteNonQuery()
@@ -226,7 +250,7 @@ Public Class clsBd
 
         Try
             Using cn As New SqlConnection(cadserver)
-                Using cmd As New SqlCommand(storedProcedure, cn)
+                Using cmd As New SqlCommand(storedProcedure, If(transaccion Is Nothing, cn, transaccion.Connection), transaccion)
                     cmd.CommandType = CommandType.StoredProcedure
 
                     ' Agregar parámetros al comando
@@ -237,7 +261,7 @@ Public Class clsBd
                     End If
 
                     ' Abrir la conexión
-                    cn.Open()
+                    If transaccion Is Nothing Then cn.Open()
 
                     ' Ejecutar el procedimiento almacenado y obtener el resultado
                     resultado = cmd.ExecuteScalar()
