@@ -97,6 +97,7 @@ Public Class FrmNotaCredito
 
             FacturarSunat(CLng(xnc_id), xruc, xserie, xnumerocorre, xnumeroFE, xmontoletras)
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
@@ -161,7 +162,7 @@ Public Class FrmNotaCredito
             ' FIN gives "A|B".
             For Each Fila As DataGridViewRow In dgsunat.Rows
                 For Each Columna As DataGridViewCell In Fila.Cells
-                    If Columna.Value.ToString = "FIN" Then Exit For
+                    If Columna.Value IsNot Nothing AndAlso Columna.Value.ToString = "FIN" Then Exit For
 
                     If Columna.Value IsNot Nothing Then
                         strdata += Columna.Value.ToString & "|"
@@ -343,6 +344,7 @@ Public Class FrmNotaCredito
 
 
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub

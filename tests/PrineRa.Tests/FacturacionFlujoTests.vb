@@ -138,6 +138,9 @@ Public Class FacturacionFlujoTests
                 If caso.Opcion = "B" Then nc.optbol.Checked = True
                 Assert.Equal({"FACTURA GUARDADA EN TSUNAT"}, Mensajes(Sub() nc.btnCrearNotaCredito.PerformClick()))
                 Assert.Equal("ANULADO X NC", Leer("Select est_nombre From Ventas Join Estado On est_id=ven_est_id Where ven_id=@p0", ven_id))
+                ' Sent with no note chosen: the user is told.
+                nc.GridAnulados.CurrentCell = Nothing
+                Assert.Single(Mensajes(Sub() nc.btnenviarsunat.PerformClick()))
                 Dim fila = ElegirNota(nc, ven_id)
                 Dim numero = CStr(fila.Cells("NumNC").Value)
                 Assert.Equal(caso.Serie, fila.Cells("SerieNC").Value)
@@ -244,6 +247,9 @@ Public Class FacturacionFlujoTests
             baja.optNC.Checked = True
             baja.btnconsultar.PerformClick()
             Assert.Empty(Mensajes(Sub() baja.btndardebaja.PerformClick()))
+            ' The list below shows the day's credit notes.
+            Assert.True(baja.GridAnulados.Columns.Contains("anu_id"))
+            Assert.Equal(CInt(Leer("Select count(*) From v_anulacionNC Where FechaComunicacion=CURDATE()")), baja.GridAnulados.Rows.Count)
             For Each caso In {New With {.Ruc = "20180001801", .Opcion = baja.optfact}, New With {.Ruc = "18000180", .Opcion = baja.optbol}}
                 Dim ven_id = Vender(caso.Ruc)
                 Dim documento = CStr(Leer("Select concat(ven_serie,'-',ven_numdoc) From Ventas Where ven_id=@p0", ven_id))
