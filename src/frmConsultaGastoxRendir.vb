@@ -34,10 +34,10 @@ Public Class FrmConsultaGastoxRendir
             campofecha = "Fechaopera"
         End If
         If banco = "TODOS" Then
-            ' The status condition is skipped only when all three boxes are ticked. Otherwise rows
+            ' The status condition is skipped when both status boxes are ticked. Otherwise rows
             ' whose GasRendir_liquidado equals estliq are excluded, and estliq holds whatever the
             ' last-clicked status box set.
-            If chktodascajas.Checked = True And chkpendiente.Checked = True And chkliquidado.Checked = True Then
+            If chkpendiente.Checked = True And chkliquidado.Checked = True Then
                 consulta = "Select fechaliquida as Fecha_Abono,Caja_Nombre as Banco,Caja_Descripcion as CTA,Monto as Importe,TipoEgr as Rubro,Detalle,GasRendir_Abonoa as Abono_A,GasRendir_Responsable as Responsable,cc_nombre as Cede,GasRendir_liquidado as Liquidado,GasRendir_notas as Notas from V_GastosporRendir WHERE GasRendir_liquidado<>'null' and " & campofecha & " >= '" & fecini & "' and " & campofecha & " <= '" & fecfin & "'"
 
             Else
@@ -45,7 +45,7 @@ Public Class FrmConsultaGastoxRendir
 
             End If
         Else
-            If chktodascajas.Checked = True And chkpendiente.Checked = True And chkliquidado.Checked = True Then
+            If chkpendiente.Checked = True And chkliquidado.Checked = True Then
                 ' Single quotes are doubled so a box name containing one stays inside the SQL
                 ' literal.
                 consulta = "Select fechaliquida as Fecha_Abono,Caja_Nombre as Banco,Caja_Descripcion as CTA,Monto as Importe,TipoEgr as Rubro,Detalle,GasRendir_Abonoa as Abono_A,GasRendir_Responsable as Responsable,cc_nombre as Cede,GasRendir_liquidado as Liquidado,GasRendir_notas as Notas from V_GastosporRendir WHERE GasRendir_liquidado<>'null' AND Caja_Nombre='" & banco.Replace("'", "''") & "' and " & campofecha & " >= '" & fecini & "' and " & campofecha & " <= '" & fecfin & "'"

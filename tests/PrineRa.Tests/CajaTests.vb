@@ -319,6 +319,11 @@ Public Class CajaTests
             frm.btnconsulta.PerformClick()
             Assert.Equal({"PRUEBA I15 ABONO"}, Celdas(frm.datagrid1, 6))
             Assert.Equal("120.00", frm.txtsaldo.Text)
+            ' The same box with "all boxes" unticked, both statuses still ticked.
+            frm.chktodascajas.Checked = False
+            Elegir(frm.cbocaja, Caja)
+            frm.btnconsulta.PerformClick()
+            Assert.Equal({"PRUEBA I15 ABONO"}, Celdas(frm.datagrid1, 6))
             Dim csv = Exportar(frm.btnexportaex)
             Assert.Contains(csv, Function(l) l.Contains("PRUEBA I15 ABONO") AndAlso l.Contains("Pago a Proveedores"))
         Finally
@@ -365,6 +370,12 @@ Public Class CajaTests
             Elegir(frm.cbonivel, "1-4")
             frm.btnguardar.PerformClick()
             Assert.Contains("PRUEBA I15 CAJA CHICA", Celdas(frm.DataGridCajas, 1))
+            ' Its level changed with Modificar.
+            frm.DataGridCajas.CurrentCell = frm.DataGridCajas.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "PRUEBA I15 CAJA CHICA").Cells(1)
+            Assert.Equal("1-4", frm.cbonivel.Text)
+            frm.btnmodificar.PerformClick()
+            frm.cbonivel.Text = "1-2-4"
+            frm.btnguardar.PerformClick()
             frm.BtnNuevoClas.PerformClick()
             Elegir(frm.CboMovClas, "EGRESO")
             frm.TxtDesClas.Text = "PRUEBA I15 CLASE EGRESO"
@@ -382,7 +393,7 @@ Public Class CajaTests
         Finally
             frm.Dispose()
         End Try
-        Assert.Equal("Caja chica de pruebas|Activo|1-4", Leer("Select CONCAT(Caja_Descripcion,'|',Caja_estado,'|',caja_nivel) From Cajas Where Caja_Nombre='PRUEBA I15 CAJA CHICA'"))
+        Assert.Equal("Caja chica de pruebas|Activo|1-2-4", Leer("Select CONCAT(Caja_Descripcion,'|',Caja_estado,'|',caja_nivel) From Cajas Where Caja_Nombre='PRUEBA I15 CAJA CHICA'"))
         Assert.Equal(1, CInt(Leer("Select count(*) From CLASEGRESO Where Clasegr_nombre='PRUEBA I15 CLASE EGRESO'")))
         Assert.Equal(1, CInt(Leer("Select count(*) From Claseingreso Where Clasing_nombre='PRUEBA I15 CLASE INGRESO OTROS'")))
     End Sub
