@@ -32,6 +32,7 @@ Public Class frmcajas
         txtnombre.Text = DataGridCajas.Item(1, DataGridCajas.CurrentCell.RowIndex).Value.ToString & ""
         txtdescripcion.Text = DataGridCajas.Item(2, DataGridCajas.CurrentCell.RowIndex).Value.ToString & ""
         cboestado.Text = DataGridCajas.Item(3, DataGridCajas.CurrentCell.RowIndex).Value.ToString & ""
+        cbonivel.Text = DataGridCajas.Item(4, DataGridCajas.CurrentCell.RowIndex).Value.ToString & ""
     End Sub
 
     Private Sub btnnuevo_Click(sender As Object, e As EventArgs) Handles btnnuevo.Click
@@ -71,7 +72,7 @@ Public Class frmcajas
             xcodigo = Val(txtid.Text)
             ' caja_Nro is set to the same value the WHERE clause filters on, so the number does
             ' not change.
-            Consulta = "UPDATE cajas set CAJA_Nombre='" & xnombre & "',caja_Nro=" & xcodigo & ",caja_Descripcion='" & xdescri & "'," & "caja_estado='" & xestado & "'"
+            Consulta = "UPDATE cajas set CAJA_Nombre='" & xnombre & "',caja_Nro=" & xcodigo & ",caja_Descripcion='" & xdescri & "'," & "caja_estado='" & xestado & "',caja_nivel='" & xnivel & "'"
             Consulta = Consulta & " Where caja_Nro=" & xcodigo
             objBd.GuardarDatos(Consulta)
         End If
