@@ -57,7 +57,7 @@ Public Class FRMCobranzaVenta
 
             ' This reuses select_fpago to hold the procedure's argument list. The order must stay
             ' id, date, sale, amount, payment form, details, state, user.
-            select_fpago = IdCobranza & ",'" & fechapago & "'," & ven & "," & monto & "," & fpagid & ",'" & detalles.Replace("'", "''") & "','" & estado & "','" & xus_id & "'"
+            select_fpago = IdCobranza & ",'" & fechapago & "'," & ven & "," & monto.ToString(Globalization.CultureInfo.InvariantCulture) & "," & fpagid & ",'" & detalles.Replace("'", "''") & "','" & estado & "','" & xus_id & "'"
             ctrlBD.actualizaDatos("sp_cobranza_nuevo " & select_fpago)
 
             ' The payment row and the sale update are separate calls, and the Catch does not undo
