@@ -104,6 +104,7 @@ Public Class FrmFacturacionSUNAT
         If optNC.Checked Then
             StrSQl = "SELECT anu_id,FechaFacturacion,FechaComunicacion,Item,Ven_id,Seriedoc,Numdoc,Monto,Estado FROM " _
                     & "v_anulacionNC Where FechaComunicacion='" & FechaIni & "'"
+            cls.LLenarGridview(GridAnulados, StrSQl)
 
         Else
 
