@@ -351,7 +351,7 @@ Public Class FrmNuevacotizacion
             Dim xestado, xcolumn As String
             Dim xcodcoti As Long
             Dim xprecio As Double
-            Dim Xcant As Integer
+            Dim Xcant As Double
             If DgvDetalle.Item(0, 0) Is DBNull.Value Then
                 Exit Sub
             End If
@@ -376,7 +376,9 @@ Public Class FrmNuevacotizacion
                 xestado = "Update DTCOTIZACION set dtcoti_cantidad=" & Xcant & ", dtcoti_precio=" & xprecio & " Where dtcoti_id=" & xcodcoti
                 cls.actualizaDato(xestado)
                 verdetalles()
-                actualizarmonto(0)
+                Dim T As Double = cls.buscarValor("Select sum(Importe) from V_DTCotizacion Where Doc_id=" & Val(txtven_id.Text))
+                actualizarmonto(T)
+                txtvenmonto.Text = Format(T, "##,##0.00")
 
             End If
         Catch ex As Exception

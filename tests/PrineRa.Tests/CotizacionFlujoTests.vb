@@ -184,6 +184,11 @@ Public Class CotizacionFlujoTests
             Assert.Equal({"16001 3.000 2.5000", "16002 2.000 4.0000"}, Filas("Select dtcoti_art_id,dtcoti_cantidad,dtcoti_precio From DTCotizacion Where dtcoti_coti_id=@p0 Order By dtcoti_id", id))
             Assert.True(frm.DgvDetalle.Visible)
             Assert.Equal(2, frm.DgvDetalle.Rows.Count)
+            ' A quantity edited in the grid carries the stored total.
+            frm.DgvDetalle.CurrentCell = frm.DgvDetalle("cantidad", 0)
+            frm.DgvDetalle.CurrentCell.Value = 4.5
+            Assert.Equal(19.25D, CDec(Leer("Select Monto From V_Cotizacion Where id=@p0", id)))
+            Assert.Equal("19.25", frm.txtvenmonto.Text)
         Finally
             frm.Dispose()
         End Try
