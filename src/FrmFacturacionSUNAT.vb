@@ -129,7 +129,7 @@ Public Class FrmFacturacionSUNAT
             Dim iNumVenta As Long
             LblMensaje.Text = ""
             ' Relies on IdVenta and EstadoSunat columns from spControlSunat_Listar. With no
-            ' current cell this throws, and the Catch ends the click silently.
+            ' current cell this throws, and the Catch shows the error.
             iNumVenta = CLng(GridAnulados.Item("IdVenta", GridAnulados.CurrentCell.RowIndex).Value)
             Dim estado = CStr(GridAnulados.Item("EstadoSunat", GridAnulados.CurrentCell.RowIndex).Value)
             ' Only an exact "ENVIADO" blocks a resend, so rows marked "ERROR DE ENVIO" can be sent
@@ -141,7 +141,7 @@ Public Class FrmFacturacionSUNAT
             Call GeneraJSON(iNumVenta)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Sub GeneraJSON(ByVal NroVenta As Long)

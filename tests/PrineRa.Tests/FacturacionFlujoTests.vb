@@ -250,6 +250,8 @@ Public Class FacturacionFlujoTests
             ' The list below shows the day's credit notes.
             Assert.True(baja.GridAnulados.Columns.Contains("anu_id"))
             Assert.Equal(CInt(Leer("Select count(*) From v_anulacionNC Where FechaComunicacion=CURDATE()")), baja.GridAnulados.Rows.Count)
+            baja.GridAnulados.CurrentCell = Nothing
+            Assert.Single(Mensajes(Sub() baja.btnenviarsunat.PerformClick()))
             For Each caso In {New With {.Ruc = "20180001801", .Opcion = baja.optfact}, New With {.Ruc = "18000180", .Opcion = baja.optbol}}
                 Dim ven_id = Vender(caso.Ruc)
                 Dim documento = CStr(Leer("Select concat(ven_serie,'-',ven_numdoc) From Ventas Where ven_id=@p0", ven_id))
