@@ -1094,7 +1094,6 @@ Public Class FrmventaElectronica
             tipoComprobante = 1
         End If
 
-        Dim SQL As String
         Try
             If tipoComprobante = 1 Then
                 serieDoc = FESerie & "-" & Microsoft.VisualBasic.Right("00000000" & lblcorrelativo.Text, 8)
