@@ -78,7 +78,7 @@ Public Class FRMGeneracionTiket
         Dim dt As DataTable
         Dim art As String
 
-        art = txtarticulo.Text
+        art = System.Text.RegularExpressions.Regex.Replace(txtarticulo.Text, "[\[\]*%]", "[$0]").Replace("'", "''")
 
         If txtarticulo.TextLength > 0 Then
 
@@ -101,7 +101,8 @@ Public Class FRMGeneracionTiket
         Dim articulo As String
         Dim dt As DataTable
 
-        articulo = ListBox1.SelectedItem.ToString()
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
+        articulo = ListBox1.SelectedItem.ToString().Replace("'", "''")
 
         ' If several rows share the name, the loop below leaves the values of the last one.
         Dim dvvista As DataView = New DataView(dtarticulo, "articulo = '" & articulo & "'", "Art_id, PrecioVenta, PrecioVentaMayor,PrecioDist,StockReal", DataViewRowState.OriginalRows)
@@ -241,6 +242,7 @@ Public Class FRMGeneracionTiket
             txtven_id.Text = ven_id
             txtmonto.Text = Montoventa
 
+            xPrint = False
             verdetalles()
 
             ' A fully paid sale cannot be charged again from here.
@@ -385,8 +387,7 @@ Public Class FRMGeneracionTiket
         canti = DataGridView2.Rows.Count
 
         ' When xPrint is True the query uses Doc_id 0, so the detail grid shows no lines after a
-        ' charge. Only btnnuevo_Click and the load clear xPrint, so until then even selecting
-        ' another pending sale shows an empty detail grid.
+        ' charge. btnnuevo_Click, the load and a click on a pending sale clear xPrint.
         ven_id = Val(txtven_id.Text)
         If xPrint = True Then
             ven_id = 0
@@ -1168,7 +1169,7 @@ Public Class FRMGeneracionTiket
                 Exit Sub
             End If
 
-            Codigo = TxtCodigo.Text
+            Codigo = TxtCodigo.Text.Replace("'", "''")
             dtSaldos = New DataTable
 
             Dim dvvista As DataView = New DataView(dtarticulo, "Codigo = '" & Codigo & "'", "Art_id, PrecioVenta, PrecioVentaMayor,PrecioDist,StockReal", DataViewRowState.OriginalRows)
@@ -1183,6 +1184,7 @@ Public Class FRMGeneracionTiket
 
                 Dim xarticulo As New modgen.Articulo
                 art_id = Registro.Item("Art_id")
+                LblArt_id.Text = art_id
                 ' Setting the name raises txtarticulo_TextChanged, which refills ListBox1 with the
                 ' matching names.
                 txtarticulo.Text = Registro.Item("Articulo")
@@ -1216,8 +1218,8 @@ Public Class FRMGeneracionTiket
 
         FrameSaldos.Visible = True
 
-        ' LblArt_id is set only when an article is picked from ListBox1, and its initial "00"
-        ' gives 0.
+        ' LblArt_id is set when an article is picked from ListBox1 or by its code, and its
+        ' initial "00" gives 0.
         Dim ArticuloID As Integer = Val(LblArt_id.Text)
         Dim parametros As New List(Of SqlParameter)
 

@@ -65,12 +65,23 @@ Public Class VentasFlujoTests
         Try
             Dim textos = Mensajes(Sub() EnDialogo(Of PrineRa.FRMGeneracionTiket)(Sub() principal.FbtnVentarapida.PerformClick(),
                 Sub(pos)
+                    ' A quote or a bracket typed in the search lists no article; a picked article can be unpicked.
+                    For Each texto In {"PRUEBA I17 '", "PRUEBA I17 ["}
+                        pos.txtarticulo.Text = texto
+                        Assert.Equal(0, pos.ListBox1.Items.Count)
+                    Next
+                    pos.txtarticulo.Text = "PRUEBA I17 T"
+                    pos.ListBox1.SelectedIndex = 0
+                    pos.ListBox1.SelectedIndex = -1
                     ven_id = VentaRapida(pos)
                     Assert.Equal("85.00", pos.txtmonto.Text)
                     Assert.Equal(2, pos.DataGridView1.Rows.Count)
-                    EnDialogo(Of PrineRa.Frmparametros)(Sub() pos.btnPedidos.PerformClick(), AddressOf Parametros)
-                    Assert.Equal("VENTA COBRADA", pos.lbmensaje.Text)
-                    ' A total of 1,000 or more is charged whole.
+                    ' The stock shown is the article last entered by its code.
+                    pos.btnVerstock.PerformClick()
+                    Assert.Equal(17002, CInt(pos.DgvSaldos.Rows(0).Cells("ArtID").Value))
+                    ' A second pending sale, a second later (adding a line picks the newest pending sale to the
+                    ' second); a total of 1,000 or more is charged whole.
+                    Threading.Thread.Sleep(1100)
                     pos.btnnuevo.PerformClick()
                     Tecla(pos.txtcliente, Keys.Enter)
                     grande = CInt(pos.txtven_id.Text)
@@ -79,7 +90,15 @@ Public Class VentasFlujoTests
                     pos.txtcantidad.Text = "60"
                     pos.btnagregar.PerformClick()
                     total = pos.txtmonto.Text
-                    pos.btnPedidos.PerformClick()
+                    ' Each sale is picked in the pending list, the second one after the first is charged.
+                    For Each id In {ven_id, grande}
+                        pos.DataGridView2.CurrentCell = pos.DataGridView2.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells(0).Value) = id).Cells(0)
+                        Evento(pos.DataGridView2, "OnClick")
+                        Assert.Equal(If(id = grande, "PRUEBA I17 PAPEL BOND", "PRUEBA I17 PAPEL BOND,PRUEBA I17 TINTA NEGRA"),
+                                     String.Join(",", pos.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)).OrderBy(Function(s) s)))
+                        EnDialogo(Of PrineRa.Frmparametros)(Sub() pos.btnPedidos.PerformClick(), AddressOf Parametros)
+                        Assert.Equal("VENTA COBRADA", pos.lbmensaje.Text)
+                    Next
                 End Sub))
             Assert.Empty(textos.Except({"Archivo creado correctamente"}))
         Finally
