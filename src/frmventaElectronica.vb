@@ -68,7 +68,7 @@ Public Class FrmventaElectronica
     Private Sub txtarticulo_TextChanged(sender As Object, e As EventArgs) Handles txtarticulo.TextChanged
         Dim concepto As String
         Dim DT As DataTable
-        concepto = txtarticulo.Text.Replace("'", "''")
+        concepto = System.Text.RegularExpressions.Regex.Replace(txtarticulo.Text, "[\[\]*%]", "[$0]").Replace("'", "''")
         If txtarticulo.TextLength > 0 Then
             DT = New DataView(dtarticulo, "articulo like '%" + concepto + "%'", "articulo", DataViewRowState.OriginalRows).ToTable
         Else
@@ -172,7 +172,7 @@ Public Class FrmventaElectronica
     Dim art_id As Long
     Private Sub DataGridView2_Click(sender As Object, e As EventArgs) Handles DataGridView2.Click
         Try
-            If DataGridView1.Rows.Count < 1 Then
+            If DataGridView2.Rows.Count < 1 Then
                 Exit Sub
             End If
             ven_id = DataGridView2.Item(0, DataGridView2.CurrentCell.RowIndex).Value
@@ -195,6 +195,7 @@ Public Class FrmventaElectronica
             txtmonto.Text = Format(Double.Parse(montoC), "##,##0.00")
             txtven_id.Text = ven_id
             txtmonto.Text = CStr(Montoventa)
+            xPrint = False
             verdetalles()
             If EstadoPagoC = "Cancelado Total" Then
                 btnBolFactura.Enabled = False
@@ -684,7 +685,9 @@ Public Class FrmventaElectronica
 
                 Catch ex As Exception
                     mensaje = "ERROR" + ex.ToString
-
+                    MsgBox(mensaje, MsgBoxStyle.Critical, "E R R O R")
+                    Me.Cursor = Cursors.Default
+                    Exit Sub
                 End Try
                 Dim pr As New System.Drawing.Printing.PrintDocument
                 AddHandler pr.PrintPage, AddressOf print_PrintPage
@@ -807,6 +810,7 @@ Public Class FrmventaElectronica
 
         Catch ex As System.Exception
             respuesta1 = Err.Description.ToString
+            MsgBox(respuesta1)
         End Try
 
     End Sub
@@ -922,7 +926,9 @@ Public Class FrmventaElectronica
 
                 Catch ex As Exception
                     mensaje = "ERROR" + ex.ToString
-
+                    MsgBox(mensaje, MsgBoxStyle.Critical, "E R R O R")
+                    Me.Cursor = Cursors.Default
+                    Exit Sub
                 End Try
                 Dim pr As New System.Drawing.Printing.PrintDocument
                 AddHandler pr.PrintPage, AddressOf print_PrintPage
@@ -1279,7 +1285,7 @@ Public Class FrmventaElectronica
                 For Each row As DataRow In DT.Rows
                     art = New Articulo
                     art_id = row("Art_id")
-
+                    LblArt_id.Text = art_id
                     txtarticulo.Text = row("Articulo")
                     txtprecio.Text = row("PrecioVenta")
                     txtpreciomayor.Text = row("PrecioVentaMayor")

@@ -67,12 +67,28 @@ Public Class FacturacionFlujoTests
     Public Sub VentaConBoletaYFacturaElectronica()
         Dim principal = Entrar()
         Try
-            For Each caso In {New With {.Ruc = "18000180", .Serie = "B001", .Tipo = "03", .Titulo = "BOLETA ELECTRONICA"},
-                              New With {.Ruc = "20180001801", .Serie = "F001", .Tipo = "01", .Titulo = "FACTURA ELECTRONICA"}}
+            Dim casos = {New With {.Ruc = "18000180", .Serie = "B001", .Tipo = "03", .Titulo = "BOLETA ELECTRONICA", .Venta = 0},
+                         New With {.Ruc = "20180001801", .Serie = "F001", .Tipo = "01", .Titulo = "FACTURA ELECTRONICA", .Venta = 0}}
+            Dim frm As PrineRa.FrmventaElectronica = Nothing
+            For Each caso In casos
+                ' Adding a line relists the pending sales, newest first to the second, and picks the first.
+                Threading.Thread.Sleep(1100)
+                frm = VentaElectronica(caso.Ruc, "I18-0001", "2", "I18-0002", "1")
+                caso.Venta = CInt(frm.txtven_id.Text)
+            Next
+            ' The stock shown is the article last entered by its code; a bracket typed in the search lists none.
+            frm.Btnverstock.PerformClick()
+            Assert.Equal(18002, CInt(frm.DgvSaldos.Rows(0).Cells("ArtID").Value))
+            frm.txtarticulo.Text = "PRUEBA I18 ["
+            Assert.Equal(0, frm.ListBox1.Items.Count)
+            ' Both sales pending: each is picked in the list, the second one after the first is charged.
+            For Each caso In casos
                 Dim desde = New FileInfo(LogEFacturacion).Length
                 Dim hora = Date.Now.AddSeconds(-1)
-                Dim frm = VentaElectronica(caso.Ruc, "I18-0001", "2", "I18-0002", "1")
-                Dim ven_id = CInt(frm.txtven_id.Text)
+                Dim ven_id = caso.Venta
+                frm.DataGridView2.CurrentCell = frm.DataGridView2.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells(0).Value) = ven_id).Cells(0)
+                Evento(frm.DataGridView2, "OnClick")
+                Assert.Equal("PRUEBA I18 CUADERNO,PRUEBA I18 PLUMON", String.Join(",", frm.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)).OrderBy(Function(s) s)))
                 Assert.Equal({"FACTURA GUARDADA EN TSUNAT"}, Mensajes(Sub() frm.btnBolFactura.PerformClick()))
                 ' One sale: numbered, charged, sent to the PSE and to the OSE parser once.
                 Dim numero = CStr(Leer("Select ven_numdoc From Ventas Where ven_id=@p0 And ven_serie=@p1 And ven_est_id=14", ven_id, caso.Serie))
@@ -89,8 +105,8 @@ Public Class FacturacionFlujoTests
                 Assert.Contains(caso.Titulo, ticket)
                 Assert.Contains("PRUEBA I18 CUADERNO", ticket)
                 Assert.Contains("http://127.0.0.1:8095/pdf/" & caso.Serie & "-" & numero & ".pdf", ticket)
-                frm.Close()
             Next
+            frm.Close()
         Finally
             principal.Dispose()
         End Try
