@@ -187,6 +187,7 @@ Public Class FrmNotaCredito
             Vretornar = "OK"
         Catch ex As Exception
             Vretornar = Err.Description.ToString
+            MsgBox(Vretornar)
             Return Vretornar
         End Try
         If Vretornar <> "OK" Then

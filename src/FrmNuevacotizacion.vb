@@ -382,6 +382,7 @@ Public Class FrmNuevacotizacion
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DgvDetalle.DoubleClick
